@@ -1,0 +1,73 @@
+Public Class FrmAddEditLeaveType
+    ''' <summary>
+    ''' Zero means a new leave type; any other value is the record being edited, and it sets the
+    ''' title and is passed to the save call.
+    ''' </summary>
+    Public LeaveTypeId As Integer
+
+    Private Sub FrmAddEditLeaveType_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        If LeaveTypeId = 0 Then
+            Me.Text = "Add Leave Type"
+        Else
+            Me.Text = "Edit Leave Type"
+        End If
+    End Sub
+
+    Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
+        If TxtBxType.Text.Trim = "" Then
+            MessageBox.Show("LeaveType Name cannot be Blank", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf txtLeaveTypeCode.Text.Trim = "" Then
+            MessageBox.Show("LeaveType Code cannot be Blank", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Else
+
+            Dim cf As Double
+            Dim yl As Double
+
+            Dim bErr As Integer, bPaidLeave As Integer
+            Dim cMaster As New FentaTec.Masters
+            bErr = 0
+
+            If Me.ChBxPL.Checked Then
+                bPaidLeave = 1
+            Else
+                bPaidLeave = 0
+            End If
+
+            yl = 0.0
+            cf = 0.0
+            Try
+                ' A blank or non-numeric entry leaves cf at 0.0, so the save goes ahead with a
+                ' zero carry-forward limit.
+                cf = CType(TxtBxCFLimit.Text, Double)
+            Catch ex As Exception
+
+            End Try
+            Try
+                ' A blank or unparsable yearly limit is likewise saved as 0.0.
+                yl = CType(TxtBxYearLimit.Text, Double)
+            Catch ex As Exception
+
+            End Try
+
+            cMaster.AddEditLeaveType(Me.TxtBxType.Text.Replace("'", "").Replace("#", "@123456"), txtLeaveTypeCode.Text.Replace("'", "").Replace("#", "@123456"), Me.TxtBxDesp.Text.Replace("'", "").Replace("#", "@123456"), cf, yl, bPaidLeave, Me.LeaveTypeId, bErr)
+
+            ' Only 1 counts as a duplicate name; any other value is taken as success.
+            If bErr = 1 Then
+
+                MessageBox.Show("Duplicate LeaveType Name.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Else
+
+                MessageBox.Show("Record Updated Successfully", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                ' OK tells the caller the record was saved.
+                Me.DialogResult = Windows.Forms.DialogResult.OK
+                Me.Close()
+            End If
+
+        End If
+    End Sub
+
+    Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles BtnCancel.Click
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+End Class
