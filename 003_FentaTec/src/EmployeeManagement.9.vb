@@ -1,9 +1,5 @@
 Partial Public Class EmployeeManagement
 
-    Private Shared Function SqlText(ByVal value As String) As String
-        Return Replace(value, "'", "''")
-    End Function
-
     Private Shared Function ExportFieldList(ByVal exportFields As String, ByVal columns As DataColumnCollection) As String
         Dim fieldList As String = ""
         For Each field As String In exportFields.Split(","c)
