@@ -40,6 +40,24 @@ Public Class GalneNiaErrorClass
         USER_PIC_DOESNOT_EXIST
         BULK_INSERTION_ERROR
         CONNECTION_ERROR
+        ' Other names the callers use. ERR_NOT_SUPPORTED is a new value; the rest name existing
+        ' values, so no value above changes.
+        ERR_NOT_SUPPORTED
+        SDK_Success = SUCCESS
+        ERR_SUCCESS = SUCCESS
+        OP_SUCCESS = SUCCESS
+        DEV_ERR_SUC = SUCCESS
+        Done = SUCCESS
+        COMMON_SUCCESS = SUCCESS
+        ErrSuccess = SUCCESS
+        NoError = SUCCESS
+        General_Success = SUCCESS
+        OPERATION_OK = SUCCESS
+        ERROR_NO_SUCCESS = SUCCESS
+        ConnectionError = CONNECTION_ERROR
+        User_Not_Found = USER_DOESNOT_EXIST
+        LastUserReached = NORECODRFOUND
+        NO_DATA_AVAIALBLE = NORECODRFOUND
     End Enum
 
     Private merrType As ErrorType

@@ -34,7 +34,7 @@ Public Class DBSettings1
         ldbUser = txtUsername.Text
         ' The key string must match the one Load passes to Decrypt, or saved passwords can no
         ' longer be read.
-        ldbPassword = Encryption64.Encrypt(txtPassword.Text, "ENCRYPTION_KEY_PLACEHOLDER")
+        ldbPassword = Encryption64.Encrypt(txtPassword.Text, "<CONNECTION_ENCRYPTION_KEY>")
         lsString(0) = ldbType
         lsString(1) = ldbSource
         lsString(2) = ldbAuth
@@ -96,7 +96,7 @@ Public Class DBSettings1
                         End If
 
                         txtUsername.Text = lsDBSettings(3)
-                        txtPassword.Text = Encryption64.Decrypt(lsDBSettings(4), "ENCRYPTION_KEY_PLACEHOLDER")
+                        txtPassword.Text = Encryption64.Decrypt(lsDBSettings(4), "<CONNECTION_ENCRYPTION_KEY>")
 
                         txtDatabase.Text = lsDBSettings(5)
                         txtPort.Text = ""
@@ -121,7 +121,7 @@ Public Class DBSettings1
                         txtDatabase.Text = lsDBSettings(5)
                         txtDatabaseSource.Text = lsDBSettings(1)
                         txtUsername.Text = lsDBSettings(3)
-                        txtPassword.Text = Encryption64.Decrypt(lsDBSettings(4), "ENCRYPTION_KEY_PLACEHOLDER")
+                        txtPassword.Text = Encryption64.Decrypt(lsDBSettings(4), "<CONNECTION_ENCRYPTION_KEY>")
                         txtPort.Text = ""
                         If lsDBSettings(2) = "yes" Then
                             chkAuthentication.Checked = True
@@ -139,7 +139,7 @@ Public Class DBSettings1
                         txtDatabase.Text = lsDBSettings(5)
                         txtDatabaseSource.Text = lsDBSettings(1)
                         txtUsername.Text = lsDBSettings(3)
-                        txtPassword.Text = Encryption64.Decrypt(lsDBSettings(4), "ENCRYPTION_KEY_PLACEHOLDER")
+                        txtPassword.Text = Encryption64.Decrypt(lsDBSettings(4), "<CONNECTION_ENCRYPTION_KEY>")
                         txtPort.Text = lsDBSettings(6)
                         txtDatabase.Text = lsDBSettings(5)
 
@@ -159,7 +159,7 @@ Public Class DBSettings1
                         txtDatabase.Text = lsDBSettings(5)
                         txtDatabaseSource.Text = lsDBSettings(1)
                         txtUsername.Text = lsDBSettings(3)
-                        txtPassword.Text = Encryption64.Decrypt(lsDBSettings(4), "ENCRYPTION_KEY_PLACEHOLDER")
+                        txtPassword.Text = Encryption64.Decrypt(lsDBSettings(4), "<CONNECTION_ENCRYPTION_KEY>")
                         txtPort.Text = ""
                         txtDatabase.Text = lsDBSettings(5)
                         If lsDBSettings(2) = "yes" Then

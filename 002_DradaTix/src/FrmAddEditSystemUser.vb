@@ -39,7 +39,7 @@ Public Class FrmAddEditSystemUser
         End If
 
         If txtPwd.Text <> "" Then
-            Password = FentaTec.Encryption64.Encrypt(txtPwd.Text, "ENCRYPTION_KEY_PLACEHOLDER")
+            Password = FentaTec.Encryption64.Encrypt(txtPwd.Text, "<PASSWORD_KEY>")
         End If
 
         Dim CompanyAccess As String

@@ -6,6 +6,12 @@ Public Class FrmDateTimeSelection
         AddHandler OK_Button.Click, AddressOf OK_Button_Click
     End Sub
 
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.SelectDateTime = Me.DTPickerDt.Value.Date + Me.DTPickerTm.Value.TimeOfDay
+        Me.DialogResult = Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()

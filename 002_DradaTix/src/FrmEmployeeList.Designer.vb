@@ -40,6 +40,7 @@ Partial Class FrmEmployeeList
         Me.UploadEmployeesToDeviceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.UploadEmployeesToMultipleDeviceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.UploadEmployeesToUSBToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PayStructureToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Panel4 = New System.Windows.Forms.Panel()
         Me.Label13 = New System.Windows.Forms.Label()
@@ -185,7 +186,7 @@ Partial Class FrmEmployeeList
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddEmployeeToolStripMenuItem, Me.EditEmployeeToolStripMenuItem, Me.DeleteEmployeesToolStripMenuItem, Me.UploadEmployeesToDeviceToolStripMenuItem, Me.UploadEmployeesToMultipleDeviceToolStripMenuItem, Me.UploadEmployeesToUSBToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddEmployeeToolStripMenuItem, Me.EditEmployeeToolStripMenuItem, Me.DeleteEmployeesToolStripMenuItem, Me.UploadEmployeesToDeviceToolStripMenuItem, Me.UploadEmployeesToMultipleDeviceToolStripMenuItem, Me.UploadEmployeesToUSBToolStripMenuItem, Me.PayStructureToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(271, 148)
         '
@@ -219,6 +220,12 @@ Partial Class FrmEmployeeList
         Me.UploadEmployeesToUSBToolStripMenuItem.Name = "UploadEmployeesToUSBToolStripMenuItem"
         Me.UploadEmployeesToUSBToolStripMenuItem.Size = New System.Drawing.Size(270, 24)
         Me.UploadEmployeesToUSBToolStripMenuItem.Text = "Upload Employees to USB"
+        '
+        'PayStructureToolStripMenuItem
+        '
+        Me.PayStructureToolStripMenuItem.Name = "PayStructureToolStripMenuItem"
+        Me.PayStructureToolStripMenuItem.Size = New System.Drawing.Size(270, 24)
+        Me.PayStructureToolStripMenuItem.Text = "Pay Structure"
         '
         'Panel1
         '
@@ -501,4 +508,5 @@ Partial Class FrmEmployeeList
     Friend WithEvents DeleteEmployeesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UploadEmployeesToUSBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UploadEmployeesToMultipleDeviceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PayStructureToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -204,6 +204,32 @@ Public Class FrmEmployeeList
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' Opens the selected employee's latest pay structure with its component amounts. An employee
+    ''' without one gets a new structure, whose amounts are set when it is opened again.
+    ''' </summary>
+    Private Sub PayStructureToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PayStructureToolStripMenuItem.Click
+        If DataGridView1.SelectedRows.Count = 1 Then
+            Dim frm As New frmAddEditPayStructure
+            frm.SystemUserId = LoggedInUserId
+            frm.EmployeeId = DataGridView1.SelectedRows(0).Cells("Id").Value
+            frm.Status = "Proposed"
+            Dim ds As New DataSet
+            objEmployeeManagement.GetEmployeePayStructureList(ds, frm.EmployeeId)
+            If ds.Tables(0).Rows.Count > 0 Then
+                Dim dr As DataRow = ds.Tables(0).Rows(ds.Tables(0).Rows.Count - 1)
+                frm.EmployeePayStructureId = dr("EmployeePayStructureId")
+                frm.Status = dr("ApprovalStatus")
+                frm.DTApplicableDate.Value = dr("ApplicableDate")
+                frm.DTApprovedDate.Text = CDate(dr("ApprovedDate")).ToString("dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
+                frm.txtApprovedBy.Text = dr("ApprovedBy")
+                frm.txtremarks.Text = dr("Remarks")
+            End If
+            frm.StartPosition = FormStartPosition.CenterParent
+            frm.ShowDialog()
+        End If
+    End Sub
     Private Sub btnPageSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPageSize.Click
         btnFirst_Click(sender, e)
     End Sub

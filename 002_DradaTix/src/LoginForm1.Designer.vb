@@ -34,6 +34,7 @@ Partial Class LoginForm1
         Me.Cancel = New System.Windows.Forms.Button()
         Me.btnDataBase = New System.Windows.Forms.Button()
         Me.chkRememberPassword = New System.Windows.Forms.CheckBox()
+        Me.lnkForgotPassword = New System.Windows.Forms.LinkLabel()
         Me.SuspendLayout()
         '
         'UsernameLabel
@@ -119,6 +120,18 @@ Partial Class LoginForm1
         Me.chkRememberPassword.Text = "Remember Password"
         Me.chkRememberPassword.UseVisualStyleBackColor = False
         '
+        'lnkForgotPassword
+        '
+        Me.lnkForgotPassword.AutoSize = True
+        Me.lnkForgotPassword.BackColor = System.Drawing.Color.Transparent
+        Me.lnkForgotPassword.Location = New System.Drawing.Point(279, 256)
+        Me.lnkForgotPassword.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lnkForgotPassword.Name = "lnkForgotPassword"
+        Me.lnkForgotPassword.Size = New System.Drawing.Size(118, 17)
+        Me.lnkForgotPassword.TabIndex = 5
+        Me.lnkForgotPassword.TabStop = True
+        Me.lnkForgotPassword.Text = "Forgot Password"
+        '
         'LoginForm1
         '
         Me.AcceptButton = Me.OK
@@ -128,6 +141,7 @@ Partial Class LoginForm1
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.CancelButton = Me.Cancel
         Me.ClientSize = New System.Drawing.Size(627, 361)
+        Me.Controls.Add(Me.lnkForgotPassword)
         Me.Controls.Add(Me.chkRememberPassword)
         Me.Controls.Add(Me.btnDataBase)
         Me.Controls.Add(Me.Cancel)
@@ -151,4 +165,5 @@ Partial Class LoginForm1
     End Sub
     Friend WithEvents btnDataBase As System.Windows.Forms.Button
     Friend WithEvents chkRememberPassword As System.Windows.Forms.CheckBox
+    Friend WithEvents lnkForgotPassword As System.Windows.Forms.LinkLabel
 End Class

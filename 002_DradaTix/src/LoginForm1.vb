@@ -180,7 +180,7 @@ Public Class LoginForm1
 
     End Sub
 
-    Private Sub lnkForgotPassword_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkForgotPassword_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkForgotPassword.LinkClicked
         Dim obj As New frmForgotPassword
         obj.StartPosition = FormStartPosition.CenterScreen
         obj.ShowDialog()

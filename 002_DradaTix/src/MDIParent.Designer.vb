@@ -30,6 +30,8 @@ Partial Class MDIParent
         Me.tsEmployeeOnDuty = New System.Windows.Forms.ToolStripMenuItem()
         Me.tsPunchdata = New System.Windows.Forms.ToolStripMenuItem()
         Me.tsAttendanceLogs = New System.Windows.Forms.ToolStripMenuItem()
+        Me.tsDailyAttendance = New System.Windows.Forms.ToolStripMenuItem()
+        Me.tsEmployeeMonthlyAttendance = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
         Me.tsDeviceManager = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
@@ -63,6 +65,7 @@ Partial Class MDIParent
         Me.RandomCheckReportToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SAPP10P20ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EmployeeDetailsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.tsTextReport = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ImportEmployeeOfficialExcelToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExportEmployeeOfficialDetailsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -75,6 +78,13 @@ Partial Class MDIParent
         Me.BackUpResoreLogsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BackUpDatabaseMSAccessToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.UploadEmployeePayslipToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ImportEmployeesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ExportEmployeesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ImportEmployeeExcelToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PayrollMenu = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PayrollComponentsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CalculatePayrollToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PayslipsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.WindowsMenu = New System.Windows.Forms.ToolStripMenuItem()
         Me.NewWindowToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CascadeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -90,6 +100,7 @@ Partial Class MDIParent
         Me.ToolStripOnDutyRecords = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripEmployeeLeaves = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripPunchdata = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripEnrollFingerprints = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripDeviceManager = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
@@ -114,7 +125,7 @@ Partial Class MDIParent
         '
         'MenuStrip
         '
-        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenu, Me.MastersMenu, Me.ReportsMenu, Me.ToolsToolStripMenuItem, Me.WindowsMenu, Me.HelpMenu, Me.AboutUsToolStripMenuItem})
+        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenu, Me.MastersMenu, Me.ReportsMenu, Me.ToolsToolStripMenuItem, Me.PayrollMenu, Me.WindowsMenu, Me.HelpMenu, Me.AboutUsToolStripMenuItem})
         Me.MenuStrip.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip.MdiWindowListItem = Me.WindowsMenu
         Me.MenuStrip.Name = "MenuStrip"
@@ -124,7 +135,7 @@ Partial Class MDIParent
         '
         'FileMenu
         '
-        Me.FileMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsEmployees, Me.tsEmployeeShifts, Me.tsEmployeeLeaves, Me.tsLeaveSummaryToolStripMenuItem, Me.tsEmployeeOnDuty, Me.tsPunchdata, Me.tsAttendanceLogs, Me.ToolStripSeparator5, Me.tsDeviceManager, Me.ToolStripSeparator3, Me.AdminToolStripMenuItem, Me.tsChangePassword, Me.tsExit})
+        Me.FileMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsEmployees, Me.tsEmployeeShifts, Me.tsEmployeeLeaves, Me.tsLeaveSummaryToolStripMenuItem, Me.tsEmployeeOnDuty, Me.tsPunchdata, Me.tsAttendanceLogs, Me.tsDailyAttendance, Me.tsEmployeeMonthlyAttendance, Me.ToolStripSeparator5, Me.tsDeviceManager, Me.ToolStripSeparator3, Me.AdminToolStripMenuItem, Me.tsChangePassword, Me.tsExit})
         Me.FileMenu.ImageTransparentColor = System.Drawing.SystemColors.ActiveBorder
         Me.FileMenu.Name = "FileMenu"
         Me.FileMenu.Size = New System.Drawing.Size(62, 20)
@@ -183,6 +194,18 @@ Partial Class MDIParent
         Me.tsAttendanceLogs.Name = "tsAttendanceLogs"
         Me.tsAttendanceLogs.Size = New System.Drawing.Size(171, 22)
         Me.tsAttendanceLogs.Text = "Attendance Logs"
+        '
+        'tsDailyAttendance
+        '
+        Me.tsDailyAttendance.Name = "tsDailyAttendance"
+        Me.tsDailyAttendance.Size = New System.Drawing.Size(171, 22)
+        Me.tsDailyAttendance.Text = "Daily Attendance"
+        '
+        'tsEmployeeMonthlyAttendance
+        '
+        Me.tsEmployeeMonthlyAttendance.Name = "tsEmployeeMonthlyAttendance"
+        Me.tsEmployeeMonthlyAttendance.Size = New System.Drawing.Size(171, 22)
+        Me.tsEmployeeMonthlyAttendance.Text = "Monthly Attendance"
         '
         'ToolStripSeparator5
         '
@@ -316,7 +339,7 @@ Partial Class MDIParent
         '
         'ReportsMenu
         '
-        Me.ReportsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CalculateAttendanceToolStripMenuItem, Me.FreezeUnFreezeAttendanceToolStripMenuItem, Me.tsDailyAttendance1, Me.tsMonthlyAttendance1, Me.tsYearlySummary1, Me.tsLeaveRecords1, Me.tsOnDutyRecords, Me.tsPunchRecords, Me.RandomCheckReportToolStripMenuItem, Me.SAPP10P20ToolStripMenuItem, Me.EmployeeDetailsToolStripMenuItem})
+        Me.ReportsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CalculateAttendanceToolStripMenuItem, Me.FreezeUnFreezeAttendanceToolStripMenuItem, Me.tsDailyAttendance1, Me.tsMonthlyAttendance1, Me.tsYearlySummary1, Me.tsLeaveRecords1, Me.tsOnDutyRecords, Me.tsPunchRecords, Me.RandomCheckReportToolStripMenuItem, Me.SAPP10P20ToolStripMenuItem, Me.EmployeeDetailsToolStripMenuItem, Me.tsTextReport})
         Me.ReportsMenu.Name = "ReportsMenu"
         Me.ReportsMenu.Size = New System.Drawing.Size(59, 20)
         Me.ReportsMenu.Text = "Reports"
@@ -388,9 +411,15 @@ Partial Class MDIParent
         Me.EmployeeDetailsToolStripMenuItem.Text = "Employee Details"
         Me.EmployeeDetailsToolStripMenuItem.Visible = False
         '
+        'tsTextReport
+        '
+        Me.tsTextReport.Name = "tsTextReport"
+        Me.tsTextReport.Size = New System.Drawing.Size(216, 22)
+        Me.tsTextReport.Text = "Attendance Log CSV"
+        '
         'ToolsToolStripMenuItem
         '
-        Me.ToolsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ImportEmployeeOfficialExcelToolStripMenuItem, Me.ExportEmployeeOfficialDetailsToolStripMenuItem, Me.ImportEmployeePersonalDetailsToolStripMenuItem, Me.ExportEmployeePersonalDetailsToolStripMenuItem, Me.ImportUsersFromUSBToolStripMenuItem, Me.ImportTransactionsFromUSBToolStripMenuItem, Me.ImportUserPicturesToolStripMenuItem, Me.ExportUserPicturesToolStripMenuItem, Me.BackUpResoreLogsToolStripMenuItem, Me.BackUpDatabaseMSAccessToolStripMenuItem, Me.UploadEmployeePayslipToolStripMenuItem})
+        Me.ToolsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ImportEmployeeOfficialExcelToolStripMenuItem, Me.ExportEmployeeOfficialDetailsToolStripMenuItem, Me.ImportEmployeePersonalDetailsToolStripMenuItem, Me.ExportEmployeePersonalDetailsToolStripMenuItem, Me.ImportUsersFromUSBToolStripMenuItem, Me.ImportTransactionsFromUSBToolStripMenuItem, Me.ImportUserPicturesToolStripMenuItem, Me.ExportUserPicturesToolStripMenuItem, Me.BackUpResoreLogsToolStripMenuItem, Me.BackUpDatabaseMSAccessToolStripMenuItem, Me.UploadEmployeePayslipToolStripMenuItem, Me.ImportEmployeesToolStripMenuItem, Me.ExportEmployeesToolStripMenuItem, Me.ImportEmployeeExcelToolStripMenuItem})
         Me.ToolsToolStripMenuItem.Name = "ToolsToolStripMenuItem"
         Me.ToolsToolStripMenuItem.Size = New System.Drawing.Size(48, 20)
         Me.ToolsToolStripMenuItem.Text = "Tools"
@@ -462,6 +491,49 @@ Partial Class MDIParent
         Me.UploadEmployeePayslipToolStripMenuItem.Text = "Upload/Download Employee Payslip"
         Me.UploadEmployeePayslipToolStripMenuItem.Visible = False
         '
+        'ImportEmployeesToolStripMenuItem
+        '
+        Me.ImportEmployeesToolStripMenuItem.Name = "ImportEmployeesToolStripMenuItem"
+        Me.ImportEmployeesToolStripMenuItem.Size = New System.Drawing.Size(266, 22)
+        Me.ImportEmployeesToolStripMenuItem.Text = "Import Employees (CSV)"
+        '
+        'ExportEmployeesToolStripMenuItem
+        '
+        Me.ExportEmployeesToolStripMenuItem.Name = "ExportEmployeesToolStripMenuItem"
+        Me.ExportEmployeesToolStripMenuItem.Size = New System.Drawing.Size(266, 22)
+        Me.ExportEmployeesToolStripMenuItem.Text = "Export Employees (CSV)"
+        '
+        'ImportEmployeeExcelToolStripMenuItem
+        '
+        Me.ImportEmployeeExcelToolStripMenuItem.Name = "ImportEmployeeExcelToolStripMenuItem"
+        Me.ImportEmployeeExcelToolStripMenuItem.Size = New System.Drawing.Size(266, 22)
+        Me.ImportEmployeeExcelToolStripMenuItem.Text = "Import Employee (Excel)"
+        '
+        'PayrollMenu
+        '
+        Me.PayrollMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PayrollComponentsToolStripMenuItem, Me.CalculatePayrollToolStripMenuItem, Me.PayslipsToolStripMenuItem})
+        Me.PayrollMenu.Name = "PayrollMenu"
+        Me.PayrollMenu.Size = New System.Drawing.Size(55, 20)
+        Me.PayrollMenu.Text = "Payroll"
+        '
+        'PayrollComponentsToolStripMenuItem
+        '
+        Me.PayrollComponentsToolStripMenuItem.Name = "PayrollComponentsToolStripMenuItem"
+        Me.PayrollComponentsToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me.PayrollComponentsToolStripMenuItem.Text = "Payroll Components"
+        '
+        'CalculatePayrollToolStripMenuItem
+        '
+        Me.CalculatePayrollToolStripMenuItem.Name = "CalculatePayrollToolStripMenuItem"
+        Me.CalculatePayrollToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me.CalculatePayrollToolStripMenuItem.Text = "Calculate Payroll"
+        '
+        'PayslipsToolStripMenuItem
+        '
+        Me.PayslipsToolStripMenuItem.Name = "PayslipsToolStripMenuItem"
+        Me.PayslipsToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me.PayslipsToolStripMenuItem.Text = "Payslips"
+        '
         'WindowsMenu
         '
         Me.WindowsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewWindowToolStripMenuItem, Me.CascadeToolStripMenuItem, Me.TileVerticalToolStripMenuItem, Me.TileHorizontalToolStripMenuItem, Me.CloseAllToolStripMenuItem, Me.ArrangeIconsToolStripMenuItem})
@@ -520,7 +592,7 @@ Partial Class MDIParent
         '
         'ToolStrip
         '
-        Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripEmployees, Me.ToolStripShiftScheduling, Me.ToolStripOnDutyRecords, Me.ToolStripEmployeeLeaves, Me.ToolStripPunchdata, Me.ToolStripSeparator1, Me.ToolStripDeviceManager, Me.ToolStripSeparator2, Me.ToolStripChangePassword, Me.ToolStripSeparator4, Me.ToolStripExit})
+        Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripEmployees, Me.ToolStripShiftScheduling, Me.ToolStripOnDutyRecords, Me.ToolStripEmployeeLeaves, Me.ToolStripPunchdata, Me.ToolStripEnrollFingerprints, Me.ToolStripSeparator1, Me.ToolStripDeviceManager, Me.ToolStripSeparator2, Me.ToolStripChangePassword, Me.ToolStripSeparator4, Me.ToolStripExit})
         Me.ToolStrip.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip.Name = "ToolStrip"
         Me.ToolStrip.Size = New System.Drawing.Size(867, 25)
@@ -567,6 +639,12 @@ Partial Class MDIParent
         Me.ToolStripPunchdata.Name = "ToolStripPunchdata"
         Me.ToolStripPunchdata.Size = New System.Drawing.Size(88, 22)
         Me.ToolStripPunchdata.Text = "Punch Data"
+        '
+        'ToolStripEnrollFingerprints
+        '
+        Me.ToolStripEnrollFingerprints.Name = "ToolStripEnrollFingerprints"
+        Me.ToolStripEnrollFingerprints.Size = New System.Drawing.Size(116, 22)
+        Me.ToolStripEnrollFingerprints.Text = "Enroll Fingerprints"
         '
         'ToolStripSeparator1
         '
@@ -848,5 +926,16 @@ Partial Class MDIParent
     Friend WithEvents tsAttendanceLogs As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UploadEmployeePayslipToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsLeaveSummaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsDailyAttendance As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsEmployeeMonthlyAttendance As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsTextReport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportEmployeesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportEmployeesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportEmployeeExcelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripEnrollFingerprints As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PayrollMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PayrollComponentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CalculatePayrollToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PayslipsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 End Class

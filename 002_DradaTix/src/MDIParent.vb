@@ -142,12 +142,15 @@ Public Class MDIParent
             Me.ImportEmployeeOfficialExcelToolStripMenuItem.Enabled = False
             Me.ImportEmployeePersonalDetailsToolStripMenuItem.Enabled = False
             Me.ImportUserPicturesToolStripMenuItem.Enabled = False
+            Me.ImportEmployeesToolStripMenuItem.Enabled = False
+            Me.ImportEmployeeExcelToolStripMenuItem.Enabled = False
         End If
 
         If LoggedInUserPermissions.Contains("chkExportEmployeeRecords") = False Then
             Me.ExportEmployeeOfficialDetailsToolStripMenuItem.Enabled = False
             Me.ExportEmployeePersonalDetailsToolStripMenuItem.Enabled = False
             Me.ExportUserPicturesToolStripMenuItem.Enabled = False
+            Me.ExportEmployeesToolStripMenuItem.Enabled = False
         End If
 
         If LoggedInUserPermissions.Contains("chkCalculateAttendance") = False Then
@@ -269,7 +272,7 @@ Public Class MDIParent
         objfrmEmployeePunch.Show()
     End Sub
 
-    Private Sub tsDailyAttendance_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsDailyAttendance_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsDailyAttendance.Click
         If objfrmEmployeeDailyAttendance Is Nothing Then
             objfrmEmployeeDailyAttendance = New frmEmployeeDailyAttendance
         End If
@@ -434,7 +437,7 @@ Public Class MDIParent
         objfrmGenerateReport.ShowDialog()
     End Sub
 
-    Private Sub tsTextReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsTextReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsTextReport.Click
         Dim objfrmGenerateReport As frmGenerateReport = New frmGenerateReport
         objfrmGenerateReport.ReportType = "CSV"
         objfrmGenerateReport.StartPosition = FormStartPosition.CenterParent
@@ -455,13 +458,13 @@ Public Class MDIParent
         objDepartments.ShowDialog()
     End Sub
 
-    Private Sub ImportEmployeesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ImportEmployeesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportEmployeesToolStripMenuItem.Click
         Dim objfrmImportEmployeeList As frmImportEmployeesCSV = New frmImportEmployeesCSV
         objfrmImportEmployeeList.StartPosition = FormStartPosition.CenterScreen
         objfrmImportEmployeeList.ShowDialog()
     End Sub
 
-    Private Sub ExportEmployeesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExportEmployeesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportEmployeesToolStripMenuItem.Click
         Dim objfrmExportEmployeeList As frmExportEmployeeListCSV = New frmExportEmployeeListCSV
         objfrmExportEmployeeList.StartPosition = FormStartPosition.CenterScreen
         objfrmExportEmployeeList.ShowDialog()
@@ -615,13 +618,13 @@ Public Class MDIParent
         objBackupDatabase.ShowDialog()
     End Sub
 
-    Private Sub ImportEmployeeExcelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ImportEmployeeExcelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportEmployeeExcelToolStripMenuItem.Click
         Dim objImportExcel As New frmImportEmployeeExcel
         objImportExcel.StartPosition = FormStartPosition.CenterScreen
         objImportExcel.ShowDialog()
     End Sub
 
-    Private Sub ToolStripEnrollFingerprints_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripEnrollFingerprints_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripEnrollFingerprints.Click
         Dim objEnrollFingerprint As New frmEnrollFingerprint
         objEnrollFingerprint.StartPosition = FormStartPosition.CenterScreen
         objEnrollFingerprint.ShowDialog()
@@ -753,5 +756,36 @@ Public Class MDIParent
         objfrmEmployeeLeaveSummary.Text = "Employee Leave Summary"
         objfrmEmployeeLeaveSummary.WindowState = FormWindowState.Maximized
         objfrmEmployeeLeaveSummary.Show()
+    End Sub
+
+    Private Sub tsEmployeeMonthlyAttendance_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsEmployeeMonthlyAttendance.Click
+        Dim objfrmEmployeeMonthlyAttendance As New frmEmployeeMonthlyAttendance
+        objfrmEmployeeMonthlyAttendance.MdiParent = Me
+        objfrmEmployeeMonthlyAttendance.Text = "Employee Monthly Attendance"
+        objfrmEmployeeMonthlyAttendance.Show()
+    End Sub
+
+    Private Sub PayrollComponentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PayrollComponentsToolStripMenuItem.Click
+        Dim objPayRollComponents As New frmPayRollComponents
+        objPayRollComponents.LoggedInUserId = LoggedInUserId
+        objPayRollComponents.LoggedInUserPermissions = LoggedInUserPermissions
+        objPayRollComponents.StartPosition = FormStartPosition.CenterScreen
+        objPayRollComponents.ShowDialog()
+    End Sub
+
+    Private Sub CalculatePayrollToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculatePayrollToolStripMenuItem.Click
+        Dim objfrmCalculatePayroll As New frmCalculatePayroll
+        objfrmCalculatePayroll.SystemUserId = LoggedInUserId
+        objfrmCalculatePayroll.StartPosition = FormStartPosition.CenterParent
+        objfrmCalculatePayroll.ShowDialog()
+    End Sub
+
+    Private Sub PayslipsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PayslipsToolStripMenuItem.Click
+        Dim objfrmEmployeePaySlips As New frmEmployeePaySlips
+        objfrmEmployeePaySlips.LoggedInUserId = LoggedInUserId
+        objfrmEmployeePaySlips.LoggedInUserPermissions = LoggedInUserPermissions
+        objfrmEmployeePaySlips.MdiParent = Me
+        objfrmEmployeePaySlips.Text = "Employee Payslips"
+        objfrmEmployeePaySlips.Show()
     End Sub
 End Class

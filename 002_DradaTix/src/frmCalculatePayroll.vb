@@ -50,11 +50,11 @@ Public Class frmCalculatePayroll
         cmbMonth.DisplayMember = "MonthLong"
         cmbMonth.ValueMember = "Month"
         cmbMonth.DataSource = dtMonthList
-        ' March is selected as "03"; October to December are set unpadded.
+        ' The values are text: March is selected as "03", October to December as "10" to "12".
         If Now.Month < 10 Then
             cmbMonth.SelectedValue = "0" & Now.Month
         Else
-            cmbMonth.SelectedValue = Now.Month
+            cmbMonth.SelectedValue = CStr(Now.Month)
         End If
 
         Dim dtYearList As New DataTable

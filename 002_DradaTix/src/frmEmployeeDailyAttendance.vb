@@ -255,19 +255,19 @@ Public Class frmEmployeeDailyAttendance
     End Sub
     ''' <summary>
     ''' Runs for each cell being formatted and looks up InTime, OutTime and ApprovedDate by name, so
-    ''' the result set must contain all three. The "1900-01-01" placeholder is overwritten in the
-    ''' bound data itself, not just in the displayed text.
+    ''' the result set must contain all three. The "1900-01-01" placeholder is overwritten with
+    ''' DBNull in the bound data itself, not just in the displayed text, so it shows blank.
     ''' </summary>
     Private Sub DataGridView1_CellFormatting(sender As System.Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DataGridView1.CellFormatting
-        If DataGridView1.Rows(e.RowIndex).Cells("InTime").Value = "1900-01-01" Then
-            DataGridView1.Rows(e.RowIndex).Cells("InTime").Value = ""
+        If Not IsDBNull(DataGridView1.Rows(e.RowIndex).Cells("InTime").Value) AndAlso DataGridView1.Rows(e.RowIndex).Cells("InTime").Value = "1900-01-01" Then
+            DataGridView1.Rows(e.RowIndex).Cells("InTime").Value = DBNull.Value
         End If
-        If DataGridView1.Rows(e.RowIndex).Cells("OutTime").Value = "1900-01-01" Then
-            DataGridView1.Rows(e.RowIndex).Cells("OutTime").Value = ""
+        If Not IsDBNull(DataGridView1.Rows(e.RowIndex).Cells("OutTime").Value) AndAlso DataGridView1.Rows(e.RowIndex).Cells("OutTime").Value = "1900-01-01" Then
+            DataGridView1.Rows(e.RowIndex).Cells("OutTime").Value = DBNull.Value
         End If
 
-        If DataGridView1.Rows(e.RowIndex).Cells("ApprovedDate").Value = "1900-01-01" Then
-            DataGridView1.Rows(e.RowIndex).Cells("ApprovedDate").Value = ""
+        If Not IsDBNull(DataGridView1.Rows(e.RowIndex).Cells("ApprovedDate").Value) AndAlso DataGridView1.Rows(e.RowIndex).Cells("ApprovedDate").Value = "1900-01-01" Then
+            DataGridView1.Rows(e.RowIndex).Cells("ApprovedDate").Value = DBNull.Value
         End If
     End Sub
 End Class

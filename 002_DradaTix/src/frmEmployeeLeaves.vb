@@ -147,7 +147,7 @@ Public Class frmEmployeeLeaves
             i = i + 1
         End While
         DataGridView1.Columns("Id").Visible = False
-        DataGridView1.Columns("EmpId").Visible = False
+        DataGridView1.Columns("EmpID").Visible = False
         DataGridView1.Columns("FromDate").HeaderText = "From Date"
         DataGridView1.Columns("ToDate").HeaderText = "To Date"
         DataGridView1.Columns("EmployeeId").HeaderText = "Employee Id"
@@ -278,7 +278,14 @@ Public Class frmEmployeeLeaves
 
 
     Private Sub AddToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AddToolStripMenuItem.Click
-        Dim frm As New frmAddLeave
+        ' The employee is chosen first; the record is added for the first selected row.
+        Dim frmSelect As New frmSelectEmployees
+        frmSelect.StartPosition = FormStartPosition.CenterScreen
+        If frmSelect.ShowDialog() <> DialogResult.OK OrElse frmSelect.SelectedEmployeeList.Count = 0 Then Exit Sub
+        Dim frm As New frmAddEditLeave
+        frm.Text = "Add Leave Record"
+        frm.SystemUserId = LoggedInUserId
+        frm.EmployeeId = frmSelect.SelectedEmployeeList(0)
         frm.StartPosition = FormStartPosition.CenterScreen
 
         frm.ShowDialog()

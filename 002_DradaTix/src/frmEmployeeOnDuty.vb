@@ -260,7 +260,14 @@ Public Class frmEmployeeOnDuty
     End Sub
 
     Private Sub AddToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddToolStripMenuItem.Click
-        Dim frmOutDuty As New frmAddOutDuty
+        ' The employee is chosen first; the record is added for the first selected row.
+        Dim frmSelect As New frmSelectEmployees
+        frmSelect.StartPosition = FormStartPosition.CenterScreen
+        If frmSelect.ShowDialog() <> DialogResult.OK OrElse frmSelect.SelectedEmployeeList.Count = 0 Then Exit Sub
+        Dim frmOutDuty As New frmAddEditOnDuty
+        frmOutDuty.Text = "Add OnDuty Record"
+        frmOutDuty.SystemUserId = LoggedInUserId
+        frmOutDuty.EmployeeId = frmSelect.SelectedEmployeeList(0)
         frmOutDuty.StartPosition = FormStartPosition.CenterScreen
         frmOutDuty.ShowDialog()
         ' The grid reloads whatever the dialog returned.

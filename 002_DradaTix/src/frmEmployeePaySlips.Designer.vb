@@ -32,6 +32,7 @@ Partial Class frmEmployeePaySlips
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.EditToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PDFToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EditPayslipToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
         Me.CompanyTree1 = New DradaTix.CompanyTree()
@@ -151,7 +152,7 @@ Partial Class frmEmployeePaySlips
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditToolStripMenuItem, Me.PDFToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditToolStripMenuItem, Me.PDFToolStripMenuItem, Me.EditPayslipToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(105, 52)
         '
@@ -166,6 +167,12 @@ Partial Class frmEmployeePaySlips
         Me.PDFToolStripMenuItem.Name = "PDFToolStripMenuItem"
         Me.PDFToolStripMenuItem.Size = New System.Drawing.Size(104, 24)
         Me.PDFToolStripMenuItem.Text = "PDF"
+        '
+        'EditPayslipToolStripMenuItem
+        '
+        Me.EditPayslipToolStripMenuItem.Name = "EditPayslipToolStripMenuItem"
+        Me.EditPayslipToolStripMenuItem.Size = New System.Drawing.Size(104, 24)
+        Me.EditPayslipToolStripMenuItem.Text = "Edit Payslip"
         '
         'Panel2
         '
@@ -501,5 +508,6 @@ Partial Class frmEmployeePaySlips
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditPayslipToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PDFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -252,5 +252,32 @@ Public Partial Class frmEmployeePaySlips
         End If
     End Sub
 
+    ''' <summary>
+    ''' Opens the selected employee's payslip of the chosen month: approval, remarks and every
+    ''' component amount.
+    ''' </summary>
+    Private Sub EditPayslipToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles EditPayslipToolStripMenuItem.Click
+        If DataGridView1.SelectedCells.Count > 0 Then
+            Dim objEMployee As New EmployeeManagement
+            Dim ds As New DataSet
+            objEMployee.GetEmployeePayslipList(ds, CInt(cmbYear.Text), DataGridView1.Rows(DataGridView1.SelectedCells(0).RowIndex).Cells("Id").Value)
+            Dim payslips As DataRow() = ds.Tables(0).Select("PayMonth = " & CInt(cmbMonth.Text))
+            If payslips.Length = 0 Then
+                MessageBox.Show("Payslip not generated yet", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            Dim frmAddEdit As New frmAddEditPaySlip
+            frmAddEdit.EmployeePayslipId = payslips(0)("EmployeePaySlipId")
+            frmAddEdit.Status = payslips(0)("ApprovalStatus")
+            frmAddEdit.txtApprovedBy.Text = payslips(0)("ApprovedBy")
+            frmAddEdit.DTApprovedDate.Text = CDate(payslips(0)("ApprovedDate")).ToString("dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
+            frmAddEdit.txtremarks.Text = payslips(0)("Remarks")
+            frmAddEdit.StartPosition = FormStartPosition.CenterParent
+            If frmAddEdit.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                LoadGrid(0)
+            End If
+        End If
+    End Sub
+
  
 End Class

@@ -105,7 +105,7 @@ Public Class frmEmployeePunch
         DataGridView1.Columns("IsManual").Visible = False
 
         DataGridView1.Columns("DownloadDate").HeaderText = "Download Date"
-        DataGridView1.Columns("DeviceName").HeaderText = "Device Name"
+        DataGridView1.Columns("Devicename").HeaderText = "Device Name"
         DataGridView1.Columns("EmployeeId").HeaderText = "Employee Id"
         DataGridView1.Columns("EmployeeName").HeaderText = "Employee Name"
 
@@ -271,7 +271,19 @@ Public Class frmEmployeePunch
     End Sub
 
     Private Sub AddToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AddToolStripMenuItem.Click
-        Dim frmAddPunchRecord As New frmAddPunchLog
+        ' The employee is chosen first; the punch is added for the first selected row, keyed by
+        ' its EmployeeId code.
+        Dim frmSelect As New frmSelectEmployees
+        frmSelect.StartPosition = FormStartPosition.CenterScreen
+        If frmSelect.ShowDialog() <> DialogResult.OK OrElse frmSelect.SelectedEmployeeList.Count = 0 Then Exit Sub
+        Dim frmAddPunchRecord As New frmAddEditPunchLog
+        frmAddPunchRecord.Text = "Add Punch Record"
+        frmAddPunchRecord.SystemUserId = LoggedInUserId
+        Dim dsEmployee As New DataSet
+        Dim ErrorCode As Integer
+        Dim objEmployeeManagement As New FentaTec.EmployeeManagement
+        objEmployeeManagement.GetEmployee(frmSelect.SelectedEmployeeList(0), dsEmployee, ErrorCode)
+        frmAddPunchRecord.UserId = dsEmployee.Tables(0).Rows(0).Item("EmployeeId")
 
         frmAddPunchRecord.StartPosition = FormStartPosition.CenterScreen
         frmAddPunchRecord.ShowDialog()

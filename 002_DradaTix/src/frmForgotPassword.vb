@@ -35,7 +35,7 @@ Public Class frmForgotPassword
 
         Dim strmsg As String
 
-        strmsg = FentaTec.Encryption64.Decrypt(CStr(ds.Tables(0).Rows(0)("Password")), "ENCRYPTION_KEY_PLACEHOLDER")
+        strmsg = FentaTec.Encryption64.Decrypt(CStr(ds.Tables(0).Rows(0)("Password")), "<PASSWORD_KEY>")
         Try
             Dim objMsg As MailMessage = New MailMessage(txtSystemUserEmail.Text, txtSystemUserEmail.Text, _
                                                         "FenreNor - Forgot Password Request", _

@@ -84,7 +84,7 @@ Partial Public Class frmGenerateReport
 
                             dailyAttendanceRecord.Shift = CStr(AttendanceLogView(0)("ShiftCode"))
                             dailyAttendanceRecord.InTime = CDate(AttendanceLogView(0)("InTime")).ToString("HH:mm")
-                            dailyAttendanceRecord.OutTime = CDate(AttendanceLogView(0)("OutTime")).ToString("HH.mm")
+                            dailyAttendanceRecord.OutTime = CDate(AttendanceLogView(0)("OutTime")).ToString("HH:mm")
                             dailyAttendanceRecord.Status = AttendanceLogView(0)("Status").ToString
 
                             dailyAttendanceRecord.InDevice = AttendanceLogView(0)("InDevice").ToString
@@ -711,6 +711,78 @@ Partial Public Class frmGenerateReport
         FrmReportViewer.ShowDialog()
         FrmReportViewer.BringToFront()
         FrmReportViewer.Select()
+    End Sub
+
+    ''' <summary>
+    ''' Wired in New. Reads the selection into the fields GenerateReport uses, loads the Employees
+    ''' of that selection into AttendanceDataSet, recalculates attendance when asked, and then
+    ''' runs GenerateReport for the ReportType the caller set.
+    ''' </summary>
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        CompanyId = cmbCompanies.SelectedValue
+        DepartmentIds = ""
+        ' With every department or none selected, no department filter is passed.
+        If (lstDepartments.SelectedItems.Count <> lstDepartments.Items.Count) And (lstDepartments.SelectedItems.Count <> 0) Then
+            If lstDepartments.SelectedItems.Count > 25 Then
+                MessageBox.Show("Maximum 25 departments can be selected", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            DepartmentIds = "("
+            Dim I As Integer = 0
+            While I < lstDepartments.SelectedItems.Count
+                DepartmentIds = DepartmentIds & lstDepartments.SelectedItems(I)(0) & ","
+                I = I + 1
+            End While
+            DepartmentIds = DepartmentIds & "0)"
+        End If
+        If chkEmployeeIdExact.Checked Then EmployeeIdExact = 1 Else EmployeeIdExact = 0
+        If chkEmployeeNameExact.Checked Then EmployeeNameExact = 1 Else EmployeeNameExact = 0
+        Select Case ReportType
+            Case "RandomPunch"
+                ' The snapshot spans the interval in minutes from the chosen date and time, back in
+                ' time when the interval is negative (the default is -30).
+                Dim SnapshotTime As Date = DTPickerDate_Random.Value.Date + DTPickerTime_Random.Value.TimeOfDay
+                Dim IntervalTime As Date = SnapshotTime.AddMinutes(Val(txtIntervals.Text))
+                If IntervalTime < SnapshotTime Then
+                    StartDate = IntervalTime
+                    EndDate = SnapshotTime
+                Else
+                    StartDate = SnapshotTime
+                    EndDate = IntervalTime
+                End If
+            Case "Yearly"
+                ' Only the year of DTFromDate counts; DTToDate is disabled for this report.
+                StartDate = New Date(DTFromDate.Value.Year, 1, 1)
+                EndDate = New Date(DTFromDate.Value.Year, 12, 31)
+            Case Else
+                StartDate = DTFromDate.Value.Date
+                EndDate = DTToDate.Value.Date
+        End Select
+        Dim objAttendanceManagement As New AttendanceManagement
+        objAttendanceManagement.LoadAttendanceDataSet(CompanyId, DepartmentIds, txtEmployeeId.Text.Replace("'", "").Replace("#", "@123456"), EmployeeIdExact, txtEmployeename.Text.Replace("'", "").Replace("#", "@123456"), EmployeeNameExact, AttendanceDataSet, StartDate, EndDate)
+        ' Only the day-by-day reports read attendance that a recalculation can change. A frozen
+        ' month is not calculated again, as in frmCalculateAttendance; the report then shows the
+        ' stored attendance.
+        If chkCalculateAttendance.Checked And (ReportType = "Daily" Or ReportType = "Monthly") Then
+            Dim objMasters As New Masters
+            Dim IsFreezed As Integer = 0
+            Dim CheckDate As Date = StartDate
+            While CheckDate < EndDate And IsFreezed = 0
+                objMasters.CheckIsFreezed(CheckDate.ToString("yyyy-MM-dd"), IsFreezed)
+                CheckDate = CheckDate.AddMonths(1)
+            End While
+            If IsFreezed = 0 Then objMasters.CheckIsFreezed(EndDate.ToString("yyyy-MM-dd"), IsFreezed)
+            If IsFreezed = 0 Then
+                Dim EmployeeCount As Integer = AttendanceDataSet.Tables("Employees").Rows.Count
+                For Row As Integer = 0 To EmployeeCount - 1
+                    lblStatus.Text = "Calculating attendance: " & (Row + 1) & " of " & EmployeeCount
+                    Application.DoEvents()
+                    objAttendanceManagement.CalculateEmployeeAttendance(CInt(AttendanceDataSet.Tables("Employees").Rows(Row)("Id")), AttendanceDataSet, StartDate, EndDate, False, True)
+                Next
+            End If
+            lblStatus.Text = ""
+        End If
+        GenerateReport()
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click

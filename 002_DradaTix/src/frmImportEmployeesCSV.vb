@@ -874,7 +874,7 @@ Public Class frmImportEmployeesCSV
                         Catch ex As Exception
                             'error processing doj
                         End Try
-                        objEmp.DOJ = doj
+                        objEmp.DOJ = doj.ToString("yyyy-MM-dd HH:mm:ss")
 
                         Dim doc As Date = "1900-01-01"
                         Try
@@ -882,7 +882,7 @@ Public Class frmImportEmployeesCSV
                         Catch ex As Exception
                             'error processing doc
                         End Try
-                        objEmp.DOC = doc
+                        objEmp.DOC = doc.ToString("yyyy-MM-dd HH:mm:ss")
 
                         Dim dor As Date = "3000-01-01"
                         Try
@@ -890,14 +890,14 @@ Public Class frmImportEmployeesCSV
                         Catch ex As Exception
                             'error processing dor
                         End Try
-                        objEmp.DOR = dor
+                        objEmp.DOR = dor.ToString("yyyy-MM-dd HH:mm:ss")
                         Dim dob As Date = "1900-01-01"
                         Try
                             dob = dtResults.Rows(rowIndex)("DOB")
                         Catch ex As Exception
                             'error processing dob
                         End Try
-                        objEmp.DOB = dob
+                        objEmp.DOB = dob.ToString("yyyy-MM-dd HH:mm:ss")
 
                         Try
                             objEmp.BloodGroup = dtResults.Rows(rowIndex)("BloodGroup")

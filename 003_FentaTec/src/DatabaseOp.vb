@@ -374,9 +374,8 @@ Public Class DatabaseOp
     ''' FROM t" becomes "SELECT  a FROM t Limit 5".
     ''' </summary>
     Public Sub MYSQLFormatPagingQuery(ByVal Instr As String, ByRef Outstr As String)
-        ' This is a case-insensitive substring test, so any text holding those three letters, such
-        ' as a column name, enters the rewrite.
-        If Instr.ToUpper.IndexOf("TOP") = -1 Then
+        ' Only a TOP followed by a number, outside quoted literals, enters the rewrite.
+        If IndexOfTop(Instr) = -1 Then
             Outstr = Instr
             Exit Sub
         End If
@@ -385,7 +384,7 @@ Public Class DatabaseOp
         If str1.Length > 0 Then
             For i = 0 To str1.Length - 1
                 Outstr = Outstr + str1(i) & vbCrLf
-                Dim k As Integer = str1(i).ToUpper().IndexOf("TOP")
+                Dim k As Integer = IndexOfTop(str1(i))
                 If k <> -1 Then
                     Dim j = k + 4
                     While Mid(str1(i), j, 1) = " "
@@ -417,7 +416,7 @@ Public Class DatabaseOp
         Dim FPart As String = ""
         Dim C As String = Instr
         While l <> -1
-            l = C.ToUpper.IndexOf("TOP")
+            l = IndexOfTop(C)
             If l <> -1 Then
                 FPart = Mid(C, 1, l)
             Else
@@ -445,6 +444,17 @@ Public Class DatabaseOp
         Outstr = FPart
 
     End Sub
+    ''' <summary>
+    ''' Index of the first "TOP n" clause outside quoted literals, or -1.
+    ''' </summary>
+    Private Shared Function IndexOfTop(ByVal Text As String) As Integer
+        For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(Text, "'[^']*'|\bTOP\s+\d", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+            If m.Value(0) <> "'"c Then
+                Return m.Index
+            End If
+        Next
+        Return -1
+    End Function
 
     ''' <summary>
     ''' The Oracle form of the same rewrite puts "rownum &lt;= n" ahead of the ORDER BY in the

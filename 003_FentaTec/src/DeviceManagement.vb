@@ -816,7 +816,7 @@ Public Class DeviceManagement
     Sub GetDeviceLogsForXML(ByRef varDataSet As DataSet, ByVal TDate As DateTime)
         ' Only the date part of TDate is used. The window runs from 00:00:00 to 11:59:00 PM of
         ' that day, both ends inclusive.
-        Dim varQuery1 As String = "  where LogDate >= #" & TDate.ToString("yyyy-MM-dd") & " 00:00:00# And LogDate <=#" & TDate.ToString("yyyy-MM-dd") & " 11:59:00 PM#"
+        Dim varQuery1 As String = "  where LogDate >= #" & TDate.ToString("yyyy-MM-dd") & " 00:00:00# And LogDate <=#" & TDate.ToString("yyyy-MM-dd") & " 23:59:00#"
 
         Dim varDatabaseOp As New DatabaseOp
         varDatabaseOp.OpenConnection(SDKLockPassword)
@@ -876,7 +876,7 @@ Public Class DeviceManagement
     Sub GetDeviceLogs(ByVal FromDate As Date, ByVal ToDate As Date, ByRef varDataSet As DataSet)
         Dim varDatabaseOp As New DatabaseOp
         varDatabaseOp.OpenConnection(SDKLockPassword)
-        varDatabaseOp.ExecuteQuery("select * from DeviceLogs where LogDate>=#" & FromDate & "# and LogDate<=#" & ToDate & "#", , True)
+        varDatabaseOp.ExecuteQuery("select * from DeviceLogs where LogDate>=#" & FromDate.ToString("yyyy-MM-dd HH:mm:ss") & "# and LogDate<=#" & ToDate.ToString("yyyy-MM-dd HH:mm:ss") & "#", , True)
         varDataSet = varDatabaseOp.objDataSet
         varDatabaseOp.CloseConnection()
     End Sub
@@ -906,7 +906,7 @@ Public Class DeviceManagement
     Sub GetBackupLogs(ByVal FromDate As Date, ByVal ToDate As Date, ByRef varDataSet As DataSet)
         Dim varDatabaseOp As New DatabaseOp
         varDatabaseOp.OpenConnection(SDKLockPassword)
-        varDatabaseOp.ExecuteQuery("select * from BackupLogs where LogDate>=#" & FromDate & "# and LogDate<=#" & ToDate & "#", , True)
+        varDatabaseOp.ExecuteQuery("select * from BackupLogs where LogDate>=#" & FromDate.ToString("yyyy-MM-dd HH:mm:ss") & "# and LogDate<=#" & ToDate.ToString("yyyy-MM-dd HH:mm:ss") & "#", , True)
         varDataSet = varDatabaseOp.objDataSet
         varDatabaseOp.CloseConnection()
     End Sub

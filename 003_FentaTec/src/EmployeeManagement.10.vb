@@ -39,7 +39,8 @@ Partial Public Class EmployeeManagement
                 Try
                     Dim strQuery As String = ""
                     ' The string concatenation operator differs by database: '+' for SQL Server
-                    ' and Access, '||' for Oracle. Id is cast to text before it is appended.
+                    ' and Access, '||' for Oracle, CONCAT for MySQL. Id is cast to text before it is
+                    ' appended.
                     Select Case DatabaseOp.ConnectionType
                         Case "MS SQL Server"
                             ' The code is renamed rather than the row removed, which frees the old
@@ -52,7 +53,7 @@ Partial Public Class EmployeeManagement
                         Case "Oracle"
                             strQuery = "Update Employees set RecordStatus = 0,DesignationId =0 ,ShiftId=0,DepartmentId=0,EmploymentTypeId =0,AttendanceRuleId=0  , EmployeeId = 'deleted_' || EmployeeId || '_' || " & " CAST(Id AS VARCHAR2(255))" & " where EmployeeId = '" & Replace(EmployeeId, "'", "''") & "'"
                         Case "MY SQL"
-                            strQuery = "Update Employees set RecordStatus = 0,DesignationId =0 ,ShiftId=0,DepartmentId=0,EmploymentTypeId =0,AttendanceRuleId=0  , EmployeeId = 'deleted_' + EmployeeId + '_' + " & " CAST(Id AS VARCHAR2(255))" & " where EmployeeId = '" & Replace(EmployeeId, "'", "''") & "'"
+                            strQuery = "Update Employees set RecordStatus = 0,DesignationId =0 ,ShiftId=0,DepartmentId=0,EmploymentTypeId =0,AttendanceRuleId=0  , EmployeeId = CONCAT('deleted_', EmployeeId, '_', Id)" & " where EmployeeId = '" & Replace(EmployeeId, "'", "''") & "'"
                     End Select
                     objDatabase.ExecuteQuery(strQuery, Nothing, True)
 

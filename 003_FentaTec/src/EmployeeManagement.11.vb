@@ -13,7 +13,7 @@ Partial Public Class EmployeeManagement
     Public Sub GetEmployeeAuditLogs(ByVal EmployeeId As Integer, ByRef EmployeeAuditLogdataset As DataSet)
         Dim objDatabase As New DatabaseOp
         objDatabase.OpenConnection(SDKLockPassword)
-        objDatabase.ExecuteQuery("SELECT EmployeeAuditLogs.AuditLogDate, EmployeeAuditLogs.AuditLog, SystemUsers.Username as [System User] FROM EmployeeAuditLogs INNER JOIN SystemUsers ON EmployeeAuditLogs.LoggedInUserId = SystemUsers.SystemUserId where EmployeeId = " & EmployeeId & " Order by EmployeeAuditLogs.AuditLogDate desc", Nothing, True)
+        objDatabase.ExecuteQuery("SELECT EmployeeAuditLogs.AuditLogDate, EmployeeAuditLogs.AuditLog, SystemUsers.Username as SystemUser FROM EmployeeAuditLogs INNER JOIN SystemUsers ON EmployeeAuditLogs.LoggedInUserId = SystemUsers.SystemUserId where EmployeeId = " & EmployeeId & " Order by EmployeeAuditLogs.AuditLogDate desc", Nothing, True)
         EmployeeAuditLogdataset = objDatabase.objDataSet
         objDatabase.CloseConnection()
     End Sub
@@ -36,7 +36,7 @@ Partial Public Class EmployeeManagement
         Dim objDatabase As New DatabaseOp
         objDatabase.OpenConnection(SDKLockPassword)
         Dim Id As Integer = 0
-        objDatabase.ExecuteQuery("Select  EmployeePayslipId from EmployeePayslipDocuments where EmployeeId=" & EmployeeId & " and DocumentDate=#" & Documentdate & "#", Nothing, True)
+        objDatabase.ExecuteQuery("Select  EmployeePayslipId from EmployeePayslipDocuments where EmployeeId=" & EmployeeId & " and DocumentDate=#" & Documentdate.ToString("yyyy-MM-dd HH:mm:ss") & "#", Nothing, True)
         If objDatabase.objDataSet.Tables(0).Rows.Count > 0 Then
 
             Id = objDatabase.objDataSet.Tables(0).Rows(0)("EmployeePayslipId")
@@ -76,7 +76,7 @@ Partial Public Class EmployeeManagement
 
         If EmployeePayslipId = 0 Then
             IsDuplicate = False
-            objDatabase.ExecuteQuery("Select  EmployeePayslipId from EmployeePayslipDocuments where EmployeeId=" & EmployeeId & " and DocumentDate=#" & Documentdate & "#", Nothing, True)
+            objDatabase.ExecuteQuery("Select  EmployeePayslipId from EmployeePayslipDocuments where EmployeeId=" & EmployeeId & " and DocumentDate=#" & Documentdate.ToString("yyyy-MM-dd HH:mm:ss") & "#", Nothing, True)
             If objDatabase.objDataSet.Tables(0).Rows.Count <= 0 Then
                 objDatabase.ExecuteQuery("Insert into EmployeePayslipDocuments (EmployeeId, DocumentName, Documentdate, Description, FileName) values('" & EmployeeId & "','" & Replace(DocumentName, "'", "''") & "','" & Documentdate.ToString("yyyy-MM-dd") & "','" & Replace(Description, "'", "''") & "','" & Replace(FileName, "'", "''") & "')", Nothing, True)
                 objDatabase.ExecuteQuery("Select Top 1 EmployeePayslipId from EmployeePayslipDocuments order by EmployeePayslipId desc", Nothing, True)
@@ -88,7 +88,7 @@ Partial Public Class EmployeeManagement
             End If
         Else
             IsDuplicate = False
-            objDatabase.ExecuteQuery("Select  EmployeePayslipId from EmployeePayslipDocuments where EmployeePayslipId <> " & EmployeePayslipId & " and  EmployeeId=" & EmployeeId & " and DocumentDate=#" & Documentdate & "#", Nothing, True)
+            objDatabase.ExecuteQuery("Select  EmployeePayslipId from EmployeePayslipDocuments where EmployeePayslipId <> " & EmployeePayslipId & " and  EmployeeId=" & EmployeeId & " and DocumentDate=#" & Documentdate.ToString("yyyy-MM-dd HH:mm:ss") & "#", Nothing, True)
             If objDatabase.objDataSet.Tables(0).Rows.Count <= 0 Then
                 objDatabase.ExecuteQuery("Update EmployeePayslipDocuments set DocumentName='" & Replace(DocumentName, "'", "''") & "',Documentdate='" & Documentdate.ToString("yyyy-MM-dd") & "',Description='" & Replace(Description, "'", "''") & "', FileName = '" & Replace(FileName, "'", "''") & "' where EmployeePayslipId = " & EmployeePayslipId, Nothing, True)
                 AddEmployeeAuditLog(EmployeeId, "Employee Payslip updated", LoggedInUserId)
@@ -122,7 +122,7 @@ Partial Public Class EmployeeManagement
     Public Sub GetEmployeePayslip(ByRef varDataSet As DataSet, ByVal Documentdate As Date, ByVal EmployeeId As Integer)
         Dim objDatabase As New DatabaseOp
         objDatabase.OpenConnection(SDKLockPassword)
-        objDatabase.ExecuteQuery("select * from EmployeePayslipDocuments where EmployeeId = " & EmployeeId & " and DocumentDate=#" & Documentdate & "#", Nothing, True)
+        objDatabase.ExecuteQuery("select * from EmployeePayslipDocuments where EmployeeId = " & EmployeeId & " and DocumentDate=#" & Documentdate.ToString("yyyy-MM-dd HH:mm:ss") & "#", Nothing, True)
         varDataSet = objDatabase.objDataSet
         objDatabase.CloseConnection()
     End Sub

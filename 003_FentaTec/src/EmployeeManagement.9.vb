@@ -4,6 +4,12 @@ Partial Public Class EmployeeManagement
         Dim fieldList As String = ""
         For Each field As String In exportFields.Split(","c)
             Dim name As String = field.Trim()
+            ' "Column as Header" exports Column under the header Header.
+            Dim header As String = ""
+            If name.IndexOf(" as ", StringComparison.OrdinalIgnoreCase) > 0 Then
+                header = " as [" & name.Substring(name.IndexOf(" as ", StringComparison.OrdinalIgnoreCase) + 4).Trim().Replace("]", "]]") & "]"
+                name = name.Substring(0, name.IndexOf(" as ", StringComparison.OrdinalIgnoreCase)).Trim()
+            End If
             If name.Length > 1 AndAlso name.StartsWith("[") AndAlso name.EndsWith("]") Then
                 name = name.Substring(1, name.Length - 2)
             End If
@@ -13,7 +19,7 @@ Partial Public Class EmployeeManagement
             If fieldList <> "" Then
                 fieldList = fieldList & ", "
             End If
-            fieldList = fieldList & "[" & columns(name).ColumnName.Replace("]", "]]") & "]"
+            fieldList = fieldList & "[" & columns(name).ColumnName.Replace("]", "]]") & "]" & header
         Next
         Return fieldList
     End Function

@@ -2,7 +2,7 @@ Imports System.Data
 Imports System.Data.OleDb
 Partial Public Class EmployeeManagement
 
-    Dim SDKLockPassword As String = "YOUR_SDK_LOCK_PASSWORD"
+    Dim SDKLockPassword As String = "<SDK_LOCK_PASSWORD>"
 
     Dim vwEmployeeShift
 
@@ -128,9 +128,9 @@ Partial Public Class EmployeeManagement
         End While
     End Sub
 
-    Public Sub GetEmployeeShiftToExport(ByRef varDataSet As DataSet, varDate As DateTime, _
+    Public Function GetEmployeeShiftToExport(ByRef varDataSet As DataSet, varDate As DateTime, _
                              ByVal CompanyId As Integer, _
-                             ByVal DepartmentId As Integer)
+                             ByVal DepartmentId As Integer) As String
         Dim vDo As DatabaseOp
         ' "Employees.Id > 0" starts the WHERE clause so each optional filter can begin with " and
         ' ".
@@ -153,8 +153,8 @@ Partial Public Class EmployeeManagement
         vDo.CloseConnection()
         ' Replaces the caller's DataSet with the query result.
         varDataSet = vDo.objDataSet
-
-    End Sub
+        Return ""
+    End Function
 
     Public Sub GetEmployeePayslips(ByRef varDataSet As DataSet, varDate As DateTime, _
                              ByVal CompanyId As Integer, _

@@ -18,7 +18,7 @@ Imports System.Net
 Imports System.Net.Mail
 
 Public Class EssManagement
-    Dim SDKLockPassword As String = "YOUR_SDK_LOCK_PASSWORD"
+    Dim SDKLockPassword As String = "<SDK_LOCK_PASSWORD>"
     Sub New()
 
     End Sub
@@ -238,7 +238,7 @@ Public Class EssManagement
 
         objDatabaseOperations.OpenConnection(SDKLockPassword)
         Dim strQuery As String = "UPDATE EmployeeLeaves SET  Status ='" & SqlText(objEmployee.Status) & "' ,ApprovedBy ='" & SqlText(objEmployee.EmployeeName) & "' , "
-        strQuery = strQuery & " ApprovedDate =#" & Date.Now.ToString & "# WHERE EmployeeLeaveId = " & objEmployee.EmployeeLeaveId & " "
+        strQuery = strQuery & " ApprovedDate =#" & Date.Now.ToString("yyyy-MM-dd HH:mm:ss") & "# WHERE EmployeeLeaveId = " & objEmployee.EmployeeLeaveId & " "
         objDatabaseOperations.ExecuteQuery(strQuery, Nothing, True)
 
         If (objEmployee.Status = "Rejected") Then
@@ -322,7 +322,7 @@ Public Class EssManagement
 
         objDatabaseOperations.OpenConnection(SDKLockPassword)
         Dim strQuery As String = "UPDATE EmployeeOnDutyRecords SET  Status ='" + SqlText(objEmployee.Status) & "' ,ApprovedBy ='" + SqlText(objEmployee.EmployeeName) & "' , "
-        strQuery = strQuery & " ApprovedDate =#" & Date.Now.ToString & "# "
+        strQuery = strQuery & " ApprovedDate =#" & Date.Now.ToString("yyyy-MM-dd HH:mm:ss") & "# "
         strQuery = strQuery & " WHERE EmployeeOnDutyRecordId = " & objEmployee.EmployeeODEntryId + " "
         objDatabaseOperations.ExecuteQuery(strQuery, Nothing, True)
 
@@ -411,9 +411,9 @@ Public Class EssManagement
         Dim strQuery As String
         objDatabaseOperations.OpenConnection(SDKLockPassword)
 
-        objDatabaseOperations.ExecuteQuery("delete from EmployeeShifts where EmployeeId=" & objEmployee.EmployeeId & " and AttendanceDate=#" & objEmployee.AttendanceDate & "# ", Nothing, True)
+        objDatabaseOperations.ExecuteQuery("delete from EmployeeShifts where EmployeeId=" & objEmployee.EmployeeId & " and AttendanceDate=#" & objEmployee.AttendanceDate.ToString("yyyy-MM-dd HH:mm:ss") & "# ", Nothing, True)
         strQuery = "INSERT INTO EmployeeShifts (EmployeeId,ShiftId,AttendanceDate)"
-        strQuery = strQuery & " Values(" & objEmployee.EmployeeId & "," & objEmployee.ShiftId & ",'" & objEmployee.AttendanceDate & "' )"
+        strQuery = strQuery & " Values(" & objEmployee.EmployeeId & "," & objEmployee.ShiftId & ",'" & objEmployee.AttendanceDate.ToString("yyyy-MM-dd HH:mm:ss") & "' )"
         objDatabaseOperations.ExecuteQuery(strQuery, Nothing, True)
 
         ErrorCode = 0
@@ -523,7 +523,7 @@ Public Class EssManagement
         Dim objDatabaseOperations As New DatabaseOp
         objDatabaseOperations.OpenConnection(SDKLockPassword)
 
-        objDatabaseOperations.ExecuteQuery("SELECT * FROM EmployeePayslipDocuments where EmployeeId = " & EmployeeId & " and DocumentDate=#" & Documentdate & "#", Nothing, True)
+        objDatabaseOperations.ExecuteQuery("SELECT * FROM EmployeePayslipDocuments where EmployeeId = " & EmployeeId & " and DocumentDate=#" & Documentdate.ToString("yyyy-MM-dd HH:mm:ss") & "#", Nothing, True)
         objDatabaseOperations.CloseConnection()
         objDataSet = objDatabaseOperations.objDataSet
     End Sub

@@ -491,7 +491,7 @@ Public Class Masters
     ''' gives 2024-01-31 to 2024-02-28, because AddMonths clamps to Feb 29 before the minus one day.
     ''' A day that does not exist in the month makes CDate throw before anything is written.
     ''' </summary>
-    Public Sub AddEditFreezeRecord(ByVal Day As Integer, ByVal Month As Integer, ByVal Year As Integer, ByRef FreezeMonthId As Integer)
+    Public Function AddEditFreezeRecord(ByVal Day As Integer, ByVal Month As Integer, ByVal Year As Integer, ByRef FreezeMonthId As Integer) As Integer
         Dim objDatabaseOp As New DatabaseOp
         objDatabaseOp.OpenConnection(SDKLockPassword)
         Dim objDtFromdate As New DateTime
@@ -511,7 +511,8 @@ Public Class Masters
         objDatabaseOp.ExecuteQuery("Select Top 1 FreezeMonthId from Freezemonths order by FreezeMonthId desc")
         FreezeMonthId = objDatabaseOp.objDataSet.Tables(0).Rows(0).Item("FreezeMonthId")
         objDatabaseOp.CloseConnection()
-    End Sub
+        Return 0
+    End Function
     ''' <summary>
     ''' Employment type names are unique; the row being edited is excluded from the check.
     ''' </summary>

@@ -1,5 +1,5 @@
 Public Class PayrollManagement
-    Private SDKLockPassword As String = "SDK_LOCK_PASSWORD"
+    Private SDKLockPassword As String = "<SDK_LOCK_PASSWORD>"
 
     ''' <summary>
     ''' Replaces the caller's DataSet with a new one. CompanyId 0 and empty strings add no filter;

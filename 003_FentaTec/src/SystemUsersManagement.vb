@@ -4,7 +4,7 @@ Imports System.Net.NetworkInformation
 
 Public Class SystemUsersManagement
 
-    Dim SDKLockPassword As String = "<SECRET_KEY>"
+    Dim SDKLockPassword As String = "<SDK_LOCK_PASSWORD>"
 
     Public Shared LicenseKey As String
     Dim vwUsers = "SELECT SystemUsers.*, Roles.RoleName, Roles.Permissions FROM SystemUsers INNER JOIN Roles ON SystemUsers.RoleId = Roles.RoleId "
@@ -350,7 +350,7 @@ Public Class SystemUsersManagement
 
         Dim objDatabase As DatabaseOp = New DatabaseOp
         objDatabase.OpenConnection(SDKLockPassword)
-        objDatabase.ExecuteQuery("Update SystemUsers set RecordStatus = 0, UserName = 'deleted' + Username where SystemUserId = " & SystemUserId, Nothing, True)
+        objDatabase.ExecuteQuery("Update SystemUsers set RecordStatus = 0, UserName = " & If(DatabaseOp.ConnectionType = "MY SQL", "CONCAT('deleted', Username)", "'deleted' + Username") & " where SystemUserId = " & SystemUserId, Nothing, True)
         objDatabase.CloseConnection()
 
     End Sub

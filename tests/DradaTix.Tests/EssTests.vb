@@ -1,0 +1,60 @@
+Imports Xunit
+Imports FentaTec
+
+' FentaTec.EssManagement as an employee self-service front end calls it. The ESS login is given
+' to an employee the way Edit Employee does it (EditEmployeeBasicDetails).
+Public Class EssTests
+    Private ess As New EssManagement
+
+    Private Shared Function EmployeeWithEssLogin(ByVal Login As String, ByVal Password As String) As Integer
+        Dim e As Employee = LoadEmployee(AddEmployee(NewCode(), "Ess Person"))
+        e.ESSLogin = Login
+        e.ESSPassword = Password
+        e.ESSRole = "Employee"
+        Dim err As Integer
+        Call New EmployeeManagement().EditEmployeeBasicDetails(e, err, 1)
+        Return e.Id
+    End Function
+
+    <Fact>
+    Public Sub EssLoginReturnsTheEmployee()
+        Dim Id As Integer = EmployeeWithEssLogin("ok" & Tag, "s3cret")
+        Dim ds As New DataSet
+        ess.Login("ok" & Tag, "s3cret", ds)
+        Assert.Equal(1, ds.Tables(0).Rows.Count)
+        Assert.Equal(Id, CInt(ds.Tables(0).Rows(0)("Id")))
+        Assert.Equal(CompanyId, CInt(ds.Tables(0).Rows(0)("CompanyId")))
+    End Sub
+
+    <Fact>
+    Public Sub EssLoginRefusesWrongPassword()
+        EmployeeWithEssLogin("no" & Tag, "s3cret")
+        Dim ds As New DataSet
+        ess.Login("no" & Tag, "guess", ds)
+        Assert.Equal(0, ds.Tables(0).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub LeaveAppliedThroughEssIsListed()
+        Dim Id As Integer = EmployeeWithEssLogin("lv" & Tag, "pw")
+        Dim leave As New EssEmployee
+        leave.EmployeeId = Id
+        leave.FromDate = "2024-05-06"
+        leave.ToDate = "2024-05-07"
+        leave.Totaldays = "2"
+        leave.LeaveTypeId = LeaveTypeId
+        leave.Leavevalue = "Full Day"
+        leave.Duration = "1"
+        leave.Reason = "Family"
+        leave.Remarks = ""
+        leave.Status = "Pending"
+        Dim err As Integer = -1
+        ess.AddEmpLeaveEntry(leave, err)
+        Assert.Equal(0, err)
+        Dim ds As New DataSet
+        ess.GetLeaveList(ds, " and Employees.Id = " & Id)
+        Assert.Equal(1, ds.Tables(0).Rows.Count)
+        Assert.Equal(#5/7/2024#, CDate(ds.Tables(0).Rows(0)("ToDate")))
+        Assert.Equal("Pending", ds.Tables(0).Rows(0)("Status"))
+    End Sub
+End Class

@@ -1,0 +1,313 @@
+Imports System.Data.Odbc
+Imports System.IO
+Imports System.Windows.Forms
+Imports NPOI.XSSF.UserModel
+Imports Xunit
+
+' Helpers for driving DradaTix screens in the Excel and menu job tests.
+Friend Module JobScreens
+    Friend Sub LogIn()
+        Dim main As Type = GetType(DradaTix.MDIParent).Assembly.GetType("DradaTix.MainModule")
+        main.GetField("LoggedInUserId").SetValue(Nothing, 1)
+        main.GetField("LoggedInUserPermissions").SetValue(Nothing, "MainAdmin")
+    End Sub
+
+    Friend Function Find(Of T As Control)(ByVal form As Control, ByVal name As String) As T
+        Return CType(form.Controls.Find(name, True)(0), T)
+    End Function
+
+    ' A designer component that is not a control (dialogs, menus) through its Friend property.
+    Friend Function Member(ByVal form As Object, ByVal name As String) As Object
+        Return form.GetType().GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(form)
+    End Function
+
+    ' Runs action while a timer answers each modal window that opens: the handler for its type,
+    ' or Close for any other (message boxes, result windows).
+    Friend Sub WithDialogs(ByVal action As Action, Optional ByVal handlers As Dictionary(Of Type, Action(Of Form)) = Nothing)
+        Dim seen As New List(Of Form)
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       If f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f) Then
+                                           seen.Add(f)
+                                           Dim handler As Action(Of Form) = Nothing
+                                           If handlers IsNot Nothing AndAlso handlers.TryGetValue(f.GetType(), handler) Then
+                                               f.BeginInvoke(Sub() handler(f))
+                                           Else
+                                               f.BeginInvoke(Sub() f.Close())
+                                           End If
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+    End Sub
+
+    ' First value of a query with ? parameters on the test database.
+    Friend Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
+        Using con As New OdbcConnection("Driver={MySQL ODBC 5.2 ANSI Driver};Server=127.0.0.1;Port=3306;Database=dradatix;User=dradatix;Password=dradatix;")
+            con.Open()
+            Using cmd As New OdbcCommand(text, con)
+                For Each v As Object In values
+                    cmd.Parameters.AddWithValue("p", v)
+                Next
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+End Module
+
+' The screens issue 12 joins to the main window, each through its own data path.
+Public Class MenuJobTests
+
+    Public Sub New()
+        JobScreens.LogIn()
+        TestData.Ensure()
+    End Sub
+
+    ' An employee with a calculated attendance day: punches at 9:00 and 18:00 on the 1st of this
+    ' month, calculated as Calculate Attendance does.
+    Private Function CalculatedDay(ByVal code As String) As Date
+        Dim day As New Date(Today.Year, Today.Month, 1)
+        Dim id As Integer = TestData.AddEmployee(code)
+        TestData.Punch(code, day.AddHours(9))
+        TestData.Punch(code, day.AddHours(18))
+        Dim am As New FentaTec.AttendanceManagement
+        Dim ds As New DataSet
+        am.LoadAttendanceDataSet(TestData.CompanyId, "", code, 1, "", 0, ds, day, day)
+        am.CalculateEmployeeAttendance(id, ds, day, day, False, True)
+        Return day
+    End Function
+
+    <Fact>
+    Public Sub DailyAttendanceEditSavesOvertimeApprovalAndRemarks()
+        Dim code As String = TestData.NewCode()
+        Dim day As Date = CalculatedDay(code)
+        Dim frm As New DradaTix.frmEmployeeDailyAttendance
+        frm.Show()
+        Try
+            JobScreens.Find(Of DateTimePicker)(frm, "DTPickerFrom_PR").Value = day
+            JobScreens.Find(Of DateTimePicker)(frm, "DTPickerTo_PR").Value = day
+            JobScreens.Find(Of TextBox)(frm, "txtEmployeeId").Text = code
+            JobScreens.Find(Of Button)(frm, "btnFilter").PerformClick()
+            Dim grid As DataGridView = JobScreens.Find(Of DataGridView)(frm, "DataGridView1")
+            Assert.Equal(1, grid.Rows.Count)
+            grid.Rows(0).Selected = True
+            JobScreens.WithDialogs(Sub() grid.ContextMenuStrip.Items("EditEmployeeToolStripMenuItem").PerformClick(),
+                                   New Dictionary(Of Type, Action(Of Form)) From {{GetType(DradaTix.frmEditAttendanceLog), Sub(f)
+                                       JobScreens.Find(Of TextBox)(f, "txtOverTime").Text = "45"
+                                       JobScreens.Find(Of TextBox)(f, "txtApprovedBy").Text = "Supervisor"
+                                       JobScreens.Find(Of TextBox)(f, "txtremarks").Text = "Stayed late"
+                                       JobScreens.Find(Of Button)(f, "OK_Button").PerformClick()
+                                   End Sub}})
+        Finally
+            frm.Close()
+        End Try
+        Dim where As String = " from Attendance a join Employees e on a.EmployeeId = e.Id where e.EmployeeId = ?"
+        Assert.Equal("45", CStr(JobScreens.Sql("select ApprovedOverTime" & where, code)))
+        Assert.Equal("Supervisor", JobScreens.Sql("select ApprovedBy" & where, code))
+        Assert.Equal("Stayed late", JobScreens.Sql("select ApproverRemarks" & where, code))
+    End Sub
+
+    <Fact>
+    Public Sub MonthlyAttendanceShowsEachDaysStatus()
+        Dim code As String = TestData.NewCode()
+        CalculatedDay(code)
+        Dim frm As New DradaTix.frmEmployeeMonthlyAttendance
+        frm.Show()
+        Try
+            JobScreens.Find(Of TextBox)(frm, "txtEmployeeId").Text = code
+            JobScreens.Find(Of Button)(frm, "btnFilter").PerformClick()
+            Dim grid As DataGridView = JobScreens.Find(Of DataGridView)(frm, "DataGridView1")
+            Assert.Equal(1, grid.Rows.Count)
+            Assert.Equal("P", grid.Rows(0).Cells(3).Value)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExcelImportAddsTheEmployeeOfRowThree()
+        Dim code As String = TestData.NewCode()
+        Dim file As String = Path.Combine(Path.GetTempPath(), code & ".xlsx")
+        Dim book As New XSSFWorkbook()
+        Dim sheet As NPOI.SS.UserModel.ISheet = book.CreateSheet("Sheet1")
+        ' Two heading rows as in the sample workbook: the used range then starts at A1.
+        sheet.CreateRow(0).CreateCell(0).SetCellValue("Employee Details")
+        sheet.CreateRow(1).CreateCell(0).SetCellValue("Employee ID")
+        Dim row As NPOI.SS.UserModel.IRow = sheet.CreateRow(2)
+        row.CreateCell(0).SetCellValue(code)
+        row.CreateCell(1).SetCellValue("Excel")
+        row.CreateCell(3).SetCellValue("Import")
+        row.CreateCell(4).SetCellValue("Dept" & TestData.Tag)
+        Dim doj As NPOI.SS.UserModel.ICell = row.CreateCell(8)
+        doj.SetCellValue(#2/3/2021#)
+        doj.CellStyle = book.CreateCellStyle()
+        doj.CellStyle.DataFormat = 14
+        row.CreateCell(35).SetCellValue(2)
+        Using stream As New FileStream(file, FileMode.Create)
+            book.Write(stream)
+        End Using
+
+        Dim frm As New DradaTix.frmImportEmployeeExcel
+        frm.Show()
+        JobScreens.Find(Of ComboBox)(frm, "cmbCompany").SelectedValue = TestData.CompanyId
+        CType(JobScreens.Member(frm, "ofdSelectFiles"), OpenFileDialog).FileName = file
+        JobScreens.Find(Of TextBox)(frm, "txtFiles").Text = Path.GetFileName(file)
+        JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "OK_Button").PerformClick())
+
+        Assert.Equal("Excel Import", JobScreens.Sql("select EmployeeName from Employees where EmployeeId = ?", code))
+        Assert.Equal(CLng(TestData.DepartmentId), CLng(JobScreens.Sql("select DepartmentId from Employees where EmployeeId = ?", code)))
+        Assert.Equal(#2/3/2021#, JobScreens.Sql("select DOJ from Employees where EmployeeId = ?", code))
+        Assert.Equal(2L, CLng(JobScreens.Sql("select NumberOfMaleChildren from Employees where EmployeeId = ?", code)))
+    End Sub
+
+    ' D07: the attendance log CSV (frmGenerateReport "CSV") loads the day's attendance and writes it.
+    <Fact>
+    Public Sub AttendanceLogCsvHoldsTheCalculatedDay()
+        Dim code As String = TestData.NewCode()
+        Dim day As Date = CalculatedDay(code)
+        Dim ds As New DataSet
+        Call New FentaTec.AttendanceManagement().LoadAttendanceLogs(ds, day, day)
+        Dim file As String = Path.Combine(Path.GetTempPath(), code & ".csv")
+        Call New DradaTix.Utilities().CreateCSVFile(ds.Tables(0), file)
+        Assert.Contains(code, IO.File.ReadAllText(file))
+    End Sub
+
+    <Fact>
+    Public Sub CsvImportAddsTheEmployeeRow()
+        Dim code As String = TestData.NewCode()
+        Dim file As String = Path.Combine(Path.GetTempPath(), code & "-import.csv")
+        IO.File.WriteAllLines(file, {"SL,EmployeeId,EmployeeName,DepartmentName", "1," & code & ",Csv Person,Dept" & TestData.Tag})
+        Dim frm As New DradaTix.frmImportEmployeesCSV
+        frm.Show()
+        JobScreens.Find(Of ComboBox)(frm, "cmbCompany").SelectedValue = TestData.CompanyId
+        JobScreens.Find(Of TextBox)(frm, "txtFile").Text = file
+        JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "OK_Button").PerformClick())
+        frm.Close()
+        Assert.Equal("Csv Person", JobScreens.Sql("select EmployeeName from Employees where EmployeeId = ?", code))
+        Assert.Equal(CLng(TestData.DepartmentId), CLng(JobScreens.Sql("select DepartmentId from Employees where EmployeeId = ?", code)))
+        ' A date column the file leaves out gets its default.
+        Assert.Equal(#1/1/3000#, JobScreens.Sql("select DOR from Employees where EmployeeId = ?", code))
+    End Sub
+
+    <Fact>
+    Public Sub CsvExportWritesTheChosenFields()
+        Dim code As String = TestData.NewCode()
+        TestData.AddEmployee(code, "Listed Person")
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "csv" & code)
+        Directory.CreateDirectory(dir)
+        Dim frm As New DradaTix.frmExportEmployeeListCSV
+        frm.Show()
+        JobScreens.Find(Of ComboBox)(frm, "cmbCompany").SelectedValue = TestData.CompanyId
+        JobScreens.Find(Of ListBox)(frm, "lstBxSrc").SelectedItem = "EmployeeName"
+        JobScreens.Find(Of Button)(frm, "btnSelect").PerformClick()
+        JobScreens.Find(Of TextBox)(frm, "txtFileName").Text = "Employees.csv"
+        JobScreens.Find(Of TextBox)(frm, "txtDirPath").Text = dir
+        JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "OK_Button").PerformClick())
+        Dim lines As String() = IO.File.ReadAllLines(Path.Combine(dir, "Employees.csv"))
+        Assert.Contains("EmployeeName", lines(0))
+        Assert.Contains(lines, Function(l) l.Contains(code) AndAlso l.Contains("Listed Person"))
+    End Sub
+
+    ' D01: Forgot Password mails the decrypted password through the SMTP settings, here to a
+    ' small SMTP sink on a free local port.
+    <Fact>
+    Public Sub ForgotPasswordMailsThePassword()
+        Dim email As String = TestData.NewCode() & "@example.test"
+        JobScreens.Sql("insert into SystemUsers (UserName, Password, Email, RoleId, RecordStatus) values (?, ?, ?, 1, 1)", email, FentaTec.Encryption64.Encrypt("Pw" & TestData.Tag, "<PASSWORD_KEY>"), email)
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim m As New FentaTec.Masters
+        m.SetMasterKey("SMTPServer", "127.0.0.1")
+        m.SetMasterKey("txtSMTPPort", CStr(CType(listener.LocalEndpoint, Net.IPEndPoint).Port))
+        m.SetMasterKey("EnableSSL", "0")
+        Dim mail As New Text.StringBuilder
+        Dim sink As New Threading.Thread(Sub()
+                                             Using client As Net.Sockets.TcpClient = listener.AcceptTcpClient(), reader As New StreamReader(client.GetStream()), writer As New StreamWriter(client.GetStream())
+                                                 writer.AutoFlush = True
+                                                 writer.Write("220 sink" & vbCrLf)
+                                                 Dim inData As Boolean = False
+                                                 Do
+                                                     Dim line As String = reader.ReadLine()
+                                                     If line Is Nothing Then Exit Do
+                                                     If inData Then
+                                                         If line = "." Then inData = False : writer.Write("250 OK" & vbCrLf) Else mail.AppendLine(line)
+                                                     ElseIf line.StartsWith("DATA") Then
+                                                         inData = True : writer.Write("354 go" & vbCrLf)
+                                                     ElseIf line.StartsWith("QUIT") Then
+                                                         writer.Write("221 bye" & vbCrLf) : Exit Do
+                                                     Else
+                                                         writer.Write("250 OK" & vbCrLf)
+                                                     End If
+                                                 Loop
+                                             End Using
+                                         End Sub)
+        sink.Start()
+        Dim frm As New DradaTix.frmForgotPassword
+        frm.Show()
+        JobScreens.Find(Of TextBox)(frm, "txtSystemUserEmail").Text = email
+        JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "Button1").PerformClick())
+        frm.Close()
+        sink.Join(5000)
+        listener.Stop()
+        Assert.Contains("Your Password is : Pw" & TestData.Tag, mail.ToString())
+    End Sub
+
+    ' D15-D18: a payroll component with an amount in the employee's pay structure, payroll
+    ' calculated for this month, and the payslips screen showing the amount.
+    <Fact>
+    Public Sub PayrollFromPayStructureShowsInPayslips()
+        Dim code As String = TestData.NewCode()
+        Dim id As Integer = TestData.AddEmployee(code)
+        Dim componentId, structureId, amountId, err As Integer
+        Call New FentaTec.Masters().AddPayrollComponent("Basic" & code, "", "1", "Payable", componentId, err)
+        Dim em As New FentaTec.EmployeeManagement
+        em.AddEditEmployeePayStructure(id, #1/1/2020#, #1/1/2020#, "Approved", "", "", structureId, err, 1)
+        em.EditEmployeePayStructureComponent(1234, structureId, componentId, amountId, 1)
+
+        Dim calc As New DradaTix.frmCalculatePayroll
+        calc.SystemUserId = 1
+        calc.Show()
+        JobScreens.Find(Of ComboBox)(calc, "cmbCompanies").SelectedValue = TestData.CompanyId
+        JobScreens.Find(Of TextBox)(calc, "txtEmployeeId").Text = code
+        JobScreens.Find(Of CheckBox)(calc, "chkEmployeeIdExact").Checked = True
+        JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(calc, "OK_Button").PerformClick())
+        calc.Close()
+
+        Dim slips As New DradaTix.frmEmployeePaySlips
+        slips.LoggedInUserId = 1
+        slips.LoggedInUserPermissions = "MainAdmin"
+        slips.Show()
+        Try
+            JobScreens.Find(Of TextBox)(slips, "txtEmployeeId").Text = code
+            JobScreens.Find(Of Button)(slips, "btnFilter").PerformClick()
+            Dim grid As DataGridView = JobScreens.Find(Of DataGridView)(slips, "DataGridView1")
+            Assert.Equal(1, grid.Rows.Count)
+            Assert.Equal(1234.0, CDbl(grid.Rows(0).Cells("Basic" & code).Value))
+            Assert.Equal(1234.0, CDbl(grid.Rows(0).Cells("GrossPay").Value))
+        Finally
+            slips.Close()
+        End Try
+    End Sub
+
+    ' D11: the employee is fetched by its code and its fingerprint record saved.
+    <Fact>
+    Public Sub EnrollFingerprintFetchesAndSavesTheEmployee()
+        Dim code As String = TestData.NewCode()
+        TestData.AddEmployee(code, "Finger Person")
+        Dim frm As New DradaTix.frmEnrollFingerprint
+        frm.Show()
+        JobScreens.Find(Of TextBox)(frm, "txtEmployeeId").Text = code
+        JobScreens.Find(Of Button)(frm, "btnLoadEmployee").PerformClick()
+        Assert.Equal("Finger Person", JobScreens.Find(Of TextBox)(frm, "txtEmployeename").Text)
+        JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "btnSaveEmpDetails").PerformClick())
+        Assert.Equal(DialogResult.OK, frm.DialogResult)
+    End Sub
+
+End Class
