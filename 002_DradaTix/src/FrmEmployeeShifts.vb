@@ -83,8 +83,8 @@ Public Class FrmEmployeeShifts
         For i = 0 To DataGridView1.ColumnCount - 1
             If i > 2 Then
                 ' Column i is day i - 2 of the month; Saturdays are aqua and Sundays yellow, as on
-                ' the Edit Employee Shift Schedule tab.
-                DataGridView1.Columns(i).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+                ' the Edit Employee Shift Schedule tab. Each day is as wide as its shift codes.
+                DataGridView1.Columns(i).AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
                 Dim TempDay As DateTime = startDate.AddDays(i - 3)
                 If TempDay.DayOfWeek = DayOfWeek.Saturday Then
                     DataGridView1.Columns(i).DefaultCellStyle.BackColor = Color.Aqua

@@ -61,8 +61,8 @@ Public Class frmAddEditPaySlip
                 i = i + 1
             End While
         End If
-        DGVPayableComponents.Columns("PayrollComponentId").Visible = False
-        DGVPayableComponents.Columns("PayrollComponentType").Visible = False
+        DGVPayableComponents.Columns("PayRollComponentId").Visible = False
+        DGVPayableComponents.Columns("PayRollComponentType").Visible = False
         DGVPayableComponents.Columns("Description").Visible = False
         DGVPayableComponents.Columns("SortOrder").Visible = False
         DGVPayableComponents.Columns("EmployeePayslipId").Visible = False
@@ -97,8 +97,8 @@ Public Class frmAddEditPaySlip
                 i = i + 1
             End While
         End If
-        DGVDeductionComponents.Columns("PayrollComponentId").Visible = False
-        DGVDeductionComponents.Columns("PayrollComponentType").Visible = False
+        DGVDeductionComponents.Columns("PayRollComponentId").Visible = False
+        DGVDeductionComponents.Columns("PayRollComponentType").Visible = False
         DGVDeductionComponents.Columns("Description").Visible = False
         DGVDeductionComponents.Columns("SortOrder").Visible = False
         DGVDeductionComponents.Columns("EmployeePayslipId").Visible = False
@@ -112,9 +112,7 @@ Public Class frmAddEditPaySlip
         ' selects its row.
         If DGVDeductionComponents.SelectedRows.Count = 0 Then Exit Sub
         Dim f As New frmAddEditPayslipComponent
-        ' Column lookup by name ignores case, so "EmployeePaySlipComponentId" finds the
-        ' "EmployeePayslipComponentId" column.
-        f.EmployeePaySlipComponentId = CInt(DGVDeductionComponents.SelectedRows(0).Cells("EmployeePaySlipComponentId").Value)
+        f.EmployeePaySlipComponentId = CInt(DGVDeductionComponents.SelectedRows(0).Cells("EmployeePayslipComponentId").Value)
         f.EmployeePaySlipId = CInt(DGVDeductionComponents.SelectedRows(0).Cells("EmployeePayslipId").Value)
         f.PayrollComponentId = CInt(DGVDeductionComponents.SelectedRows(0).Cells("PayRollComponentId").Value)
         f.txtAmount.Text = CStr(DGVDeductionComponents.SelectedRows(0).Cells("Amount").Value)
@@ -128,7 +126,7 @@ Public Class frmAddEditPaySlip
     Private Sub btnPayableEdit_Click(sender As System.Object, e As System.EventArgs) Handles btnPayableEdit.Click
         If DGVPayableComponents.SelectedRows.Count = 0 Then Exit Sub
         Dim f As New frmAddEditPayslipComponent
-        f.EmployeePaySlipComponentId = CInt(DGVPayableComponents.SelectedRows(0).Cells("EmployeePaySlipComponentId").Value)
+        f.EmployeePaySlipComponentId = CInt(DGVPayableComponents.SelectedRows(0).Cells("EmployeePayslipComponentId").Value)
         f.txtAmount.Text = CStr(DGVPayableComponents.SelectedRows(0).Cells("Amount").Value)
         f.EmployeePaySlipId = CInt(DGVPayableComponents.SelectedRows(0).Cells("EmployeePayslipId").Value)
         f.PayrollComponentId = CInt(DGVPayableComponents.SelectedRows(0).Cells("PayRollComponentId").Value)

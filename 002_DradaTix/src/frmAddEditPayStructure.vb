@@ -90,8 +90,8 @@ Public Class frmAddEditPayStructure
 
         ' Hide columns only after binding, because the grid builds its columns from the table. A
         ' renamed column makes the lookup return Nothing and this line throws.
-        DGVPayableComponents.Columns("PayrollComponentId").Visible = False
-        DGVPayableComponents.Columns("PayrollComponentType").Visible = False
+        DGVPayableComponents.Columns("PayRollComponentId").Visible = False
+        DGVPayableComponents.Columns("PayRollComponentType").Visible = False
         DGVPayableComponents.Columns("EmployeePayStructureId").Visible = False
         DGVPayableComponents.Columns("EmployeePayStructureComponentId").Visible = False
         DGVPayableComponents.Columns("SortOrder").Visible = False
@@ -141,8 +141,8 @@ Public Class frmAddEditPayStructure
             Next
         End If
 
-        DGVDeductionComponents.Columns("PayrollComponentId").Visible = False
-        DGVDeductionComponents.Columns("PayrollComponentType").Visible = False
+        DGVDeductionComponents.Columns("PayRollComponentId").Visible = False
+        DGVDeductionComponents.Columns("PayRollComponentType").Visible = False
         DGVDeductionComponents.Columns("EmployeePayStructureId").Visible = False
         DGVDeductionComponents.Columns("EmployeePayStructureComponentId").Visible = False
         DGVDeductionComponents.Columns("SortOrder").Visible = False

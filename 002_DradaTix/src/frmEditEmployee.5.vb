@@ -462,12 +462,12 @@ Partial Public Class frmEditEmployee
         ' Some lookups differ in case from the select list (Employeename against EmployeeName,
         ' DeviceName against Devicename, ID and Ismanual). DataGridView matches column names
         ' without regard to case.
-        DGVPunchRecords.Columns("Employeename").Visible = False
+        DGVPunchRecords.Columns("EmployeeName").Visible = False
         DGVPunchRecords.Columns("LogDate").HeaderText = "Log Date"
         DGVPunchRecords.Columns("FunctionCode").HeaderText = "Function Code"
         DGVPunchRecords.Columns("IsManual").Visible = False
         DGVPunchRecords.Columns("DownloadDate").HeaderText = "Download Date"
-        DGVPunchRecords.Columns("DeviceName").HeaderText = "Device Name"
+        DGVPunchRecords.Columns("Devicename").HeaderText = "Device Name"
         DGVPunchRecords.Columns("LogDate").DefaultCellStyle.Format = "dd/MMM/yyyy HH:mm:ss"
         DGVPunchRecords.Columns("DownloadDate").DefaultCellStyle.Format = "dd/MMM/yyyy HH:mm:ss"
 

@@ -268,6 +268,10 @@ Public Class frmEmployeeOnDuty
         frmOutDuty.Text = "Add OnDuty Record"
         frmOutDuty.SystemUserId = LoggedInUserId
         frmOutDuty.EmployeeId = frmSelect.SelectedEmployeeList(0)
+        ' As the Edit Employee tab's Add does: the pickers are built To first, so From would
+        ' otherwise start a moment after To and be refused.
+        frmOutDuty.DTPickerFromDate.Value = Date.Now
+        frmOutDuty.DTToDate.Value = Date.Now
         frmOutDuty.StartPosition = FormStartPosition.CenterScreen
         frmOutDuty.ShowDialog()
         ' The grid reloads whatever the dialog returned.

@@ -112,7 +112,7 @@ Public Class frmUploadUsersToMultipleDevice
         loc = Me.txtDevLocation.Text.Replace("'", "").Replace("#", "@123456")
         sl = Me.txtDevSlNo.Text.Replace("'", "").Replace("#", "@123456")
 
-        objDeviceManagement.GetDeviceList(dsDeviceList, 0, name, ip, sl, loc, "", "")
+        objDeviceManagement.GetDeviceList(dsDeviceList, 0, "", "", name, ip, sl, loc)
 
         ' Rebinding recreates every row, so ticks and status messages are lost and old row indexes
         ' no longer match; Go rebuilds the index list each time.

@@ -171,8 +171,7 @@ Public Class EmployeeScreenTests
     Public Sub OnDutyListAddCreatesRecordForChosenEmployee()
         AddThroughList(New DradaTix.frmEmployeeOnDuty, GetType(DradaTix.frmAddEditOnDuty),
                        Sub(f)
-                           Find(Of DateTimePicker)(f, "DTPickerFromDate").Value = Today
-                           Find(Of DateTimePicker)(f, "DTToDate").Value = Today
+                           ' The dates are left as the list's Add sets them.
                            Find(Of DateTimePicker)(f, "DTPickerInTime").Value = Today.AddHours(9)
                            Find(Of DateTimePicker)(f, "DTPickerOutTime").Value = Today.AddHours(17)
                        End Sub)

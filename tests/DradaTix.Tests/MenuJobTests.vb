@@ -259,17 +259,43 @@ Public Class MenuJobTests
         Assert.Contains("Your Password is : Pw" & TestData.Tag, mail.ToString())
     End Sub
 
-    ' D15-D18: a payroll component with an amount in the employee's pay structure, payroll
-    ' calculated for this month, and the payslips screen showing the amount.
+    ' D15-D18: a payroll component; the employee's pay structure set from the employee list
+    ' (a new structure, then its amount); payroll calculated for this month; the payslips screen
+    ' showing the amount, and the payslip approved from it.
     <Fact>
     Public Sub PayrollFromPayStructureShowsInPayslips()
         Dim code As String = TestData.NewCode()
-        Dim id As Integer = TestData.AddEmployee(code)
-        Dim componentId, structureId, amountId, err As Integer
+        TestData.AddEmployee(code)
+        Dim componentId, err As Integer
         Call New FentaTec.Masters().AddPayrollComponent("Basic" & code, "", "1", "Payable", componentId, err)
-        Dim em As New FentaTec.EmployeeManagement
-        em.AddEditEmployeePayStructure(id, #1/1/2020#, #1/1/2020#, "Approved", "", "", structureId, err, 1)
-        em.EditEmployeePayStructureComponent(1234, structureId, componentId, amountId, 1)
+
+        Dim list As New DradaTix.FrmEmployeeList
+        list.Show()
+        Try
+            JobScreens.Find(Of TextBox)(list, "txtEmployeeId").Text = code
+            JobScreens.Find(Of Button)(list, "btnFilter").PerformClick()
+            Dim employees As DataGridView = JobScreens.Find(Of DataGridView)(list, "DataGridView1")
+            employees.Rows(0).Selected = True
+            Dim payStructure As ToolStripItem = employees.ContextMenuStrip.Items("PayStructureToolStripMenuItem")
+            JobScreens.WithDialogs(Sub() payStructure.PerformClick(), New Dictionary(Of Type, Action(Of Form)) From {{GetType(DradaTix.frmAddEditPayStructure), Sub(f)
+                JobScreens.Find(Of DateTimePicker)(f, "DTApplicableDate").Value = #1/1/2020#
+                JobScreens.Find(Of Button)(f, "OK_Button").PerformClick()
+            End Sub}})
+            JobScreens.WithDialogs(Sub() payStructure.PerformClick(), New Dictionary(Of Type, Action(Of Form)) From {
+                {GetType(DradaTix.frmAddEditPayStructure), Sub(f)
+                    JobScreens.Find(Of TabControl)(f, "TabControl1").SelectedTab = JobScreens.Find(Of TabPage)(f, "TabPayables")
+                    Dim components As DataGridView = JobScreens.Find(Of DataGridView)(f, "DGVPayableComponents")
+                    components.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("PayRollComponent").Value) = "Basic" & code).Selected = True
+                    JobScreens.Find(Of Button)(f, "btnPayableEdit").PerformClick()
+                    JobScreens.Find(Of Button)(f, "OK_Button").PerformClick()
+                End Sub},
+                {GetType(DradaTix.frmAddEditEmployeePayStructureComponent), Sub(f)
+                    JobScreens.Find(Of TextBox)(f, "txtAmount").Text = "1234"
+                    JobScreens.Find(Of Button)(f, "OK_Button").PerformClick()
+                End Sub}})
+        Finally
+            list.Close()
+        End Try
 
         Dim calc As New DradaTix.frmCalculatePayroll
         calc.SystemUserId = 1
@@ -291,9 +317,15 @@ Public Class MenuJobTests
             Assert.Equal(1, grid.Rows.Count)
             Assert.Equal(1234.0, CDbl(grid.Rows(0).Cells("Basic" & code).Value))
             Assert.Equal(1234.0, CDbl(grid.Rows(0).Cells("GrossPay").Value))
+            grid.Rows(0).Cells("GrossPay").Selected = True
+            JobScreens.WithDialogs(Sub() grid.ContextMenuStrip.Items("EditPayslipToolStripMenuItem").PerformClick(), New Dictionary(Of Type, Action(Of Form)) From {{GetType(DradaTix.frmAddEditPaySlip), Sub(f)
+                JobScreens.Find(Of ComboBox)(f, "cmbStatus").Text = "Approved"
+                JobScreens.Find(Of Button)(f, "btnSavePayslip").PerformClick()
+            End Sub}})
         Finally
             slips.Close()
         End Try
+        Assert.Equal("Approved", JobScreens.Sql("select ApprovalStatus from EmployeePaySlips p join Employees e on p.EmployeeId = e.Id where e.EmployeeId = ?", code))
     End Sub
 
     ' D11: the employee is fetched by its code and its fingerprint record saved.
