@@ -814,7 +814,7 @@ Public Class DeviceManagement
     End Sub
 
     Sub GetDeviceLogsForXML(ByRef varDataSet As DataSet, ByVal TDate As DateTime)
-        ' Only the date part of TDate is used. The window runs from 00:00:00 to 11:59:00 PM of
+        ' Only the date part of TDate is used. The window runs from 00:00:00 to 23:59:00 of
         ' that day, both ends inclusive.
         Dim varQuery1 As String = "  where LogDate >= #" & TDate.ToString("yyyy-MM-dd") & " 00:00:00# And LogDate <=#" & TDate.ToString("yyyy-MM-dd") & " 23:59:00#"
 

@@ -15,12 +15,12 @@ Public Class FormResourceTests
         Dim failures As New List(Of String)
         For Each name As String In ResourceForms.Split(" "c)
             Try
-                Dim formType As Type = Reflection.Assembly.Load("DradaTix").GetType("DradaTix." & name, True)
+                Dim formType As Type = GetType(DradaTix.MDIParent).Assembly.GetType("DradaTix." & name, True)
                 CType(Activator.CreateInstance(formType), IDisposable).Dispose()
             Catch ex As Exception
                 failures.Add(name & ": " & ex.GetBaseException().Message)
             End Try
         Next
-        Assert.Empty(failures)
+        Assert.True(failures.Count = 0, String.Join(vbLf, failures))
     End Sub
 End Class

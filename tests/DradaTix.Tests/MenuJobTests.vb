@@ -287,7 +287,7 @@ Public Class MenuJobTests
                     Dim components As DataGridView = JobScreens.Find(Of DataGridView)(f, "DGVPayableComponents")
                     components.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("PayRollComponent").Value) = "Basic" & code).Selected = True
                     JobScreens.Find(Of Button)(f, "btnPayableEdit").PerformClick()
-                    JobScreens.Find(Of Button)(f, "OK_Button").PerformClick()
+                    f.BeginInvoke(Sub() JobScreens.Find(Of Button)(f, "OK_Button").PerformClick())
                 End Sub},
                 {GetType(DradaTix.frmAddEditEmployeePayStructureComponent), Sub(f)
                     JobScreens.Find(Of TextBox)(f, "txtAmount").Text = "1234"
