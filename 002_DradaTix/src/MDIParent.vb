@@ -142,15 +142,12 @@ Public Class MDIParent
             Me.ImportEmployeeOfficialExcelToolStripMenuItem.Enabled = False
             Me.ImportEmployeePersonalDetailsToolStripMenuItem.Enabled = False
             Me.ImportUserPicturesToolStripMenuItem.Enabled = False
-            Me.ImportEmployeesToolStripMenuItem.Enabled = False
-            Me.ImportEmployeeExcelToolStripMenuItem.Enabled = False
         End If
 
         If LoggedInUserPermissions.Contains("chkExportEmployeeRecords") = False Then
             Me.ExportEmployeeOfficialDetailsToolStripMenuItem.Enabled = False
             Me.ExportEmployeePersonalDetailsToolStripMenuItem.Enabled = False
             Me.ExportUserPicturesToolStripMenuItem.Enabled = False
-            Me.ExportEmployeesToolStripMenuItem.Enabled = False
         End If
 
         If LoggedInUserPermissions.Contains("chkCalculateAttendance") = False Then

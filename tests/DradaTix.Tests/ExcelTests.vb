@@ -35,4 +35,21 @@ Public Class ExcelTests
         Assert.Equal("2020-01-01", rows(0).GetCell(10).StringCellValue)
     End Sub
 
+    ' A name without "xls" is refused: nothing is written and the dialog stays open.
+    <Fact>
+    Public Sub ExportRefusesANameWithoutXls()
+        JobScreens.LogIn()
+        TestData.Ensure()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "xl" & TestData.NewCode())
+        Directory.CreateDirectory(dir)
+        Dim frm As New DradaTix.frmExportEmployeesPersonal
+        frm.Show()
+        JobScreens.Find(Of TextBox)(frm, "txtFileName").Text = "EmployeesPersonal.csv"
+        JobScreens.Find(Of TextBox)(frm, "txtDirPath").Text = dir
+        JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "OK_Button").PerformClick())
+        Assert.Empty(Directory.GetFiles(dir))
+        Assert.True(frm.Visible)
+        frm.Close()
+    End Sub
+
 End Class

@@ -283,11 +283,13 @@ Public Class MenuJobTests
             End Sub}})
             JobScreens.WithDialogs(Sub() payStructure.PerformClick(), New Dictionary(Of Type, Action(Of Form)) From {
                 {GetType(DradaTix.frmAddEditPayStructure), Sub(f)
-                    JobScreens.Find(Of TabControl)(f, "TabControl1").SelectedTab = JobScreens.Find(Of TabPage)(f, "TabPayables")
+                    Dim tabs As TabControl = JobScreens.Find(Of TabControl)(f, "TabControl1")
+                    tabs.SelectedTab = JobScreens.Find(Of TabPage)(f, "TabPayables")
                     Dim components As DataGridView = JobScreens.Find(Of DataGridView)(f, "DGVPayableComponents")
                     components.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("PayRollComponent").Value) = "Basic" & code).Selected = True
                     JobScreens.Find(Of Button)(f, "btnPayableEdit").PerformClick()
-                    f.BeginInvoke(Sub() JobScreens.Find(Of Button)(f, "OK_Button").PerformClick())
+                    tabs.SelectedIndex = 0
+                    JobScreens.Find(Of Button)(f, "OK_Button").PerformClick()
                 End Sub},
                 {GetType(DradaTix.frmAddEditEmployeePayStructureComponent), Sub(f)
                     JobScreens.Find(Of TextBox)(f, "txtAmount").Text = "1234"
