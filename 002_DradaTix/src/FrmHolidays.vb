@@ -84,7 +84,7 @@ Public Class FrmHolidays
         objFrm.HolidayId = 0
         objFrm.HolidayGroupId = 0
         objFrm.TxtBxName.Text = ""
-        objFrm.DTPickerHDate.Text = Now.ToString("yyyy-MM-dd 00:00:00")
+        objFrm.DTPickerHDate.Value = Now.ToString("yyyy-MM-dd 00:00:00")
 
         Dim dlgResut As DialogResult = objFrm.ShowDialog()
         ' OK and Yes both count as saved; the Id read back from the dialog picks the row to

@@ -67,7 +67,7 @@ Public Class frmAddEditDocument
             MessageBox.Show("Please specify File to download.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        Dim strFileName As String = txtFileName.Text.Split("\")(txtFileName.Text.Split("\").Length - 1).Replace("'", "").Replace("#", "@123456")
+        Dim strFileName As String = Path.GetFileName(txtFileName.Text).Replace("'", "").Replace("#", "@123456")
         If EmployeeDocumentId = 0 Then
             ' Only a new document reads the chosen file. When editing, File keeps the bytes loaded
             ' from the store.

@@ -47,7 +47,7 @@ Public Class frmAddEditEmployeePasyslip
             MessageBox.Show("Please specify File to download.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End If
-        Dim FileName = txtFileName.Text.Split("\")(txtFileName.Text.Split("\").Length - 1).Replace("'", "").Replace("#", "@123456")
+        Dim FileName = IO.Path.GetFileName(txtFileName.Text).Replace("'", "").Replace("#", "@123456")
         If EmployeePayslipId = 0 Then
             ' Only new payslips are read from disk. Edits resend the bytes loaded earlier.
             File = IO.File.ReadAllBytes(txtFileName.Text)

@@ -9,8 +9,8 @@ Public Class frmBackupRestoreLogs
         pnlWaitMessage.Visible = False
         ' Both pickers start at the same moment one year back, giving a zero-length range until
         ' the user widens it.
-        tr_DateTimePickerFrom.Text = Now.AddYears(-1)
-        tr_DateTimePickerTo.Text = Now.AddYears(-1)
+        tr_DateTimePickerFrom.Value = Now.AddYears(-1)
+        tr_DateTimePickerTo.Value = Now.AddYears(-1)
     End Sub
     Private Sub btnStart_Click(sender As Object, e As EventArgs) Handles btnStart.Click
         pnlWaitMessage.Visible = True
