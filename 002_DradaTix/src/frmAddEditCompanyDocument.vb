@@ -45,8 +45,8 @@ Public Class frmAddEditCompanyDocument
             Exit Sub
         End If
 
-        ' Keeps only the part after the last backslash, e.g. "C:\Docs\a.pdf" gives "a.pdf".
-        Dim FileName As String = txtFileName.Text.Split("\")(txtFileName.Text.Split("\").Length - 1).Replace("'", "").Replace("#", "@123456") 'Removing ' charector from the string to avoid sql injection
+        ' Keeps only the file name, e.g. "C:\Docs\a.pdf" gives "a.pdf".
+        Dim FileName As String = IO.Path.GetFileName(txtFileName.Text).Replace("'", "").Replace("#", "@123456") 'Removing ' charector from the string to avoid sql injection
         ' Only a new document reads bytes from disk. When editing, File already holds the stored
         ' bytes from LoadDocumentDetails, and txtFileName holds just the stored name.
         If CompanyDocumentId = 0 Then
