@@ -103,7 +103,7 @@ Public Class FrmHolidays
             objFrm.HolidayGroupId = DataGridView.SelectedRows(0).Cells("HolidayGroupId").Value
             objFrm.TxtBxName.Text = DataGridView.SelectedRows(0).Cells("Holiday").Value
             ' The time part is zeroed, so only the date reaches the picker.
-            objFrm.DTPickerHDate.Text = CDate(DataGridView.SelectedRows(0).Cells("HolidayDate").Value).ToString("yyyy-MM-dd 00:00:00")
+            objFrm.DTPickerHDate.Value = CDate(DataGridView.SelectedRows(0).Cells("HolidayDate").Value).ToString("yyyy-MM-dd 00:00:00")
             objFrm.StartPosition = FormStartPosition.CenterParent
             objFrm.WindowState = FormWindowState.Normal
 

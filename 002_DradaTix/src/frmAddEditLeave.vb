@@ -15,8 +15,8 @@ Public Class frmAddEditLeave
         If EmployeeLeaveId <> 0 Then
             Dim ds As New DataSet
             objEmployeeManagement.GetEmployeeLeaveDetails(ds, EmployeeLeaveId)
-            DTPickerFromDate.Text = ds.Tables(0).Rows(0).Item("FromDate")
-            DTToDate.Text = ds.Tables(0).Rows(0).Item("ToDate")
+            DTPickerFromDate.Value = ds.Tables(0).Rows(0).Item("FromDate")
+            DTToDate.Value = ds.Tables(0).Rows(0).Item("ToDate")
             cmbLeaveType.SelectedValue = ds.Tables(0).Rows(0).Item("LeaveTypeId")
             cmbStatus.Text = ds.Tables(0).Rows(0).Item("Status").ToString
             cmbValue.Text = ds.Tables(0).Rows(0).Item("LeaveValue").ToString

@@ -17,10 +17,10 @@ Public Class frmAddEditOnDuty
         If EmployeeOnDutyRecordId <> 0 Then
             Dim dsEmployeeOnDutyDetails As New DataSet
             objEmployeeManagement.GetEmployeeOnDutyDetails(dsEmployeeOnDutyDetails, EmployeeOnDutyRecordId)
-            DTPickerFromDate.Text = dsEmployeeOnDutyDetails.Tables(0).Rows(0)("FromDate")
-            DTToDate.Text = dsEmployeeOnDutyDetails.Tables(0).Rows(0)("ToDate")
-            DTPickerInTime.Text = dsEmployeeOnDutyDetails.Tables(0).Rows(0)("InTime")
-            DTPickerOutTime.Text = dsEmployeeOnDutyDetails.Tables(0).Rows(0)("OutTime")
+            DTPickerFromDate.Value = dsEmployeeOnDutyDetails.Tables(0).Rows(0)("FromDate")
+            DTToDate.Value = dsEmployeeOnDutyDetails.Tables(0).Rows(0)("ToDate")
+            DTPickerInTime.Value = dsEmployeeOnDutyDetails.Tables(0).Rows(0)("InTime")
+            DTPickerOutTime.Value = dsEmployeeOnDutyDetails.Tables(0).Rows(0)("OutTime")
             cmbStatus.Text = dsEmployeeOnDutyDetails.Tables(0).Rows(0)("Status")
             ' Invariant culture keeps "dd/MMM/yyyy" output the same on any machine culture.
             txtApprovedDate.Text = CDate(dsEmployeeOnDutyDetails.Tables(0).Rows(0)("Approveddate")).ToString("dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture)

@@ -12,8 +12,8 @@ Public Class frmAddEditPunchLog
             objDeviceManagement.GetDeviceLogDetails(ds, DeviceLogId)
             UserId = ds.Tables(0).Rows(0).Item("UserId")
             cmbDevice.SelectedValue = ds.Tables(0).Rows(0).Item("DeviceId")
-            DTPickerLogDate.Text = ds.Tables(0).Rows(0).Item("LogDate")
-            DTPickerLogTime.Text = ds.Tables(0).Rows(0).Item("LogDate")
+            DTPickerLogDate.Value = ds.Tables(0).Rows(0).Item("LogDate")
+            DTPickerLogTime.Value = ds.Tables(0).Rows(0).Item("LogDate")
             txtCode.Text = ds.Tables(0).Rows(0).Item("FunctionCode")
         End If
 

@@ -149,8 +149,8 @@ Public Class frmEmployeeDailyAttendance
         If DataGridView1.Columns("CompanyId") IsNot Nothing Then
             DataGridView1.Columns("CompanyId").Visible = False
         End If
-        If DataGridView1.Columns("EmployeeIdStr") IsNot Nothing Then
-            DataGridView1.Columns("EmployeeIdStr").Visible = False
+        If DataGridView1.Columns("EmployeeIdstr") IsNot Nothing Then
+            DataGridView1.Columns("EmployeeIdstr").Visible = False
         End If
 
         If DataGridView1.Columns("EmployeeIdint") IsNot Nothing Then

@@ -272,8 +272,8 @@ Public Class frmMasterSettings
             Else
                 chkNightShift.Checked = True
             End If
-            TimePickerST.Text = objDataSet.Tables(0).Rows(0)("BeginTime").ToString
-            TimePickerET.Text = objDataSet.Tables(0).Rows(0)("EndTime").ToString
+            TimePickerST.Value = objDataSet.Tables(0).Rows(0)("BeginTime").ToString
+            TimePickerET.Value = objDataSet.Tables(0).Rows(0)("EndTime").ToString
             If objDataSet.Tables(0).Rows(0)("IsBreak1").ToString = "0" Then
                 chkBreak1.Checked = False
                 grpBreak1.Enabled = False
@@ -283,8 +283,8 @@ Public Class frmMasterSettings
             Else
                 grpBreak1.Enabled = True
                 chkBreak1.Checked = True
-                TimePickerBR1ST.Text = objDataSet.Tables(0).Rows(0)("Break1BeginTime").ToString
-                TimePickerBR1ET.Text = objDataSet.Tables(0).Rows(0)("Break1EndTime").ToString
+                TimePickerBR1ST.Value = objDataSet.Tables(0).Rows(0)("Break1BeginTime").ToString
+                TimePickerBR1ET.Value = objDataSet.Tables(0).Rows(0)("Break1EndTime").ToString
             End If
             If objDataSet.Tables(0).Rows(0)("IsBreak2").ToString = "0" Then
                 chkBreak2.Checked = False
@@ -294,8 +294,8 @@ Public Class frmMasterSettings
             Else
                 grpBreak2.Enabled = True
                 chkBreak2.Checked = True
-                TimePickerBR2ST.Text = objDataSet.Tables(0).Rows(0)("Break2BeginTime").ToString
-                TimePickerBR2ET.Text = objDataSet.Tables(0).Rows(0)("Break2EndTime").ToString
+                TimePickerBR2ST.Value = objDataSet.Tables(0).Rows(0)("Break2BeginTime").ToString
+                TimePickerBR2ET.Value = objDataSet.Tables(0).Rows(0)("Break2EndTime").ToString
             End If
             If objDataSet.Tables(0).Rows(0)("IsFlexShift").ToString = "0" Then
                 chkFlexShift.Checked = False
