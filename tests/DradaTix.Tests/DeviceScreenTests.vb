@@ -175,7 +175,7 @@ Public Class DeviceScreenTests
     End Sub
 
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Using con As New OdbcConnection("Driver={MySQL ODBC 5.2 ANSI Driver};Server=127.0.0.1;Port=3306;Database=dradatix;User=dradatix;Password=dradatix;")
+        Using con As New OdbcConnection(JobScreens.ConnectionString)
             con.Open()
             Using cmd As New OdbcCommand(text, con)
                 For Each v As Object In values
@@ -203,8 +203,10 @@ Public Class DeviceScreenTests
         Try
             CType(frm.Controls.Find("cmbDevice", True)(0), ComboBox).SelectedValue = deviceId
             frm.Controls.Find("txtFile", True)(0).Text = file
-            CType(frm.Controls.Find("btnLoad", True)(0), Button).PerformClick()
-            CType(frm.Controls.Find("btnDownload", True)(0), Button).PerformClick()
+            JobScreens.WithDialogs(Sub()
+                                       CType(frm.Controls.Find("btnLoad", True)(0), Button).PerformClick()
+                                       CType(frm.Controls.Find("btnDownload", True)(0), Button).PerformClick()
+                                   End Sub)
         Finally
             frm.Close()
             IO.File.Delete(file)

@@ -12,9 +12,7 @@ Public Class EmployeeScreenTests
     Private ReadOnly Masters() As Object
 
     Public Sub New()
-        Dim main As Type = GetType(DradaTix.FrmEmployeeShifts).Assembly.GetType("DradaTix.MainModule")
-        main.GetField("LoggedInUserId").SetValue(Nothing, 1)
-        main.GetField("LoggedInUserPermissions").SetValue(Nothing, "MainAdmin")
+        JobScreens.LogIn()
         Code = "EST" & Guid.NewGuid().ToString("N").Substring(0, 8)
         Dim companyId As Object = Sql("insert into Companies (CompanyName, Description) values (?, '')", "EST Co " & Code)
         Dim departmentId As Object = Sql("insert into Departments (DepartmentName, CompanyId) values ('EST Dept', ?)", companyId)
@@ -44,7 +42,7 @@ Public Class EmployeeScreenTests
 
     ' Runs one statement with ? parameters; an insert returns the new key, anything else its first value.
     Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Using con As New OdbcConnection("Driver={MySQL ODBC 5.2 ANSI Driver};Server=127.0.0.1;Port=3306;Database=dradatix;User=dradatix;Password=dradatix;")
+        Using con As New OdbcConnection(JobScreens.ConnectionString)
             con.Open()
             Using cmd As New OdbcCommand(text, con)
                 For Each v As Object In values
@@ -67,37 +65,6 @@ Public Class EmployeeScreenTests
         Return Find(Of DataGridView)(form, "DataGridView1")
     End Function
 
-    ' Runs action while a timer answers each modal window that opens: the handler for its type,
-    ' or Close for a message box. Handlers run from the message loop, so they may open dialogs.
-    Private Shared Sub WithDialogs(ByVal action As Action, ByVal handlers As Dictionary(Of Type, Action(Of Form)))
-        Dim seen As New List(Of Form)
-        Dim timer As New Timer With {.Interval = 200}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f) Then
-                                           seen.Add(f)
-                                           Dim handler As Action(Of Form) = Nothing
-                                           If handlers.TryGetValue(f.GetType(), handler) Then
-                                               f.BeginInvoke(Sub() handler(f))
-                                           ElseIf f.GetType().Name.Contains("MessageBox") Then
-                                               f.BeginInvoke(Sub() f.Close())
-                                           End If
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Stop()
-            timer.Dispose()
-            ' Disposed here, on the UI thread: Mono's finalizer would otherwise dispose them late.
-            For Each f As Form In seen
-                If Not f.IsDisposed Then f.Dispose()
-            Next
-        End Try
-    End Sub
-
     ' Picks this test's employee in the employee chooser that the list screens' Add opens first.
     Private Sub ChooseEmployee(ByVal f As Form)
         Find(Of TextBox)(f, "txtEmployeeId").Text = Code
@@ -110,7 +77,7 @@ Public Class EmployeeScreenTests
     Private Sub AddThroughList(ByVal list As Form, ByVal dialogType As Type, ByVal fill As Action(Of Form))
         list.Show()
         Try
-            WithDialogs(Sub() Grid(list).ContextMenuStrip.Items("AddToolStripMenuItem").PerformClick(),
+            JobScreens.WithDialogs(Sub() Grid(list).ContextMenuStrip.Items("AddToolStripMenuItem").PerformClick(),
                         New Dictionary(Of Type, Action(Of Form)) From {
                             {GetType(DradaTix.frmSelectEmployees), AddressOf ChooseEmployee},
                             {dialogType, Sub(f)
@@ -210,7 +177,7 @@ Public Class EmployeeScreenTests
 
             Grid(frm).ClearSelection()
             row.Selected = True
-            WithDialogs(Sub() Grid(frm).ContextMenuStrip.Items("UpdateLeaveAllocatedToolStripMenuItem").PerformClick(),
+            JobScreens.WithDialogs(Sub() Grid(frm).ContextMenuStrip.Items("UpdateLeaveAllocatedToolStripMenuItem").PerformClick(),
                         New Dictionary(Of Type, Action(Of Form)) From {
                             {GetType(DradaTix.frmEditLeaveBeginYearBalance), Sub(f)
                                                                                    Find(Of TextBox)(f, "txt_actualleave").Text = "12"

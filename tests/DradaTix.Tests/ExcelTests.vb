@@ -20,6 +20,7 @@ Public Class ExcelTests
         JobScreens.Find(Of TextBox)(frm, "txtFileName").Text = "EmployeesOfficial.xls"
         JobScreens.Find(Of TextBox)(frm, "txtDirPath").Text = dir
         JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "OK_Button").PerformClick())
+        frm.Close()
 
         Dim sheet As ISheet
         Using stream As New FileStream(Path.Combine(dir, "EmployeesOfficial.xls"), FileMode.Open, FileAccess.Read)

@@ -8,7 +8,7 @@ Imports Xunit
 ' database of .ci/db-setup (the seeded admin is SystemUserId 1, with access to every company).
 Public Class MasterTests
     Public Sub New()
-        Type.GetType("DradaTix.MainModule, DradaTix").GetField("LoggedInUserId").SetValue(Nothing, 1)
+        JobScreens.LogIn()
     End Sub
 
     Private Shared Function Unique(ByVal Prefix As String) As String

@@ -22,20 +22,37 @@ Friend Module JobScreens
     End Function
 
     ' Runs action while a timer answers each modal window that opens: the handler for its type,
-    ' or Close for any other (message boxes, result windows).
+    ' or Close for any other (message boxes, result windows). Handlers run from the message loop,
+    ' so they may open dialogs. Nothing waits forever: a dialog still open 30 seconds after it
+    ' showed is closed, and that, a handler that throws, or a handler whose dialog never opened
+    ' fails the test. The dialogs are disposed here, on the UI thread: Mono's finalizer would
+    ' otherwise dispose them late.
     Friend Sub WithDialogs(ByVal action As Action, Optional ByVal handlers As Dictionary(Of Type, Action(Of Form)) = Nothing)
-        Dim seen As New List(Of Form)
+        Dim seen As New Dictionary(Of Form, Date)
+        Dim errors As New List(Of String)
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f) Then
-                                           seen.Add(f)
+                                       If Not f.Modal OrElse Not f.Visible Then Continue For
+                                       If Not seen.ContainsKey(f) Then
+                                           seen.Add(f, Now)
                                            Dim handler As Action(Of Form) = Nothing
                                            If handlers IsNot Nothing AndAlso handlers.TryGetValue(f.GetType(), handler) Then
-                                               f.BeginInvoke(Sub() handler(f))
+                                               f.BeginInvoke(Sub()
+                                                                 Try
+                                                                     handler(f)
+                                                                 Catch ex As Exception
+                                                                     errors.Add(f.GetType().Name & ": " & ex.ToString())
+                                                                     f.Close()
+                                                                 End Try
+                                                             End Sub)
                                            Else
                                                f.BeginInvoke(Sub() f.Close())
                                            End If
+                                       ElseIf Now > seen(f).AddSeconds(30) Then
+                                           Dim msg As String = f.GetType().Name & " (" & f.Text & ") was still open after 30 seconds"
+                                           If Not errors.Contains(msg) Then errors.Add(msg)
+                                           f.Close()
                                        End If
                                    Next
                                End Sub
@@ -45,12 +62,25 @@ Friend Module JobScreens
         Finally
             timer.Stop()
             timer.Dispose()
+            For Each f As Form In seen.Keys
+                If Not f.IsDisposed Then f.Dispose()
+            Next
         End Try
+        Assert.True(errors.Count = 0, String.Join(vbLf, errors))
+        If handlers IsNot Nothing Then
+            For Each t As Type In handlers.Keys
+                Assert.True(seen.Keys.Any(Function(f) f.GetType() Is t), t.Name & " did not open")
+            Next
+        End If
     End Sub
+
+    ' The database the program uses: the one db.dat beside the test assembly names (line 6).
+    Friend ReadOnly ConnectionString As String = "Driver={MySQL ODBC 5.2 ANSI Driver};Server=127.0.0.1;Port=3306;Database=" &
+        File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "db.dat"))(5) & ";User=dradatix;Password=dradatix;"
 
     ' First value of a query with ? parameters on the test database.
     Friend Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Using con As New OdbcConnection("Driver={MySQL ODBC 5.2 ANSI Driver};Server=127.0.0.1;Port=3306;Database=dradatix;User=dradatix;Password=dradatix;")
+        Using con As New OdbcConnection(ConnectionString)
             con.Open()
             Using cmd As New OdbcCommand(text, con)
                 For Each v As Object In values
@@ -160,6 +190,7 @@ Public Class MenuJobTests
         CType(JobScreens.Member(frm, "ofdSelectFiles"), OpenFileDialog).FileName = file
         JobScreens.Find(Of TextBox)(frm, "txtFiles").Text = Path.GetFileName(file)
         JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "OK_Button").PerformClick())
+        frm.Close()
 
         Assert.Equal("Excel Import", JobScreens.Sql("select EmployeeName from Employees where EmployeeId = ?", code))
         Assert.Equal(CLng(TestData.DepartmentId), CLng(JobScreens.Sql("select DepartmentId from Employees where EmployeeId = ?", code)))
@@ -210,6 +241,7 @@ Public Class MenuJobTests
         JobScreens.Find(Of TextBox)(frm, "txtFileName").Text = "Employees.csv"
         JobScreens.Find(Of TextBox)(frm, "txtDirPath").Text = dir
         JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "OK_Button").PerformClick())
+        frm.Close()
         Dim lines As String() = IO.File.ReadAllLines(Path.Combine(dir, "Employees.csv"))
         Assert.Contains("EmployeeName", lines(0))
         Assert.Contains(lines, Function(l) l.Contains(code) AndAlso l.Contains("Listed Person"))
@@ -224,38 +256,54 @@ Public Class MenuJobTests
         Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         listener.Start()
         Dim m As New FentaTec.Masters
+        Dim keys() As String = {"SMTPServer", "txtSMTPPort", "EnableSSL"}
+        Dim saved() As String = {"", "", ""}
+        For i As Integer = 0 To 2
+            m.GetMasterKey(keys(i), saved(i))
+        Next
         m.SetMasterKey("SMTPServer", "127.0.0.1")
         m.SetMasterKey("txtSMTPPort", CStr(CType(listener.LocalEndpoint, Net.IPEndPoint).Port))
         m.SetMasterKey("EnableSSL", "0")
         Dim mail As New Text.StringBuilder
+        ' A background thread: a sink left waiting (no mail came) ends with the run.
         Dim sink As New Threading.Thread(Sub()
-                                             Using client As Net.Sockets.TcpClient = listener.AcceptTcpClient(), reader As New StreamReader(client.GetStream()), writer As New StreamWriter(client.GetStream())
-                                                 writer.AutoFlush = True
-                                                 writer.Write("220 sink" & vbCrLf)
-                                                 Dim inData As Boolean = False
-                                                 Do
-                                                     Dim line As String = reader.ReadLine()
-                                                     If line Is Nothing Then Exit Do
-                                                     If inData Then
-                                                         If line = "." Then inData = False : writer.Write("250 OK" & vbCrLf) Else mail.AppendLine(line)
-                                                     ElseIf line.StartsWith("DATA") Then
-                                                         inData = True : writer.Write("354 go" & vbCrLf)
-                                                     ElseIf line.StartsWith("QUIT") Then
-                                                         writer.Write("221 bye" & vbCrLf) : Exit Do
-                                                     Else
-                                                         writer.Write("250 OK" & vbCrLf)
-                                                     End If
-                                                 Loop
-                                             End Using
-                                         End Sub)
+                                             Try
+                                                 Using client As Net.Sockets.TcpClient = listener.AcceptTcpClient(), reader As New StreamReader(client.GetStream()), writer As New StreamWriter(client.GetStream())
+                                                     writer.AutoFlush = True
+                                                     writer.Write("220 sink" & vbCrLf)
+                                                     Dim inData As Boolean = False
+                                                     Do
+                                                         Dim line As String = reader.ReadLine()
+                                                         If line Is Nothing Then Exit Do
+                                                         If inData Then
+                                                             If line = "." Then inData = False : writer.Write("250 OK" & vbCrLf) Else mail.AppendLine(line)
+                                                         ElseIf line.StartsWith("DATA") Then
+                                                             inData = True : writer.Write("354 go" & vbCrLf)
+                                                         ElseIf line.StartsWith("QUIT") Then
+                                                             writer.Write("221 bye" & vbCrLf) : Exit Do
+                                                         Else
+                                                             writer.Write("250 OK" & vbCrLf)
+                                                         End If
+                                                     Loop
+                                                 End Using
+                                             Catch ex As Exception
+                                                 ' The listener stopped (no mail came): the assertion below fails.
+                                             End Try
+                                         End Sub) With {.IsBackground = True}
         sink.Start()
-        Dim frm As New DradaTix.frmForgotPassword
-        frm.Show()
-        JobScreens.Find(Of TextBox)(frm, "txtSystemUserEmail").Text = email
-        JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "Button1").PerformClick())
-        frm.Close()
-        sink.Join(5000)
-        listener.Stop()
+        Try
+            Dim frm As New DradaTix.frmForgotPassword
+            frm.Show()
+            JobScreens.Find(Of TextBox)(frm, "txtSystemUserEmail").Text = email
+            JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "Button1").PerformClick())
+            frm.Close()
+            sink.Join(5000)
+        Finally
+            listener.Stop()
+            For i As Integer = 0 To 2
+                m.SetMasterKey(keys(i), saved(i))
+            Next
+        End Try
         Assert.Contains("Your Password is : Pw" & TestData.Tag, mail.ToString())
     End Sub
 
@@ -338,10 +386,14 @@ Public Class MenuJobTests
         Dim frm As New DradaTix.frmEnrollFingerprint
         frm.Show()
         JobScreens.Find(Of TextBox)(frm, "txtEmployeeId").Text = code
-        JobScreens.Find(Of Button)(frm, "btnLoadEmployee").PerformClick()
-        Assert.Equal("Finger Person", JobScreens.Find(Of TextBox)(frm, "txtEmployeename").Text)
-        JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "btnSaveEmpDetails").PerformClick())
-        Assert.Equal(DialogResult.OK, frm.DialogResult)
+        Try
+            JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "btnLoadEmployee").PerformClick())
+            Assert.Equal("Finger Person", JobScreens.Find(Of TextBox)(frm, "txtEmployeename").Text)
+            JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "btnSaveEmpDetails").PerformClick())
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+        Finally
+            frm.Close()
+        End Try
     End Sub
 
 End Class

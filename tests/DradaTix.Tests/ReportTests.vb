@@ -13,8 +13,7 @@ Public Class ReportTests
     Private Shared ReadOnly Day As New Date(2086, 3, 6)
 
     Public Sub New()
-        Dim main As Type = GetType(DradaTix.frmGenerateReport).Assembly.GetType("DradaTix.MainModule")
-        main.GetField("LoggedInUserId").SetValue(Nothing, 1)
+        JobScreens.LogIn()
         Code = NewCode()
         Id = AddEmployee(Code, "Report Person " & Tag)
     End Sub
@@ -35,12 +34,13 @@ Public Class ReportTests
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                        If f.Modal AndAlso f.Visible Then
+                                           ' Closed first, so that a viewer that cannot be read still closes.
+                                           f.BeginInvoke(Sub() f.Close())
                                            If TypeOf f Is DradaTix.FrmReportViewer Then
                                                For Each source As ReportDataSource In f.Controls.OfType(Of ReportViewer)().Single().LocalReport.DataSources
                                                    sources(source.Name) = CType(source.Value, DataTable)
                                                Next
                                            End If
-                                           f.BeginInvoke(Sub() f.Close())
                                        End If
                                    Next
                                End Sub

@@ -47,7 +47,7 @@ Public Class ScreenJobTests
         frm.Show()
         JobScreens.Find(Of TextBox)(frm, "txtDocumentName").Text = "Contract"
         JobScreens.Find(Of TextBox)(frm, "txtFileName").Text = TempFile("contract.txt", "signed")
-        JobScreens.Find(Of Button)(frm, "OK_Button").PerformClick()
+        JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "OK_Button").PerformClick())
         Assert.Equal("contract.txt", JobScreens.Sql("select FileName from EmployeeDocuments where EmployeeId = ?", id))
     End Sub
 
@@ -59,7 +59,7 @@ Public Class ScreenJobTests
         frm.Show()
         JobScreens.Find(Of TextBox)(frm, "txtDocumentName").Text = "November"
         JobScreens.Find(Of TextBox)(frm, "txtFileName").Text = TempFile("payslip-nov.txt", "paid")
-        JobScreens.Find(Of Button)(frm, "OK_Button").PerformClick()
+        JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "OK_Button").PerformClick())
         Assert.Equal("payslip-nov.txt", JobScreens.Sql("select FileName from EmployeePayslipDocuments where EmployeeId = ?", id))
     End Sub
 
@@ -72,7 +72,7 @@ Public Class ScreenJobTests
         frm.Show()
         Try
             JobScreens.Find(Of TextBox)(frm, "txtFile").Text = file
-            JobScreens.Find(Of Button)(frm, "btnLoad").PerformClick()
+            JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "btnLoad").PerformClick())
             Dim grid As DataGridView = JobScreens.Find(Of DataGridView)(frm, "DataGridView1")
             Assert.Equal({"U1", "U2"}, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("UserId").Value)).ToArray())
             Assert.Equal("Bob", grid.Rows(1).Cells("UserName").Value)
