@@ -760,9 +760,9 @@ Partial Public Class frmGenerateReport
         End Select
         Dim objAttendanceManagement As New AttendanceManagement
         objAttendanceManagement.LoadAttendanceDataSet(CompanyId, DepartmentIds, txtEmployeeId.Text.Replace("'", "").Replace("#", "@123456"), EmployeeIdExact, txtEmployeename.Text.Replace("'", "").Replace("#", "@123456"), EmployeeNameExact, AttendanceDataSet, StartDate, EndDate)
-        ' Only the day-by-day reports read attendance that a recalculation can change. A frozen
-        ' month is not calculated again, as in frmCalculateAttendance; the report then shows the
-        ' stored attendance.
+        ' Only the Daily and Monthly reports recalculate; the others show the stored attendance. A
+        ' frozen month is not calculated again, as in frmCalculateAttendance; the report then
+        ' shows the stored attendance.
         If chkCalculateAttendance.Checked And (ReportType = "Daily" Or ReportType = "Monthly") Then
             Dim objMasters As New Masters
             Dim IsFreezed As Integer = 0
@@ -796,8 +796,8 @@ Partial Public Class frmGenerateReport
     ''' </summary>
     Public ReportType As String
     ''' <summary>
-    ''' GenerateReport reads these fields and they are not set in this file, so they must hold the
-    ''' selection before it runs. StartDate and EndDate are changed in place by the monthly cap.
+    ''' OK_Button_Click sets these fields from the selection before it runs GenerateReport, which
+    ''' reads them. StartDate and EndDate are changed in place by the monthly cap.
     ''' </summary>
     Dim AttendanceDataSet As New DataSet
     Dim CompanyId As Integer
