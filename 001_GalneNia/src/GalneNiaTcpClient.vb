@@ -325,7 +325,7 @@ Public Class GalneNiaTcpClient
         Return Exchange(GalneNiaCommand.CMD_UNLOCKDOOR, GalneNiaCommand.RSP_UNLOCKDOOR_OK, New With {.Seconds = lockTimeInSec, .Lock = True})
     End Function
 
-    Private Shared Function Result(ByVal errType As GalneNiaErrorClass.ErrorType, ByVal msg As String) As GalneNiaErrorClass
+    Friend Shared Function Result(ByVal errType As GalneNiaErrorClass.ErrorType, ByVal msg As String) As GalneNiaErrorClass
         Dim err As New GalneNiaErrorClass
         err.errType = errType
         err.msg = msg

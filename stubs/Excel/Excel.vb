@@ -12,9 +12,7 @@ Imports NPOI.XSSF.UserModel
 Namespace Microsoft.Office.Interop.Excel
 
     Public Enum XlSaveAsAccessMode
-        xlExclusive = 3
         xlNoChange = 1
-        xlShared = 2
     End Enum
 
     Public Class Application
@@ -55,11 +53,12 @@ Namespace Microsoft.Office.Interop.Excel
         ''' <summary>Reads every sheet's cells of an .xls or .xlsx file.</summary>
         Public Function Open(ByVal Filename As String) As Workbook
             Dim book As New Workbook
+            Dim input As IWorkbook
             Using stream As New FileStream(Filename, FileMode.Open, FileAccess.Read)
-                book.Source = WorkbookFactory.Create(stream)
+                input = WorkbookFactory.Create(stream)
             End Using
-            For i As Integer = 0 To book.Source.NumberOfSheets - 1
-                Dim source As ISheet = book.Source.GetSheetAt(i)
+            For i As Integer = 0 To input.NumberOfSheets - 1
+                Dim source As ISheet = input.GetSheetAt(i)
                 Dim sheet As New Worksheet(book, source.SheetName)
                 sheet.Source = source
                 For Each row As IRow In source
@@ -69,7 +68,7 @@ Namespace Microsoft.Office.Interop.Excel
                 Next
                 book.Worksheets.Items.Add(sheet)
             Next
-            book.ActiveIndex = book.Source.ActiveSheetIndex
+            book.ActiveIndex = input.ActiveSheetIndex
             App.ActiveWorkbook = book
             Return book
         End Function
@@ -97,7 +96,6 @@ Namespace Microsoft.Office.Interop.Excel
     Public Class Workbook
         Public ReadOnly Property Worksheets As New Sheets
         Friend ActiveIndex As Integer
-        Friend Source As IWorkbook
 
         Public ReadOnly Property ActiveSheet As Worksheet
             Get

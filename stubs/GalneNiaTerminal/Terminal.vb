@@ -373,9 +373,6 @@ Public Class Terminal
     End Function
 
     Private Shared Function Fail(ByVal code As Short, ByVal errType As GalneNiaErrorClass.ErrorType, ByVal msg As String) As KeyValuePair(Of Short, String)
-        Dim err As New GalneNiaErrorClass
-        err.errType = errType
-        err.msg = msg
-        Return New KeyValuePair(Of Short, String)(code, NewSerializer().Serialize(err))
+        Return New KeyValuePair(Of Short, String)(code, NewSerializer().Serialize(GalneNiaTcpClient.Result(errType, msg)))
     End Function
 End Class

@@ -47,10 +47,8 @@ Namespace Microsoft.Reporting.WinForms
             End Set
         End Property
 
-        Public ReadOnly Property DisplayMode() As DisplayMode = DisplayMode.Normal
-
+        ' The grid view has one layout, so the display mode changes nothing.
         Public Sub SetDisplayMode(ByVal mode As DisplayMode)
-            _DisplayMode = mode
         End Sub
 
         ' Drops the report, its data sources and parameters, and clears the view.
@@ -65,7 +63,7 @@ Namespace Microsoft.Reporting.WinForms
             Dim lines As New List(Of String)
             lines.Add("Report: " & _localReport.ReportPath)
             For Each parameter As ReportParameter In _localReport.Parameters
-                lines.Add(parameter.Name & ": " & String.Join(", ", parameter.Values.ToArray()))
+                lines.Add(parameter.Name & ": " & parameter.Value)
             Next
             headerBox.Lines = lines.ToArray()
             sourceTabs.TabPages.Clear()
@@ -98,7 +96,7 @@ Namespace Microsoft.Reporting.WinForms
     Public Class LocalReport
         Public Property ReportPath() As String = ""
         Public Property EnableExternalImages() As Boolean
-        Public ReadOnly Property DataSources() As New ReportDataSourceCollection
+        Public ReadOnly Property DataSources() As New System.Collections.ObjectModel.Collection(Of ReportDataSource)
         Friend ReadOnly Parameters As New List(Of ReportParameter)
 
         ' A parameter set again replaces the earlier value of the same name.
@@ -110,22 +108,18 @@ Namespace Microsoft.Reporting.WinForms
         End Sub
     End Class
 
-    Public Class ReportDataSourceCollection
-        Inherits System.Collections.ObjectModel.Collection(Of ReportDataSource)
-    End Class
-
     Public Class ReportDataSource
         Public Property Name() As String = ""
         Public Property Value() As Object
     End Class
 
     Public Class ReportParameter
-        Public Property Name() As String
-        Public ReadOnly Property Values() As New List(Of String)
+        Friend ReadOnly Name As String
+        Friend ReadOnly Value As String
 
         Public Sub New(ByVal name As String, ByVal value As String)
             Me.Name = name
-            Me.Values.Add(value)
+            Me.Value = value
         End Sub
     End Class
 
@@ -134,13 +128,10 @@ Namespace Microsoft.Reporting.WinForms
     End Class
 
     Public Enum DisplayMode
-        Normal
         PrintLayout
     End Enum
 
     Public Enum ZoomMode
-        FullPage
-        PageWidth
         Percent
     End Enum
 

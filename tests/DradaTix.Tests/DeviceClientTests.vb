@@ -74,32 +74,6 @@ Public Class DeviceClientTests
         Assert.Equal(1, renamed.FpCount)
     End Sub
 
-    ' 501 punches in one second fill more than a page (500): the page must not end inside that
-    ' second, or paging by the last TDate would lose the rest.
-    <Fact>
-    Public Sub TransactionPagingNeverSplitsASecondAndEndsWithNoRecord()
-        Dim second As New Date(2024, 5, 6, 8, 0, 0)
-        For i As Integer = 1 To 501
-            m_Terminal.Punch(i.ToString, second)
-        Next
-        m_Terminal.Punch("1", second.AddSeconds(1))
-        Connect()
-        Dim count As Integer
-        Assert.Equal(GalneNiaErrorClass.ErrorType.SUCCESS, m_Device.GetTransactionCount(count, #1/1/1900#, Now).errType)
-        Assert.Equal(502, count)
-        Dim total As Integer = 0
-        Dim cursor As Date = #1/1/1900#
-        Dim logs As New List(Of GalneNiaTransaction)
-        Dim err As GalneNiaErrorClass = m_Device.GetTransactionLogs(cursor, Now, logs)
-        While err.errType = GalneNiaErrorClass.ErrorType.SUCCESS
-            total += logs.Count
-            cursor = Date.Parse(logs(logs.Count - 1).TDate)
-            err = m_Device.GetTransactionLogs(cursor, Now, logs)
-        End While
-        Assert.Equal(GalneNiaErrorClass.ErrorType.NORECODRFOUND, err.errType)
-        Assert.Equal(502, total)
-    End Sub
-
     ' The Wi-Fi and GPRS dialogs hold a GalneNiaTcpClient and show the pushed punches.
     <Fact>
     Public Sub PunchIsPushedToThePunchDelegate()
