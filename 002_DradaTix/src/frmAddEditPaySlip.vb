@@ -112,7 +112,9 @@ Public Class frmAddEditPaySlip
         ' selects its row.
         If DGVDeductionComponents.SelectedRows.Count = 0 Then Exit Sub
         Dim f As New frmAddEditPayslipComponent
-        f.EmployeePaySlipComponentId = CInt(DGVDeductionComponents.SelectedRows(0).Cells("EmployeePayslipComponentId").Value)
+        ' Column lookup by name ignores case, so "EmployeePaySlipComponentId" finds the
+        ' "EmployeePayslipComponentId" column.
+        f.EmployeePaySlipComponentId = CInt(DGVDeductionComponents.SelectedRows(0).Cells("EmployeePaySlipComponentId").Value)
         f.EmployeePaySlipId = CInt(DGVDeductionComponents.SelectedRows(0).Cells("EmployeePayslipId").Value)
         f.PayrollComponentId = CInt(DGVDeductionComponents.SelectedRows(0).Cells("PayRollComponentId").Value)
         f.txtAmount.Text = CStr(DGVDeductionComponents.SelectedRows(0).Cells("Amount").Value)
@@ -126,7 +128,7 @@ Public Class frmAddEditPaySlip
     Private Sub btnPayableEdit_Click(sender As System.Object, e As System.EventArgs) Handles btnPayableEdit.Click
         If DGVPayableComponents.SelectedRows.Count = 0 Then Exit Sub
         Dim f As New frmAddEditPayslipComponent
-        f.EmployeePaySlipComponentId = CInt(DGVPayableComponents.SelectedRows(0).Cells("EmployeePayslipComponentId").Value)
+        f.EmployeePaySlipComponentId = CInt(DGVPayableComponents.SelectedRows(0).Cells("EmployeePaySlipComponentId").Value)
         f.txtAmount.Text = CStr(DGVPayableComponents.SelectedRows(0).Cells("Amount").Value)
         f.EmployeePaySlipId = CInt(DGVPayableComponents.SelectedRows(0).Cells("EmployeePayslipId").Value)
         f.PayrollComponentId = CInt(DGVPayableComponents.SelectedRows(0).Cells("PayRollComponentId").Value)

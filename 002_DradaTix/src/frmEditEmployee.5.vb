@@ -459,9 +459,8 @@ Partial Public Class frmEditEmployee
         Loop
         DGVPunchRecords.Columns("Id").Visible = False
         DGVPunchRecords.Columns("EmployeeId").Visible = False
-        ' Some lookups differ in case from the select list (Employeename against EmployeeName,
-        ' DeviceName against Devicename, ID and Ismanual). DataGridView matches column names
-        ' without regard to case.
+        ' Column lookups take the select list's case. The cell lookup "ID" below finds the Id
+        ' column, because a row's cells match column names without regard to case.
         DGVPunchRecords.Columns("EmployeeName").Visible = False
         DGVPunchRecords.Columns("LogDate").HeaderText = "Log Date"
         DGVPunchRecords.Columns("FunctionCode").HeaderText = "Function Code"

@@ -1,4 +1,3 @@
-Imports System.Data.Odbc
 Imports System.IO
 Imports System.Windows.Forms
 Imports DradaTix
@@ -174,44 +173,30 @@ Public Class DeviceScreenTests
         Assert.Equal(GalneNiaErrorClass.ErrorType.NO_DATA_AVAIALBLE, dev.GetTransactionLogs(#1/1/2024#, Now, logs).errType)
     End Sub
 
-    Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Using con As New OdbcConnection(JobScreens.ConnectionString)
-            con.Open()
-            Using cmd As New OdbcCommand(text, con)
-                For Each v As Object In values
-                    cmd.Parameters.AddWithValue("p", v)
-                Next
-                If Not text.StartsWith("insert") Then Return cmd.ExecuteScalar()
-                cmd.ExecuteNonQuery()
-                cmd.CommandText = "select last_insert_id()"
-                Return CInt(cmd.ExecuteScalar())
-            End Using
-        End Using
-    End Function
-
     ' Tools > Import Transactions (Bio USB): a terminal's USB file goes to DeviceLogs of the chosen
     ' device; that device's "Function Code" direction takes each punch's own code.
     <Fact>
     Public Sub ImportTransactionsFromUsbStoresPunchesForChosenDevice()
         Dim user As String = "U" & Guid.NewGuid().ToString("N").Substring(0, 8)
-        Dim deviceId As Integer = Sql("insert into Devices (DeviceName, IPAddress, Direction, IsAttendance, RecordStatus, LastPingTimestamp) values (?, '127.0.0.1', 'Function Code', 1, 1, '2099-01-01')", "USB " & user)
+        JobScreens.Sql("insert into Devices (DeviceName, IPAddress, Direction, IsAttendance, RecordStatus, LastPingTimestamp) values (?, '127.0.0.1', 'Function Code', 1, 1, '2099-01-01')", "USB " & user)
+        Dim deviceId As Integer = CInt(JobScreens.Sql("select DeviceId from Devices where DeviceName = ?", "USB " & user))
         Dim file As String = Path.GetTempFileName()
         IO.File.WriteAllText(file, "<ISS><Record><UserId>" & user & "</UserId><TDate>2026-12-01 09:01:05</TDate><FunCode>IN</FunCode><Value>Finger</Value></Record>" &
                                    "<Record><UserId>" & user & "</UserId><TDate>2026-12-01 18:02:10</TDate><FunCode>OUT</FunCode><Value>Finger</Value></Record></ISS>")
         Dim frm As New frmImportTransactionsFromUSB
         frm.Show()
         Try
-            CType(frm.Controls.Find("cmbDevice", True)(0), ComboBox).SelectedValue = deviceId
-            frm.Controls.Find("txtFile", True)(0).Text = file
+            JobScreens.Find(Of ComboBox)(frm, "cmbDevice").SelectedValue = deviceId
+            JobScreens.Find(Of TextBox)(frm, "txtFile").Text = file
             JobScreens.WithDialogs(Sub()
-                                       CType(frm.Controls.Find("btnLoad", True)(0), Button).PerformClick()
-                                       CType(frm.Controls.Find("btnDownload", True)(0), Button).PerformClick()
+                                       JobScreens.Find(Of Button)(frm, "btnLoad").PerformClick()
+                                       JobScreens.Find(Of Button)(frm, "btnDownload").PerformClick()
                                    End Sub)
         Finally
             frm.Close()
             IO.File.Delete(file)
         End Try
-        Assert.Equal(2L, Sql("select count(*) from DeviceLogs where DeviceId = ? and UserId = ?", deviceId, user))
-        Assert.Equal("OUT", Sql("select Direction from DeviceLogs where DeviceId = ? and LogDate = '2026-12-01 18:02:10'", deviceId))
+        Assert.Equal(2L, JobScreens.Sql("select count(*) from DeviceLogs where DeviceId = ? and UserId = ?", deviceId, user))
+        Assert.Equal("OUT", JobScreens.Sql("select Direction from DeviceLogs where DeviceId = ? and LogDate = '2026-12-01 18:02:10'", deviceId))
     End Sub
 End Class

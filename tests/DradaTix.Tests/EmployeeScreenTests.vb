@@ -1,4 +1,3 @@
-Imports System.Data.Odbc
 Imports System.Windows.Forms
 Imports Xunit
 
@@ -39,27 +38,6 @@ Public Class EmployeeScreenTests
         Sql("delete from Designations where DesignationId = ?", Masters(2))
         Sql("delete from EmploymentTypes where EmploymentTypeId = ?", Masters(3))
     End Sub
-
-    ' Runs one statement with ? parameters; an insert returns the new key, anything else its first value.
-    Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Using con As New OdbcConnection(JobScreens.ConnectionString)
-            con.Open()
-            Using cmd As New OdbcCommand(text, con)
-                For Each v As Object In values
-                    cmd.Parameters.AddWithValue("p", v)
-                Next
-                If Not text.StartsWith("insert") Then Return cmd.ExecuteScalar()
-                cmd.ExecuteNonQuery()
-                cmd.CommandText = "select last_insert_id()"
-                cmd.Parameters.Clear()
-                Return CInt(cmd.ExecuteScalar())
-            End Using
-        End Using
-    End Function
-
-    Private Shared Function Find(Of T As Control)(ByVal form As Control, ByVal name As String) As T
-        Return CType(form.Controls.Find(name, True)(0), T)
-    End Function
 
     Private Shared Function Grid(ByVal form As Form) As DataGridView
         Return Find(Of DataGridView)(form, "DataGridView1")

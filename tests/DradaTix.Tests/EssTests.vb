@@ -24,13 +24,7 @@ Public Class EssTests
         Assert.Equal(1, ds.Tables(0).Rows.Count)
         Assert.Equal(Id, CInt(ds.Tables(0).Rows(0)("Id")))
         Assert.Equal(CompanyId, CInt(ds.Tables(0).Rows(0)("CompanyId")))
-    End Sub
-
-    <Fact>
-    Public Sub EssLoginRefusesWrongPassword()
-        EmployeeWithEssLogin("no" & Tag, "s3cret")
-        Dim ds As New DataSet
-        ess.Login("no" & Tag, "guess", ds)
+        ess.Login("ok" & Tag, "guess", ds)
         Assert.Equal(0, ds.Tables(0).Rows.Count)
     End Sub
 

@@ -19,11 +19,6 @@ Public Class LoginTests
     End Sub
 
     <Fact>
-    Public Sub WrongPasswordFindsNoUser()
-        Assert.Equal(0, Login("Admin", "wrong").Rows.Count)
-    End Sub
-
-    <Fact>
     Public Sub ChangedPasswordLogsInAndOldOneNoLonger()
         Dim objSysUM As New FentaTec.SystemUsersManagement
         Dim id As Integer = Login("Admin", "Admin").Rows(0)("SystemUserId")

@@ -15,14 +15,10 @@ Public Class MasterTests
         Return Prefix & " " & Guid.NewGuid.ToString.Substring(0, 8)
     End Function
 
-    Private Shared Function Ctl(Of T As Control)(ByVal frm As Form, ByVal Name As String) As T
-        Return CType(frm.Controls.Find(Name, True)(0), T)
-    End Function
-
     ' Types into the named text boxes: name, text, name, text, ...
     Private Shared Sub TypeInto(ByVal frm As Form, ByVal ParamArray NamesAndTexts() As String)
         For i As Integer = 0 To NamesAndTexts.Length - 1 Step 2
-            Ctl(Of TextBox)(frm, NamesAndTexts(i)).Text = NamesAndTexts(i + 1)
+            Find(Of TextBox)(frm, NamesAndTexts(i)).Text = NamesAndTexts(i + 1)
         Next
     End Sub
 
@@ -30,7 +26,7 @@ Public Class MasterTests
     Private Shared Function Fill(ByVal ButtonName As String, ByVal ParamArray NamesAndTexts() As String) As Action(Of Form)
         Return Sub(d)
                    TypeInto(d, NamesAndTexts)
-                   Ctl(Of Button)(d, ButtonName).PerformClick()
+                   Find(Of Button)(d, ButtonName).PerformClick()
                End Sub
     End Function
 
@@ -62,7 +58,7 @@ Public Class MasterTests
         AddHandler Application.ThreadException, onError
         t.Start()
         Try
-            Ctl(Of Button)(frm, ButtonName).PerformClick()
+            Find(Of Button)(frm, ButtonName).PerformClick()
         Finally
             t.Dispose()
             RemoveHandler Application.ThreadException, onError
@@ -77,12 +73,12 @@ Public Class MasterTests
     End Sub
 
     Private Shared Function Column(ByVal frm As Form, ByVal Name As String) As List(Of String)
-        Return Ctl(Of DataGridView)(frm, "DataGridView").Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(Name).Value.ToString).ToList
+        Return Find(Of DataGridView)(frm, "DataGridView").Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(Name).Value.ToString).ToList
     End Function
 
     ' Selects the row whose Name cell holds Value, as a click on it does.
     Private Shared Sub Pick(ByVal frm As Form, ByVal Name As String, ByVal Value As String)
-        Dim grid As DataGridView = Ctl(Of DataGridView)(frm, "DataGridView")
+        Dim grid As DataGridView = Find(Of DataGridView)(frm, "DataGridView")
         Dim row As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(Name).Value.ToString = Value)
         grid.CurrentCell = row.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
     End Sub
@@ -147,8 +143,8 @@ Public Class MasterTests
         Using frm As New FrmRoles
             frm.Show()
             Click(frm, "btnAdd", Sub(d)
-                                     Ctl(Of CheckBox)(d, "chkMainAdmin").Checked = False
-                                     Ctl(Of CheckBox)(d, "chkMasterDetails").Checked = True
+                                     Find(Of CheckBox)(d, "chkMainAdmin").Checked = False
+                                     Find(Of CheckBox)(d, "chkMasterDetails").Checked = True
                                      Fill("BtnSave", "txtRoleName", name)(d)
                                  End Sub)
             Pick(frm, "RoleName", name)
@@ -168,8 +164,8 @@ Public Class MasterTests
         Using frm As New FrmShifts
             frm.Show()
             Click(frm, "btnAdd", Sub(d)
-                                     Ctl(Of DateTimePicker)(d, "TimePickerST").Value = New Date(1900, 1, 1, 9, 0, 0)
-                                     Ctl(Of DateTimePicker)(d, "TimePickerET").Value = New Date(1900, 1, 1, 17, 30, 0)
+                                     Find(Of DateTimePicker)(d, "TimePickerST").Value = New Date(1900, 1, 1, 9, 0, 0)
+                                     Find(Of DateTimePicker)(d, "TimePickerET").Value = New Date(1900, 1, 1, 17, 30, 0)
                                      Fill("BtnSave", "TxtBxShift", name, "txtCode", name.Substring(3))(d)
                                  End Sub)
             Assert.Contains(name, Column(frm, "Shift"))
@@ -197,7 +193,7 @@ Public Class MasterTests
         Try
             Using frm As New FrmDepartments
                 frm.Show()
-                Ctl(Of ComboBox)(frm, "cmbCompany").SelectedValue = CompanyId
+                Find(Of ComboBox)(frm, "cmbCompany").SelectedValue = CompanyId
                 TypeInto(frm, "txtDepartmentName", name)
                 Click(frm, "btnAdd")
                 Assert.Equal(name, Assert.Single(Column(frm, "DepartmentName")))
@@ -234,17 +230,6 @@ Public Class MasterTests
         End Try
     End Sub
 
-    Private Shared Sub Sql(ByVal Query As String, ByVal ParamArray Values() As Object)
-        Dim QueryParameters As New ArrayList
-        For Each v As Object In Values
-            QueryParameters.Add(New FentaTec.QueryParameter With {.ParameterType = "String", .ParameterName = "p", .m_str = v.ToString})
-        Next
-        Dim objDatabaseOp As New FentaTec.DatabaseOp
-        objDatabaseOp.OpenConnection("<SDK_LOCK_PASSWORD>")
-        objDatabaseOp.ExecuteQuery(Query, QueryParameters)
-        objDatabaseOp.CloseConnection()
-    End Sub
-
     <Fact>
     Public Sub NewUserWithNewRoleLogsInAndSeesOnlyItsMenus()
         Dim role As String = Unique("MT")
@@ -252,13 +237,13 @@ Public Class MasterTests
         Using roles As New FrmRoles, users As New FrmSystemUsers
             roles.Show()
             Click(roles, "btnAdd", Sub(d)
-                                       Ctl(Of CheckBox)(d, "chkMainAdmin").Checked = False
-                                       Ctl(Of CheckBox)(d, "chkMasterDetails").Checked = True
+                                       Find(Of CheckBox)(d, "chkMainAdmin").Checked = False
+                                       Find(Of CheckBox)(d, "chkMasterDetails").Checked = True
                                        Fill("BtnSave", "txtRoleName", role)(d)
                                    End Sub)
             users.Show()
             Click(users, "btnAdd", Sub(d)
-                                       Dim cmbRole As ComboBox = Ctl(Of ComboBox)(d, "cmbRole")
+                                       Dim cmbRole As ComboBox = Find(Of ComboBox)(d, "cmbRole")
                                        cmbRole.SelectedIndex = cmbRole.FindStringExact(role)
                                        Fill("BtnSave", "txtName", user, "txtPwd", "Pw 1")(d)
                                    End Sub)
@@ -304,17 +289,17 @@ Public Class MasterTests
         Try
             Using frm As New frmEmailerSetup
                 frm.Show()
-                Ctl(Of CheckBox)(frm, "chkEnableSSL").Checked = True
+                Find(Of CheckBox)(frm, "chkEnableSSL").Checked = True
                 TypeInto(frm, "txtSMTPServer", "smtp.mt.test", "txtSMTPPort", "2525", "txtSMTPEmail", "mt@mt.test", "txtSMTPPassword", "mt pw")
                 Click(frm, "BtnSave")
             End Using
             Using frm As New frmEmailerSetup
                 frm.Show()
-                Assert.Equal("smtp.mt.test", Ctl(Of TextBox)(frm, "txtSMTPServer").Text)
-                Assert.Equal("2525", Ctl(Of TextBox)(frm, "txtSMTPPort").Text)
-                Assert.Equal("mt@mt.test", Ctl(Of TextBox)(frm, "txtSMTPEmail").Text)
-                Assert.Equal("mt pw", Ctl(Of TextBox)(frm, "txtSMTPPassword").Text)
-                Assert.True(Ctl(Of CheckBox)(frm, "chkEnableSSL").Checked)
+                Assert.Equal("smtp.mt.test", Find(Of TextBox)(frm, "txtSMTPServer").Text)
+                Assert.Equal("2525", Find(Of TextBox)(frm, "txtSMTPPort").Text)
+                Assert.Equal("mt@mt.test", Find(Of TextBox)(frm, "txtSMTPEmail").Text)
+                Assert.Equal("mt pw", Find(Of TextBox)(frm, "txtSMTPPassword").Text)
+                Assert.True(Find(Of CheckBox)(frm, "chkEnableSSL").Checked)
             End Using
             ' The value EssManagement.Sendmail compares.
             Dim EnableSSL As String = ""

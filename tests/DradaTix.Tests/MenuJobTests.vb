@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports NPOI.XSSF.UserModel
 Imports Xunit
 
-' Helpers for driving DradaTix screens in the Excel and menu job tests.
+' Helpers shared by the screen tests: driving DradaTix screens and reading the test database.
 Friend Module JobScreens
     Friend Sub LogIn()
         Dim main As Type = GetType(DradaTix.MDIParent).Assembly.GetType("DradaTix.MainModule")
@@ -78,7 +78,8 @@ Friend Module JobScreens
     Friend ReadOnly ConnectionString As String = "Driver={MySQL ODBC 5.2 ANSI Driver};Server=127.0.0.1;Port=3306;Database=" &
         File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "db.dat"))(5) & ";User=dradatix;Password=dradatix;"
 
-    ' First value of a query with ? parameters on the test database.
+    ' Runs one statement with ? parameters on the test database; an insert returns the new key,
+    ' anything else its first value.
     Friend Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
         Using con As New OdbcConnection(ConnectionString)
             con.Open()
@@ -86,7 +87,11 @@ Friend Module JobScreens
                 For Each v As Object In values
                     cmd.Parameters.AddWithValue("p", v)
                 Next
-                Return cmd.ExecuteScalar()
+                If Not text.StartsWith("insert") Then Return cmd.ExecuteScalar()
+                cmd.ExecuteNonQuery()
+                cmd.CommandText = "select last_insert_id()"
+                cmd.Parameters.Clear()
+                Return CInt(cmd.ExecuteScalar())
             End Using
         End Using
     End Function

@@ -18,32 +18,14 @@ Public Class ReportTests
         Id = AddEmployee(Code, "Report Person " & Tag)
     End Sub
 
-    Private Shared Function Find(Of T As Control)(ByVal form As Control, ByVal name As String) As T
-        Return CType(form.Controls.Find(name, True)(0), T)
-    End Function
-
     ' Opens frmGenerateReport for ReportType with this test's employee and dates, lets setup set
-    ' anything else, clicks Generate Report and returns the viewer's data sources by name. A
-    ' timer reads and closes the modal viewer and closes message boxes.
+    ' anything else, clicks Generate Report and returns the viewer's data sources by name. The
+    ' viewer is read and closed (a CSV export opens none); message boxes are closed.
     Private Function Run(ByVal ReportType As String, ByVal FromDate As Date, ByVal ToDate As Date, Optional ByVal setup As Action(Of Form) = Nothing) As Dictionary(Of String, DataTable)
         Dim sources As New Dictionary(Of String, DataTable)
         Dim frm As New DradaTix.frmGenerateReport
         frm.ReportType = ReportType
         frm.Show()
-        Dim timer As New Timer With {.Interval = 200}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If f.Modal AndAlso f.Visible Then
-                                           ' Closed first, so that a viewer that cannot be read still closes.
-                                           f.BeginInvoke(Sub() f.Close())
-                                           If TypeOf f Is DradaTix.FrmReportViewer Then
-                                               For Each source As ReportDataSource In f.Controls.OfType(Of ReportViewer)().Single().LocalReport.DataSources
-                                                   sources(source.Name) = CType(source.Value, DataTable)
-                                               Next
-                                           End If
-                                       End If
-                                   Next
-                               End Sub
         Try
             Find(Of ComboBox)(frm, "cmbCompanies").SelectedValue = CompanyId
             Find(Of TextBox)(frm, "txtEmployeeId").Text = Code
@@ -51,11 +33,17 @@ Public Class ReportTests
             Find(Of DateTimePicker)(frm, "DTFromDate").Value = FromDate
             Find(Of DateTimePicker)(frm, "DTToDate").Value = ToDate
             If setup IsNot Nothing Then setup(frm)
-            timer.Start()
-            Find(Of Button)(frm, "OK_Button").PerformClick()
+            Dim viewer As Dictionary(Of Type, Action(Of Form)) = Nothing
+            If Find(Of ComboBox)(frm, "cmbReportType").Text <> "CSV Export" Then
+                viewer = New Dictionary(Of Type, Action(Of Form)) From {{GetType(DradaTix.FrmReportViewer), Sub(f)
+                    For Each source As ReportDataSource In f.Controls.OfType(Of ReportViewer)().Single().LocalReport.DataSources
+                        sources(source.Name) = CType(source.Value, DataTable)
+                    Next
+                    f.Close()
+                End Sub}}
+            End If
+            JobScreens.WithDialogs(Sub() Find(Of Button)(frm, "OK_Button").PerformClick(), viewer)
         Finally
-            timer.Stop()
-            timer.Dispose()
             frm.Close()
         End Try
         Return sources
