@@ -2,7 +2,7 @@ Imports FentaTec
 
 ''' <summary>
 ''' Keeps the SMTP settings in the Masters keys that frmForgotPassword and EssManagement.Sendmail
-''' read. EnableSSL is stored as "1" or "0".
+''' read. EnableSSL is stored as "1" or "0". A '#' is passed as "@123456", which DatabaseOp turns back into '#'.
 ''' </summary>
 Public Class frmEmailerSetup
     Dim objMasters As New Masters
@@ -33,10 +33,10 @@ Public Class frmEmailerSetup
             EnableSSL = "1"
         End If
 
-        objMasters.SetMasterKey("SMTPServer", txtSMTPServer.Text)
-        objMasters.SetMasterKey("txtSMTPPort", txtSMTPPort.Text)
-        objMasters.SetMasterKey("txtSMTPEmail", txtSMTPEmail.Text)
-        objMasters.SetMasterKey("txtSMTPPassword", txtSMTPPassword.Text)
+        objMasters.SetMasterKey("SMTPServer", txtSMTPServer.Text.Replace("#", "@123456"))
+        objMasters.SetMasterKey("txtSMTPPort", txtSMTPPort.Text.Replace("#", "@123456"))
+        objMasters.SetMasterKey("txtSMTPEmail", txtSMTPEmail.Text.Replace("#", "@123456"))
+        objMasters.SetMasterKey("txtSMTPPassword", txtSMTPPassword.Text.Replace("#", "@123456"))
         objMasters.SetMasterKey("EnableSSL", EnableSSL)
 
         MessageBox.Show("Record Updated Successfully", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
