@@ -12,8 +12,8 @@ Public Class FrmAddEditShift
 #Region "Event Procedures"
 
     Private Sub FrmAddEditShift_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        ' A ShiftId of 0 means add mode. In add mode the break pickers start at midnight on
-        ' 1900-01-01.
+        ' A ShiftId of 0 means add mode. In add mode the break pickers start at midnight. Only
+        ' the time of day of each picker is compared and saved.
         If ShiftId = 0 Then
             Me.Text = "Add Shift"
             TimePickerBR1ST.Value = CDate("1900-01-01 00:00:00 AM")
@@ -68,29 +68,29 @@ Public Class FrmAddEditShift
         End If
 
         ' Flexible and night shifts skip the check that breaks lie inside the shift. A night shift
-        ' can cross midnight, which would make these plain comparisons fail.
+        ' can cross midnight, which would make these time-of-day comparisons fail.
         If Not chkFlexShift.Checked Then
             If Not chkNightShift.Checked Then
 
                 If chkBreak1.Checked Then
-                    If TimePickerST.Value > TimePickerBR1ST.Value Then
+                    If TimePickerST.Value.TimeOfDay > TimePickerBR1ST.Value.TimeOfDay Then
                         MessageBox.Show("Break1 start Time shall be greater than shift Start Time.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub
                     End If
 
-                    If TimePickerET.Value < TimePickerBR1ET.Value Then
+                    If TimePickerET.Value.TimeOfDay < TimePickerBR1ET.Value.TimeOfDay Then
                         MessageBox.Show("Break1 end Time shall be lesser than shift end Time.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub
                     End If
                 End If
 
                 If chkBreak2.Checked Then
-                    If TimePickerST.Value > TimePickerBR2ST.Value Then
+                    If TimePickerST.Value.TimeOfDay > TimePickerBR2ST.Value.TimeOfDay Then
                         MessageBox.Show("Break2 start Time shall be greater than shift Start Time.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub
                     End If
 
-                    If TimePickerET.Value < TimePickerBR2ET.Value Then
+                    If TimePickerET.Value.TimeOfDay < TimePickerBR2ET.Value.TimeOfDay Then
                         MessageBox.Show("Break2 end Time shall be lesser than shift end Time.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub
                     End If

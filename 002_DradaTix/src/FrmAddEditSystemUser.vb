@@ -153,6 +153,8 @@ Public Class FrmAddEditSystemUser
             For i = 0 To lstCompanies.Items.Count - 1
                 lstCompanies.SelectedItems.Remove(lstCompanies.Items(i))
             Next
+            ' Under Mono the bound list would keep its first item selected.
+            lstCompanies.ClearSelected()
             lstCompanies.Enabled = True
         End If
     End Sub

@@ -163,20 +163,37 @@ Public Class MasterTests
         Dim name As String = Unique("MT")
         Using frm As New FrmShifts
             frm.Show()
+            ' The pickers show only the time, so the user changes the time and keeps the date.
+            Dim SetTime = Sub(d As Form, Picker As String, Hour As Integer, Minute As Integer)
+                              Dim p As DateTimePicker = Find(Of DateTimePicker)(d, Picker)
+                              p.Value = p.Value.Date.AddHours(Hour).AddMinutes(Minute)
+                          End Sub
+            ' Add: a break inside the day shift is accepted.
             Click(frm, "btnAdd", Sub(d)
-                                     Find(Of DateTimePicker)(d, "TimePickerST").Value = New Date(1900, 1, 1, 9, 0, 0)
-                                     Find(Of DateTimePicker)(d, "TimePickerET").Value = New Date(1900, 1, 1, 17, 30, 0)
+                                     SetTime(d, "TimePickerST", 9, 0) : SetTime(d, "TimePickerET", 17, 30)
+                                     Find(Of CheckBox)(d, "chkBreak1").Checked = True
+                                     SetTime(d, "TimePickerBR1ST", 10, 0) : SetTime(d, "TimePickerBR1ET", 10, 30)
                                      Fill("BtnSave", "TxtBxShift", name, "txtCode", name.Substring(3))(d)
                                  End Sub)
             Assert.Contains(name, Column(frm, "Shift"))
 
-            ' Edit hands the shift's times to the dialog; they come back unchanged.
+            ' Edit hands the shift's times to the dialog; a second break outside the shift is
+            ' refused and the dialog stays open, one inside it is saved.
             Pick(frm, "Shift", name)
-            Click(frm, "btnEdit", Fill("BtnSave", "TxtBxShift", name & "b"))
+            Click(frm, "btnEdit", Sub(d)
+                                      Find(Of CheckBox)(d, "chkBreak2").Checked = True
+                                      SetTime(d, "TimePickerBR2ST", 18, 0) : SetTime(d, "TimePickerBR2ET", 18, 30)
+                                      Find(Of Button)(d, "BtnSave").PerformClick()
+                                      Assert.Equal(DialogResult.None, d.DialogResult)
+                                      SetTime(d, "TimePickerBR2ST", 12, 30) : SetTime(d, "TimePickerBR2ET", 13, 0)
+                                      Fill("BtnSave", "TxtBxShift", name & "b")(d)
+                                  End Sub)
             Dim ds As New DataSet
             Call New FentaTec.Masters().GetShifts(ds)
             Dim row As DataRow = ds.Tables(0).Select("Shift = '" & name & "b'")(0)
             Assert.Equal("17:30", CDate(row("EndTime")).ToString("HH:mm"))
+            Assert.Equal("10:30", CDate(row("Break1EndTime")).ToString("HH:mm"))
+            Assert.Equal("12:30", CDate(row("Break2BeginTime")).ToString("HH:mm"))
 
             Pick(frm, "Shift", name & "b")
             Click(frm, "btnDelete")
@@ -234,6 +251,18 @@ Public Class MasterTests
     Public Sub NewUserWithNewRoleLogsInAndSeesOnlyItsMenus()
         Dim role As String = Unique("MT")
         Dim user As String = Unique("mt")
+        ' Two companies, so the user can be limited to the second in the list.
+        Dim objMasters As New FentaTec.Masters
+        Dim Companies(1) As Integer, ErrorCode As Integer
+        For i As Integer = 0 To 1
+            objMasters.AddEditCompany(Unique("MT"), "", Companies(i), Nothing, ErrorCode)
+        Next
+        Dim Second As String = ""
+        Dim Access = Function() As String
+                         Dim ds As New DataSet
+                         Call New FentaTec.SystemUsersManagement().Login(user, "Pw 1", ds)
+                         Return ds.Tables(0).Rows(0)("CompanyAccess").ToString
+                     End Function
         Using roles As New FrmRoles, users As New FrmSystemUsers
             roles.Show()
             Click(roles, "btnAdd", Sub(d)
@@ -245,9 +274,19 @@ Public Class MasterTests
             Click(users, "btnAdd", Sub(d)
                                        Dim cmbRole As ComboBox = Find(Of ComboBox)(d, "cmbRole")
                                        cmbRole.SelectedIndex = cmbRole.FindStringExact(role)
+                                       ' Unticking "All Companies Access" leaves no company selected.
+                                       Find(Of CheckBox)(d, "chkCompanyAccess").Checked = False
+                                       Dim lst As ListBox = Find(Of ListBox)(d, "lstCompanies")
+                                       lst.SetSelected(1, True)
+                                       Second = lst.Items(1)("CompanyId").ToString
                                        Fill("BtnSave", "txtName", user, "txtPwd", "Pw 1")(d)
                                    End Sub)
             Assert.Contains(user, Column(users, "UserName"))
+            Assert.Equal("0;" & Second & ";", Access())
+            ' Edit shows exactly the saved companies, so saving unchanged keeps them.
+            Pick(users, "UserName", user)
+            Click(users, "btnEdit", Fill("BtnSave", "txtPwd", "Pw 1"))
+            Assert.Equal("0;" & Second & ";", Access())
 
             Dim ds As New DataSet
             Call New FentaTec.SystemUsersManagement().Login(user, "Pw 1", ds)
@@ -275,6 +314,9 @@ Public Class MasterTests
             Click(users, "btnDelete")
             Assert.DoesNotContain(user, Column(users, "UserName"))
         End Using
+        For i As Integer = 0 To 1
+            objMasters.DeleteCompany(Companies(i), ErrorCode)
+        Next
     End Sub
 
     <Fact>
@@ -290,7 +332,7 @@ Public Class MasterTests
             Using frm As New frmEmailerSetup
                 frm.Show()
                 Find(Of CheckBox)(frm, "chkEnableSSL").Checked = True
-                TypeInto(frm, "txtSMTPServer", "smtp.mt.test", "txtSMTPPort", "2525", "txtSMTPEmail", "mt@mt.test", "txtSMTPPassword", "mt pw")
+                TypeInto(frm, "txtSMTPServer", "smtp.mt.test", "txtSMTPPort", "2525", "txtSMTPEmail", "mt@mt.test", "txtSMTPPassword", "mt#pw")
                 Click(frm, "BtnSave")
             End Using
             Using frm As New frmEmailerSetup
@@ -298,7 +340,7 @@ Public Class MasterTests
                 Assert.Equal("smtp.mt.test", Find(Of TextBox)(frm, "txtSMTPServer").Text)
                 Assert.Equal("2525", Find(Of TextBox)(frm, "txtSMTPPort").Text)
                 Assert.Equal("mt@mt.test", Find(Of TextBox)(frm, "txtSMTPEmail").Text)
-                Assert.Equal("mt pw", Find(Of TextBox)(frm, "txtSMTPPassword").Text)
+                Assert.Equal("mt#pw", Find(Of TextBox)(frm, "txtSMTPPassword").Text)
                 Assert.True(Find(Of CheckBox)(frm, "chkEnableSSL").Checked)
             End Using
             ' The value EssManagement.Sendmail compares.
