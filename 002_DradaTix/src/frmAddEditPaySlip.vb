@@ -115,6 +115,7 @@ Public Class frmAddEditPaySlip
         ' Column lookup by name ignores case, so "EmployeePaySlipComponentId" finds the
         ' "EmployeePayslipComponentId" column.
         f.EmployeePaySlipComponentId = CInt(DGVDeductionComponents.SelectedRows(0).Cells("EmployeePaySlipComponentId").Value)
+        f.SystemUserId = LoggedInUserId
         f.EmployeePaySlipId = CInt(DGVDeductionComponents.SelectedRows(0).Cells("EmployeePayslipId").Value)
         f.PayrollComponentId = CInt(DGVDeductionComponents.SelectedRows(0).Cells("PayRollComponentId").Value)
         f.txtAmount.Text = CStr(DGVDeductionComponents.SelectedRows(0).Cells("Amount").Value)
@@ -129,6 +130,7 @@ Public Class frmAddEditPaySlip
         If DGVPayableComponents.SelectedRows.Count = 0 Then Exit Sub
         Dim f As New frmAddEditPayslipComponent
         f.EmployeePaySlipComponentId = CInt(DGVPayableComponents.SelectedRows(0).Cells("EmployeePaySlipComponentId").Value)
+        f.SystemUserId = LoggedInUserId
         f.txtAmount.Text = CStr(DGVPayableComponents.SelectedRows(0).Cells("Amount").Value)
         f.EmployeePaySlipId = CInt(DGVPayableComponents.SelectedRows(0).Cells("EmployeePayslipId").Value)
         f.PayrollComponentId = CInt(DGVPayableComponents.SelectedRows(0).Cells("PayRollComponentId").Value)

@@ -178,6 +178,7 @@ Public Class frmAddEditPayStructure
         If DGVPayableComponents.SelectedRows.Count > 0 Then
             Dim frm As New frmAddEditEmployeePayStructureComponent
             frm.EmployeePayStructureComponentId = DGVPayableComponents.SelectedRows(0).Cells("EmployeePayStructureComponentId").Value
+            frm.SystemUserId = SystemUserId
 
             If DGVPayableComponents.SelectedRows(0).Cells("EmployeePayStructureComponentId").Value <> "" Then
                 frm.txtAmount.Text = DGVPayableComponents.SelectedRows(0).Cells("Amount").Value
@@ -201,6 +202,7 @@ Public Class frmAddEditPayStructure
         If DGVDeductionComponents.SelectedRows.Count > 0 Then
             Dim frm As New frmAddEditEmployeePayStructureComponent
             frm.EmployeePayStructureComponentId = DGVDeductionComponents.SelectedRows(0).Cells("EmployeePayStructureComponentId").Value
+            frm.SystemUserId = SystemUserId
 
             If DGVDeductionComponents.SelectedRows(0).Cells("EmployeePayStructureComponentId").Value <> "" Then
                 frm.txtAmount.Text = DGVDeductionComponents.SelectedRows(0).Cells("Amount").Value

@@ -30,6 +30,7 @@ Partial Public Class frmEditEmployee
             Dim frmEdit As New frmAddEditDocument
             frmEdit.Text = "Edit Document"
             frmEdit.SystemUserId = SystemUserId
+            frmEdit.EmployeeId = Id
             ' The file name box is disabled on edit, so the file name cannot be changed there.
             frmEdit.txtFileName.Enabled = False
             frmEdit.EmployeeDocumentId = DGVDocuments.SelectedRows(0).Cells("EmployeeDocumentId").Value

@@ -245,6 +245,7 @@ Public Class frmEmployeeDailyAttendance
         If DataGridView1.SelectedRows.Count > 0 Then
             frmEditAttendanceLog.EmployeeId = DataGridView1.SelectedRows(0).Cells("Id").Value
             frmEditAttendanceLog.AttendanceDate = DataGridView1.SelectedRows(0).Cells("AttendanceDate").Value
+            frmEditAttendanceLog.SystemUserId = LoggedInUserId
             frmEditAttendanceLog.StartPosition = FormStartPosition.CenterParent
             ' The grid reloads only when the dialog returns OK, and the edited row is reselected
             ' by its Id and date.

@@ -189,6 +189,7 @@ Public Class frmEmployeeLeaves
         If DataGridView1.SelectedRows.Count > 0 Then
             frm.EmployeeLeaveId = DataGridView1.SelectedRows(0).Cells("Id").Value
             frm.EmployeeId = DataGridView1.SelectedRows(0).Cells("EmpId").Value
+            frm.SystemUserId = LoggedInUserId
             frm.StartPosition = FormStartPosition.CenterParent
             If frm.ShowDialog = DialogResult.OK Then
                 ' Passing the id reselects the edited row on the current page.

@@ -206,6 +206,12 @@ Public Class frmEmployeeMonthlyAttendance
 
     Private Sub EditAttendanceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditAttendanceToolStripMenuItem.Click
         Dim frm As New frmEditAttendanceLog
+        ' The edit is for the employee of the current row and the day of the current column
+        ' (column 3 holds day 1 of the month chosen above the grid).
+        If DataGridView1.CurrentCell Is Nothing OrElse DataGridView1.CurrentCell.ColumnIndex < 3 Then Exit Sub
+        frm.EmployeeId = DataGridView1.CurrentRow.Cells("Id").Value
+        frm.AttendanceDate = New Date(CInt(cmbYear.SelectedItem), CInt(cmbMonth.SelectedItem), DataGridView1.CurrentCell.ColumnIndex - 2)
+        frm.SystemUserId = MainModule.LoggedInUserId
         frm.StartPosition = FormStartPosition.CenterParent
         frm.Text = "Edit Attendance"
         If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then

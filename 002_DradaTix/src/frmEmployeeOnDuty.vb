@@ -116,7 +116,7 @@ Public Class frmEmployeeOnDuty
         ' The column list sets the names the grid setup below looks up. Renaming an alias here
         ' breaks those Columns(...) calls. Single quotes are stripped from the ID and name
         ' filters.
-        objEmployeeManagement.GetEmployeeOnDuty(objDS, StartDateTime, EndDateTime, CompanyTree1.CompanyId, CompanyTree1.DepartmentId, txtEmployeeId.Text.Replace("'", "").Replace("#", "@123456"), txtEmployeename.Text.Replace("'", "").Replace("#", "@123456"), cmbStatus.Text, cmbEmployeeStatus.Text, PageSize, PageNumber, TotalRecords, LoggedInUserId, " EmployeeOnDutyRecordId as Id, FromDate, ToDate, EmployeeId, EmployeeName,  InTime, OutTime, Duration, Status, ApprovedBy, ApprovedDate")
+        objEmployeeManagement.GetEmployeeOnDuty(objDS, StartDateTime, EndDateTime, CompanyTree1.CompanyId, CompanyTree1.DepartmentId, txtEmployeeId.Text.Replace("'", "").Replace("#", "@123456"), txtEmployeename.Text.Replace("'", "").Replace("#", "@123456"), cmbStatus.Text, cmbEmployeeStatus.Text, PageSize, PageNumber, TotalRecords, LoggedInUserId, " EmployeeOnDutyRecordId as Id, FromDate, ToDate, EmployeeId, EmployeeName,  InTime, OutTime, Duration, Status, ApprovedBy, ApprovedDate, ID as EmpID")
         DataGridView1.DataSource = objDS.Tables(0)
 
         DataGridView1.RowHeadersVisible = False
@@ -129,6 +129,7 @@ Public Class frmEmployeeOnDuty
         Next
         ' Id stays in the grid, hidden, because Edit and Delete read it from the selected row.
         DataGridView1.Columns("Id").Visible = False
+        DataGridView1.Columns("EmpID").Visible = False
         DataGridView1.Columns("Duration").Visible = False
         DataGridView1.Columns("FromDate").HeaderText = "From Date"
         DataGridView1.Columns("ToDate").HeaderText = "To Date"
@@ -169,6 +170,8 @@ Public Class frmEmployeeOnDuty
         If DataGridView1.SelectedRows.Count > 0 Then
             ' Only the first selected row is edited.
             frmEditOnDuty.EmployeeOnDutyRecordId = DataGridView1.SelectedRows(0).Cells("Id").Value
+            frmEditOnDuty.EmployeeId = DataGridView1.SelectedRows(0).Cells("EmpId").Value
+            frmEditOnDuty.SystemUserId = LoggedInUserId
             frmEditOnDuty.StartPosition = FormStartPosition.CenterParent
             If frmEditOnDuty.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 LoadGrid(frmEditOnDuty.EmployeeOnDutyRecordId)

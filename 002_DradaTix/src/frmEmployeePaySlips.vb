@@ -235,6 +235,7 @@ Public Partial Class frmEmployeePaySlips
 
             Dim frmAddEdit As New frmAddEditPayslipComponent
             frmAddEdit.EmployeePaySlipComponentId = rerimbursableid
+            frmAddEdit.SystemUserId = LoggedInUserId
             frmAddEdit.EmployeePaySlipId = empmonthlysalaryid
             frmAddEdit.PayrollComponentId = campdetailsid
             ' An empty cell opens the editor with an amount of 0.

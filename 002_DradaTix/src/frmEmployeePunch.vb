@@ -220,6 +220,7 @@ Public Class frmEmployeePunch
                 MessageBox.Show("Only Manual Entry editing is allowed.", " Device Log Entry Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
                 frmAddEditPunchLog.DeviceLogId = DataGridView1.SelectedRows(0).Cells("Id").Value()
+                frmAddEditPunchLog.SystemUserId = LoggedInUserId
                 frmAddEditPunchLog.StartPosition = FormStartPosition.CenterParent
                 If (frmAddEditPunchLog.ShowDialog() = Windows.Forms.DialogResult.OK) Then
                     ' Reloading with the edited Id keeps that row selected.

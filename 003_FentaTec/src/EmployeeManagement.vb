@@ -205,11 +205,11 @@ Partial Public Class EmployeeManagement
         vDo.CloseConnection()
         vDs = vDo.objDataSet
         v = 0
-        Dim D1 As Integer
-        Dim D2 As Integer
-        ' The totals are Integer, so each running sum is rounded as it is stored, with halves
-        ' going to even. For example, 0 + 100.5 stores 100.
-        Dim NetPay As Integer
+        Dim D1 As Decimal
+        Dim D2 As Decimal
+        ' The totals are Decimal, so the amounts are summed as stored. For example, 0 + 100.5
+        ' gives 100.5.
+        Dim NetPay As Decimal
         While v < varDataSet.Tables(0).Rows.Count
             vDv = New DataView(vDs.Tables(0), " EmployeeId =" & CStr(varDataSet.Tables(0).Rows(v)("Id")) & " ", "", DataViewRowState.CurrentRows)
             D = 0

@@ -69,6 +69,21 @@ Public Class EmployeeScreenTests
         End Try
     End Sub
 
+    ' Opens a list screen, filters it to this test's employee, clicks Edit on the first row and
+    ' saves the dialog unchanged.
+    Private Sub EditThroughList(ByVal list As Form, ByVal dialogType As Type)
+        list.Show()
+        Try
+            Find(Of TextBox)(list, "txtEmployeeId").Text = Code
+            Find(Of Button)(list, "btnFilter").PerformClick()
+            Grid(list).Rows(0).Selected = True
+            JobScreens.WithDialogs(Sub() Grid(list).ContextMenuStrip.Items("EditToolStripMenuItem").PerformClick(),
+                        New Dictionary(Of Type, Action(Of Form)) From {{dialogType, Sub(f) Find(Of Button)(f, "OK_Button").PerformClick()}})
+        Finally
+            list.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ShiftSchedulingAssignsAndClearsSelectedDays()
         Dim frm As New DradaTix.FrmEmployeeShifts
@@ -110,6 +125,8 @@ Public Class EmployeeScreenTests
                            Find(Of DateTimePicker)(f, "DTToDate").Value = Today
                        End Sub)
         Assert.Equal(1L, Sql("select count(*) from EmployeeLeaves where EmployeeId = ? and LeaveTypeId = ?", Id, leaveTypeId))
+        EditThroughList(New DradaTix.frmEmployeeLeaves, GetType(DradaTix.frmAddEditLeave))
+        Assert.Contains("Employee Leave record edited by Admin", JobScreens.AuditLogs(Code))
     End Sub
 
     <Fact>
@@ -121,6 +138,8 @@ Public Class EmployeeScreenTests
                            Find(Of DateTimePicker)(f, "DTPickerOutTime").Value = Today.AddHours(17)
                        End Sub)
         Assert.Equal(1L, Sql("select count(*) from EmployeeOnDutyRecords where EmployeeId = ?", Id))
+        EditThroughList(New DradaTix.frmEmployeeOnDuty, GetType(DradaTix.frmAddEditOnDuty))
+        Assert.Contains("Employee Od record edited by Admin", JobScreens.AuditLogs(Code))
     End Sub
 
     <Fact>
@@ -137,6 +156,8 @@ Public Class EmployeeScreenTests
         End Try
         Assert.Equal(0L, Sql("select count(*) from DeviceLogs where UserId = ? and LogDate < '2032-01-01' and LogDate >= '2031-01-01'", Code))
         Assert.Equal(1L, Sql("select count(*) from DeviceLogs where UserId = ? and IsManual = 1", Code))
+        EditThroughList(New DradaTix.frmEmployeePunch, GetType(DradaTix.frmAddEditPunchLog))
+        Assert.Contains("Employee punch record edited by Admin", JobScreens.AuditLogs(Code))
     End Sub
 
     <Fact>

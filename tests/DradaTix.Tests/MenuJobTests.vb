@@ -74,6 +74,13 @@ Friend Module JobScreens
         End If
     End Sub
 
+    ' The audit rows that Edit Employee's Audit Logs tab shows for the employee of this code.
+    Friend Function AuditLogs(ByVal code As String) As List(Of String)
+        Dim ds As New DataSet
+        Call New FentaTec.EmployeeManagement().GetEmployeeAuditLogs(CInt(Sql("select Id from Employees where EmployeeId = ?", code)), ds)
+        Return ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("AuditLog")) & " by " & CStr(r("SystemUser"))).ToList()
+    End Function
+
     ' The database the program uses: the one db.dat beside the test assembly names (line 6).
     Friend ReadOnly ConnectionString As String = "Driver={MySQL ODBC 5.2 ANSI Driver};Server=127.0.0.1;Port=3306;Database=" &
         File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "db.dat"))(5) & ";User=dradatix;Password=dradatix;"
@@ -147,6 +154,7 @@ Public Class MenuJobTests
         Assert.Equal("45", CStr(JobScreens.Sql("select ApprovedOverTime" & where, code)))
         Assert.Equal("Supervisor", JobScreens.Sql("select ApprovedBy" & where, code))
         Assert.Equal("Stayed late", JobScreens.Sql("select ApproverRemarks" & where, code))
+        Assert.Contains("Employee attendance record edited by Admin", JobScreens.AuditLogs(code))
     End Sub
 
     <Fact>
@@ -161,9 +169,18 @@ Public Class MenuJobTests
             Dim grid As DataGridView = JobScreens.Find(Of DataGridView)(frm, "DataGridView1")
             Assert.Equal(1, grid.Rows.Count)
             Assert.Equal("P", grid.Rows(0).Cells(3).Value)
+            ' Edit Attendance on day 1 (column 3) loads and saves that day.
+            grid.CurrentCell = grid.Rows(0).Cells(3)
+            JobScreens.WithDialogs(Sub() grid.ContextMenuStrip.Items("EditAttendanceToolStripMenuItem").PerformClick(),
+                                   New Dictionary(Of Type, Action(Of Form)) From {{GetType(DradaTix.frmEditAttendanceLog), Sub(f)
+                                       JobScreens.Find(Of TextBox)(f, "txtOverTime").Text = "30"
+                                       JobScreens.Find(Of Button)(f, "OK_Button").PerformClick()
+                                   End Sub}})
         Finally
             frm.Close()
         End Try
+        Assert.Equal("30", CStr(JobScreens.Sql("select ApprovedOverTime from Attendance a join Employees e on a.EmployeeId = e.Id where e.EmployeeId = ? and a.AttendanceDate = ?", code, New Date(Today.Year, Today.Month, 1))))
+        Assert.Contains("Employee attendance record edited by Admin", JobScreens.AuditLogs(code))
     End Sub
 
     <Fact>
@@ -345,7 +362,7 @@ Public Class MenuJobTests
                     JobScreens.Find(Of Button)(f, "OK_Button").PerformClick()
                 End Sub},
                 {GetType(DradaTix.frmAddEditEmployeePayStructureComponent), Sub(f)
-                    JobScreens.Find(Of TextBox)(f, "txtAmount").Text = "1234"
+                    JobScreens.Find(Of TextBox)(f, "txtAmount").Text = "1234.5"
                     JobScreens.Find(Of Button)(f, "OK_Button").PerformClick()
                 End Sub}})
         Finally
@@ -370,17 +387,29 @@ Public Class MenuJobTests
             JobScreens.Find(Of Button)(slips, "btnFilter").PerformClick()
             Dim grid As DataGridView = JobScreens.Find(Of DataGridView)(slips, "DataGridView1")
             Assert.Equal(1, grid.Rows.Count)
-            Assert.Equal(1234.0, CDbl(grid.Rows(0).Cells("Basic" & code).Value))
-            Assert.Equal(1234.0, CDbl(grid.Rows(0).Cells("GrossPay").Value))
+            Assert.Equal(1234.5, CDbl(grid.Rows(0).Cells("Basic" & code).Value))
+            Assert.Equal(1234.5, CDbl(grid.Rows(0).Cells("GrossPay").Value))
+            Assert.Equal(1234.5, CDbl(grid.Rows(0).Cells("NetPay").Value))
             grid.Rows(0).Cells("GrossPay").Selected = True
-            JobScreens.WithDialogs(Sub() grid.ContextMenuStrip.Items("EditPayslipToolStripMenuItem").PerformClick(), New Dictionary(Of Type, Action(Of Form)) From {{GetType(DradaTix.frmAddEditPaySlip), Sub(f)
-                JobScreens.Find(Of ComboBox)(f, "cmbStatus").Text = "Approved"
-                JobScreens.Find(Of Button)(f, "btnSavePayslip").PerformClick()
-            End Sub}})
+            JobScreens.WithDialogs(Sub() grid.ContextMenuStrip.Items("EditPayslipToolStripMenuItem").PerformClick(), New Dictionary(Of Type, Action(Of Form)) From {
+                {GetType(DradaTix.frmAddEditPaySlip), Sub(f)
+                    Dim tabs As TabControl = JobScreens.Find(Of TabControl)(f, "TabControl1")
+                    tabs.SelectedTab = JobScreens.Find(Of TabPage)(f, "TabPayables")
+                    JobScreens.Find(Of DataGridView)(f, "DGVPayableComponents").Rows(0).Selected = True
+                    JobScreens.Find(Of Button)(f, "btnPayableEdit").PerformClick()
+                    tabs.SelectedIndex = 0
+                    JobScreens.Find(Of ComboBox)(f, "cmbStatus").Text = "Approved"
+                    JobScreens.Find(Of Button)(f, "btnSavePayslip").PerformClick()
+                End Sub},
+                {GetType(DradaTix.frmAddEditPayslipComponent), Sub(f) JobScreens.Find(Of Button)(f, "OK_Button").PerformClick()}})
         Finally
             slips.Close()
         End Try
         Assert.Equal("Approved", JobScreens.Sql("select ApprovalStatus from EmployeePaySlips p join Employees e on p.EmployeeId = e.Id where e.EmployeeId = ?", code))
+        ' The component edits are audited under the user who made them (the pay structure's own
+        ' save writes one more "edited" row).
+        Assert.Equal(2, JobScreens.AuditLogs(code).Where(Function(l) l = "Employee pay structure edited by Admin").Count())
+        Assert.Contains("Employee pay slip edited by Admin", JobScreens.AuditLogs(code))
     End Sub
 
     ' D11: the employee is fetched by its code and its fingerprint record saved.

@@ -42,13 +42,26 @@ Public Class ScreenJobTests
     ' J11: the uploaded document keeps only its file name, so that it can be downloaded again.
     <Fact>
     Public Sub DocumentUploadStoresTheFileName()
-        Dim id As Integer = TestData.AddEmployee(TestData.NewCode())
+        Dim code As String = TestData.NewCode()
+        Dim id As Integer = TestData.AddEmployee(code)
         Dim frm As New DradaTix.frmAddEditDocument With {.EmployeeId = id, .SystemUserId = 1}
         frm.Show()
         JobScreens.Find(Of TextBox)(frm, "txtDocumentName").Text = "Contract"
         JobScreens.Find(Of TextBox)(frm, "txtFileName").Text = TempFile("contract.txt", "signed")
         JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "OK_Button").PerformClick())
         Assert.Equal("contract.txt", JobScreens.Sql("select FileName from EmployeeDocuments where EmployeeId = ?", id))
+        ' Edit Employee's Documents tab: Edit saves the document for this employee.
+        Dim edit As New DradaTix.frmEditEmployee With {.Id = id, .EmployeeId = code, .SystemUserId = 1, .SystemUserPermissions = "MainAdmin"}
+        edit.Show()
+        Try
+            JobScreens.Find(Of TabControl)(edit, "tabemployeedetails").SelectedTab = JobScreens.Find(Of TabPage)(edit, "TabPage9")
+            JobScreens.Find(Of DataGridView)(edit, "DGVDocuments").Rows(0).Selected = True
+            JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(edit, "btnEditDocument").PerformClick(),
+                                   New Dictionary(Of Type, Action(Of Form)) From {{GetType(DradaTix.frmAddEditDocument), Sub(f) JobScreens.Find(Of Button)(f, "OK_Button").PerformClick()}})
+        Finally
+            edit.Close()
+        End Try
+        Assert.Contains("Employee document updated by Admin", JobScreens.AuditLogs(code))
     End Sub
 
     ' J12: likewise for a payslip file.
