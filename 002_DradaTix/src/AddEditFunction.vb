@@ -84,6 +84,9 @@ Public Class AddEditFunction
                 Me.Close()
             End If
             dev.DisconnectFromDevice()
+        Else
+            MessageBox.Show(err, "Connection Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
         End If
 
     End Sub
