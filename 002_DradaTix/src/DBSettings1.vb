@@ -42,9 +42,9 @@ Public Class DBSettings1
         lsString(4) = ldbPassword
         lsString(5) = txtDatabase.Text
         lsString(6) = txtPort.Text
-        ' Each save overwrites the whole file. ASCII turns any non-ASCII character in a path or
-        ' name into "?".
-        File.WriteAllLines(AppDomain.CurrentDomain.BaseDirectory & "\db.dat", lsString, System.Text.Encoding.ASCII)
+        ' Each save overwrites the whole file. UTF-8 without a byte order mark keeps non-ASCII
+        ' characters in a path or name.
+        File.WriteAllLines(AppDomain.CurrentDomain.BaseDirectory & "\db.dat", lsString, New System.Text.UTF8Encoding(False))
 
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
@@ -313,7 +313,11 @@ Public Class DBSettings1
             dbUser = txtUsername.Text
             dbPassword = txtPassword.Text
             dbName = txtDatabase.Text
-            dbPort = CInt(txtPort.Text)
+            If Not Integer.TryParse(txtPort.Text, dbPort) Then
+                MessageBox.Show("Database connection Status: Failed", "Database Connection", MessageBoxButtons.OK, _
+    MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
 
             ' Example: server localhost, port 3306, database bio gives "DRIVER={MySQL ODBC 5.2

@@ -155,7 +155,7 @@ Public Class LoginForm1
         End If
 
         ' Rewriting every load creates db.dat with Access defaults on first run.
-        System.IO.File.WriteAllLines(System.AppDomain.CurrentDomain.BaseDirectory() + "\db.dat", strDBInfo, System.Text.Encoding.ASCII)
+        System.IO.File.WriteAllLines(System.AppDomain.CurrentDomain.BaseDirectory() + "\db.dat", strDBInfo, New System.Text.UTF8Encoding(False))
 
         Dim lines() As String
         If (System.IO.File.Exists(System.AppDomain.CurrentDomain.BaseDirectory & "\user.dat")) Then

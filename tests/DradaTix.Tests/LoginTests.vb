@@ -45,4 +45,16 @@ Public Class LoginTests
         objSysUM.AddEditSystemUser("deleted" & name, "", "", 1, "", "", "", "", "", 0, "", "", 0, err)
         Assert.Equal(1, err)
     End Sub
+
+    ' Login > Database: Test Connection on MY SQL with the port box left empty reports a failure
+    ' instead of throwing; OK is not pressed, so db.dat stays as it is.
+    <Fact>
+    Public Sub DatabaseTestWithEmptyPortIsAnswered()
+        Using dlg As New DradaTix.DBSettings1
+            dlg.Show()
+            JobScreens.Find(Of System.Windows.Forms.ComboBox)(dlg, "cmbDatabaseType").SelectedItem = "MY SQL"
+            JobScreens.Find(Of System.Windows.Forms.TextBox)(dlg, "txtPort").Text = ""
+            JobScreens.WithDialogs(Sub() JobScreens.Find(Of System.Windows.Forms.Button)(dlg, "btnTestConnection").PerformClick())
+        End Using
+    End Sub
 End Class
