@@ -77,6 +77,7 @@ Public Class DeviceDateTime
                 MessageBox.Show(eClass.msg, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 cmd.DisconnectFromDevice()
                 Close()
+                Return
             End If
 
             'Fetch Device Time
