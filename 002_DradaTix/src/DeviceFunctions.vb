@@ -110,6 +110,7 @@ Public Class DeviceFunctions
         dlg.CommunicationPassword = m_comPwd
 
         Dim res = dlg.ShowDialog
+        dlg.Dispose()
         If res = Windows.Forms.DialogResult.OK Then
             fetchData()
         End If
@@ -129,6 +130,7 @@ Public Class DeviceFunctions
             dlg.FunctionInfo = funInfo
 
             Dim res = dlg.ShowDialog
+            dlg.Dispose()
             If res = Windows.Forms.DialogResult.OK Then
                 fetchData()
             End If

@@ -98,6 +98,7 @@ Public Class DeviceGroups
         addEdtGrp.IpAddress = m_devIP
         addEdtGrp.CommunicationPassword = m_comPwd
         Dim res As DialogResult = addEdtGrp.ShowDialog
+        addEdtGrp.Dispose()
         If (res = Windows.Forms.DialogResult.OK) Then
             fetchData()
         End If
@@ -112,6 +113,7 @@ Public Class DeviceGroups
             Dim grp As GalneNia.GalneNiaGroup = m_GroupList(index)
             addEditGrp.Group = grp
             Dim res As DialogResult = addEditGrp.ShowDialog
+            addEditGrp.Dispose()
             If (res = Windows.Forms.DialogResult.OK) Then
                 fetchData()
             End If
@@ -152,6 +154,7 @@ Public Class DeviceGroups
             editTzList.GroupId = grp.GroupId
             editTzList.GroupCode = grp.Code
             Dim res As DialogResult = editTzList.ShowDialog
+            editTzList.Dispose()
             If (res = Windows.Forms.DialogResult.OK) Then
                 fetchData()
             End If
