@@ -162,10 +162,12 @@ Public Class DeviceGPRSSettings
     End Sub
 
     Private Sub printMessage(ByVal message As String)
-        ' Cross-thread checking is turned off only for this append and turned back on after it.
+        ' A call from another thread is passed to the UI thread before the append.
         ' printTime does not do this.
-        Control.CheckForIllegalCrossThreadCalls = False
+        If RichTextBoxStatus.InvokeRequired Then
+            RichTextBoxStatus.BeginInvoke(New Action(Of String)(AddressOf printMessage), message)
+            Return
+        End If
         RichTextBoxStatus.AppendText(message + Environment.NewLine)
-        Control.CheckForIllegalCrossThreadCalls = True
     End Sub
 End Class
