@@ -117,6 +117,7 @@ Public Class DeviceGeneralSettings
                     ' If the reader type cannot be selected, this falls back to the blank first
                     ' entry.
                     cbBxCardReaderType.SelectedValue = ds.CardReaderType
+                    If cbBxCardReaderType.SelectedIndex = -1 Then cbBxCardReaderType.SelectedValue = ""
                 Catch ex As Exception
                     cbBxCardReaderType.SelectedValue = ""
                 End Try
