@@ -193,6 +193,7 @@ Public Class DeviceUsers
             retObj = dev.GetUsersCount(usersCount, m_groupList.Item(CbBxGroup.SelectedIndex).GroupId, Nothing)
             If (retObj.errType <> GalneNia.GalneNiaErrorClass.ErrorType.NoError) Then
                 MessageBox.Show(retObj.msg, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                dev.DisconnectFromDevice()
                 Exit Sub
             End If
             dev.DisconnectFromDevice()
@@ -236,8 +237,8 @@ Public Class DeviceUsers
                     If m_UserList.Count > 0 Then
                         retObj.errType = GalneNia.GalneNiaErrorClass.ErrorType.NoError
                         retObj.msg = "Finished."
-                        Exit While
                     End If
+                    Exit While
                 Else
                     Exit While
                 End If
@@ -252,7 +253,7 @@ Public Class DeviceUsers
             End If
             dev.DisconnectFromDevice()
         Else
-            MessageBox.Show(retObj.msg, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(msg, "Connection Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
 
