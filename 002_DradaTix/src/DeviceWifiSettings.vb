@@ -78,11 +78,13 @@ Public Class DeviceWifiSettings
         txtWifiPassword.Text = settings.WifiPasswd
     End Sub
     Private Sub printMessage(ByVal message As String)
-        ' CheckForIllegalCrossThreadCalls is a shared static flag, so while it is off no control
-        ' in the process is checked; it is turned back on straight after the append.
-        Control.CheckForIllegalCrossThreadCalls = False
+        ' Calls from other threads (such as punch messages) are queued onto the UI thread
+        ' before the status box is touched.
+        If RichTextBoxStatus.InvokeRequired Then
+            RichTextBoxStatus.BeginInvoke(New Action(Of String)(AddressOf printMessage), message)
+            Return
+        End If
         RichTextBoxStatus.AppendText(message & Environment.NewLine)
-        Control.CheckForIllegalCrossThreadCalls = True
     End Sub
     Private Sub printTime(ByVal str As String)
         RichTextBoxStatus.AppendText(str & " -: " & Now.ToString("HH:mm:ss") & Environment.NewLine)
