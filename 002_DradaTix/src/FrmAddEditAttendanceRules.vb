@@ -124,25 +124,41 @@ Public Class FrmAddEditAttendanceRules
             DeductBreakHrs = 1
         End If
 
-        ' If the text does not convert, the exception is swallowed and the value stays 0.
+        ' Blank text leaves the value at 0; any other text that does not convert is rejected.
         Try
             LateGraceTime = CInt(txtLateGraceTime.Text.Replace("'", "").Replace("#", "@123456"))
         Catch ex As Exception
+            If txtLateGraceTime.Text.Trim <> "" Then
+                MessageBox.Show("Late grace time must be a whole number.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
         End Try
         Try
             EarlyGoingGraceTime = CInt(txtEarlyGoingGraceTime.Text.Replace("'", "").Replace("#", "@123456"))
         Catch ex As Exception
+            If txtEarlyGoingGraceTime.Text.Trim <> "" Then
+                MessageBox.Show("Early going grace time must be a whole number.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
         End Try
         Try
             HalfDayMinutes = CInt(txtHalfDayMins.Text.Replace("'", "").Replace("#", "@123456"))
         Catch ex As Exception
+            If txtHalfDayMins.Text.Trim <> "" Then
+                MessageBox.Show("Half day minutes must be a whole number.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
         End Try
         Try
             AbsentMinutes = CInt(txtAbsentMinutes.Text.Replace("'", "").Replace("#", "@123456"))
         Catch ex As Exception
+            If txtAbsentMinutes.Text.Trim <> "" Then
+                MessageBox.Show("Absent minutes must be a whole number.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
         End Try
 
@@ -200,6 +216,8 @@ Public Class FrmAddEditAttendanceRules
             txtEarlyGoingGraceTime.Text = "3600"
             chkDeductBreakHrs.Checked = False
             chkDeductBreakHrs.Enabled = False
+            txtHalfDayMins.Enabled = True
+            txtAbsentMinutes.Enabled = True
         Else
             txtEarlyGoingGraceTime.Enabled = True
             txtHalfDayMins.Enabled = True
