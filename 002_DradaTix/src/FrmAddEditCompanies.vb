@@ -149,12 +149,16 @@ Public Class FrmAddEditCompanies
 
         ' If the dialog is cancelled, FileName is empty and the current logo stays.
         If OpenFileDialog1.FileName <> "" Then
+            Dim oldImage As Image = PictureBox1.Image
             Try
-                PictureBox1.Image = Image.FromFile(OpenFileDialog1.FileName)
+                Using fileImage As Image = Image.FromFile(OpenFileDialog1.FileName)
+                    PictureBox1.Image = New Bitmap(fileImage)
+                End Using
             Catch ex As Exception
                 ' A file that cannot be read as an image clears the logo.
                 PictureBox1.Image = Nothing
             End Try
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
         End If
 
