@@ -36,17 +36,23 @@ Public Class FrmAddEditLeaveType
             yl = 0.0
             cf = 0.0
             Try
-                ' A blank or non-numeric entry leaves cf at 0.0, so the save goes ahead with a
-                ' zero carry-forward limit.
+                ' A blank entry leaves cf at 0.0; any other entry that does not convert is
+                ' reported and the save does not go ahead.
                 cf = CType(TxtBxCFLimit.Text, Double)
             Catch ex As Exception
-
+                If TxtBxCFLimit.Text.Trim <> "" Then
+                    MessageBox.Show("Carry Forward Limit must be a number", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
             End Try
             Try
-                ' A blank or unparsable yearly limit is likewise saved as 0.0.
+                ' A blank yearly limit is likewise saved as 0.0; an unparsable one is reported.
                 yl = CType(TxtBxYearLimit.Text, Double)
             Catch ex As Exception
-
+                If TxtBxYearLimit.Text.Trim <> "" Then
+                    MessageBox.Show("Yearly Limit must be a number", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
             End Try
 
             cMaster.AddEditLeaveType(Me.TxtBxType.Text.Replace("'", "").Replace("#", "@123456"), txtLeaveTypeCode.Text.Replace("'", "").Replace("#", "@123456"), Me.TxtBxDesp.Text.Replace("'", "").Replace("#", "@123456"), cf, yl, bPaidLeave, Me.LeaveTypeId, bErr)

@@ -117,6 +117,39 @@ Public Class MasterTests
         AddEditDelete(New FrmLeaveTypes, "LeaveType", "BtnSave", "TxtBxType", "txtLeaveTypeCode", Unique("C"))
     End Sub
 
+    ' Text in a limit or grace-time box is refused and the dialog stays open, where it was saved as 0;
+    ' Flex Punch chosen after Single Punch opens the half-day and absent boxes again.
+    <Fact>
+    Public Sub TextInNumberBoxesIsRefused()
+        Dim name As String = Unique("MT")
+        Using frm As New FrmLeaveTypes
+            frm.Show()
+            Click(frm, "btnAdd", Sub(d)
+                                     TypeInto(d, "TxtBxType", name, "txtLeaveTypeCode", Unique("C"), "TxtBxYearLimit", "ten")
+                                     Find(Of Button)(d, "BtnSave").PerformClick()
+                                     Assert.Equal(DialogResult.None, d.DialogResult)
+                                     Fill("BtnSave", "TxtBxYearLimit", "12")(d)
+                                 End Sub)
+            Assert.Equal(12, CDbl(JobScreens.Sql("select YearlyLimit from LeaveTypes where LeaveType = ?", name)))
+            Pick(frm, "LeaveType", name)
+            Click(frm, "btnDelete")
+        End Using
+        Using frm As New FrmAttendanceRules
+            frm.Show()
+            Click(frm, "btnAdd", Sub(d)
+                                     TypeInto(d, "TxtBxName", name, "txtLateGraceTime", "abc")
+                                     Find(Of Button)(d, "BtnSave").PerformClick()
+                                     Assert.Equal(DialogResult.None, d.DialogResult)
+                                     Dim formula As ComboBox = Find(Of ComboBox)(d, "cmbAttendanceFormula")
+                                     formula.SelectedItem = "Single Punch"
+                                     formula.SelectedItem = "Flex Punch"
+                                     Assert.True(Find(Of TextBox)(d, "txtHalfDayMins").Enabled)
+                                     d.DialogResult = DialogResult.Cancel
+                                 End Sub)
+            Assert.DoesNotContain(name, Column(frm, "AttendanceRule"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub AttendanceRulesAddEditDelete()
         AddEditDelete(New FrmAttendanceRules, "AttendanceRule", "BtnSave", "TxtBxName")
