@@ -15,7 +15,7 @@ Public Class FrmAddEditRole
         ' it is a list like "chkDeviceManager;chkShiftScheduling;".
         If Permissions = "MainAdmin" Then
             chkMainAdmin.Checked = True
-        Else
+        ElseIf RoleId <> 0 OrElse Permissions <> "" Then
             chkMainAdmin.Checked = False
             LoadPermissions()
         End If
@@ -29,7 +29,10 @@ Public Class FrmAddEditRole
                 Dim chkArray() As String = PermissionsArray(index).Split(";")
                 ' Saved tokens are checkbox Names, so renaming a checkbox stops saved roles from
                 ' ticking it.
-                CType(Me.Controls.Find(chkArray(0), True)(0), CheckBox).Checked = True
+                Dim foundControls() As Control = Me.Controls.Find(chkArray(0), True)
+                If foundControls.Length > 0 Then
+                    CType(foundControls(0), CheckBox).Checked = True
+                End If
             End If
         Next
 
