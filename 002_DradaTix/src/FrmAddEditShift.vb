@@ -207,8 +207,8 @@ Public Class FrmAddEditShift
             chkNightShift.Enabled = True
             chkBreak1.Enabled = True
             chkBreak2.Enabled = True
-            grpBreak1.Enabled = True
-            grpBreak2.Enabled = True
+            grpBreak1.Enabled = chkBreak1.Checked
+            grpBreak2.Enabled = chkBreak2.Checked
             TimePickerST.Enabled = True
             TimePickerET.Enabled = True
 
