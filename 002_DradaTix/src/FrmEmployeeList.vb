@@ -105,6 +105,10 @@ Public Class FrmEmployeeList
         PageSize = 100
         Try
             PageSize = CInt(txtPageSize.Text)
+            If PageSize = 0 Then
+                PageSize = 100
+                txtPageSize.Text = 100
+            End If
         Catch ex As Exception
             txtPageSize.Text = 100
         End Try
@@ -280,9 +284,9 @@ Public Class FrmEmployeeList
         ' the label reads "201 to 250".
         firstRowOfCurrentPage = (PageSize * (PageNumber - 1)) + 1
         If firstRowOfCurrentPage > TotalRecords Then
-            firstRowOfCurrentPage = TotalPages
+            firstRowOfCurrentPage = If(DataGridView1.RowCount = 0, 0, TotalRecords - DataGridView1.RowCount + 1)
         End If
-        lblPage.Text = "Displaying " & firstRowOfCurrentPage & " to " & (firstRowOfCurrentPage - 1 + DataGridView1.RowCount) & " of " & TotalRecords & " records"
+        lblPage.Text = "Displaying " & firstRowOfCurrentPage & " to " & If(firstRowOfCurrentPage = 0, 0, firstRowOfCurrentPage - 1 + DataGridView1.RowCount) & " of " & TotalRecords & " records"
 
         btnFirst.Enabled = True
         btnPrev.Enabled = True
