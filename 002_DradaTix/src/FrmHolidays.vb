@@ -67,7 +67,11 @@ Public Class FrmHolidays
             DataGridView.Columns("HolidayDate").HeaderText = "Holiday Date"
             DataGridView.Columns("HolidayDate").DefaultCellStyle.Format = "dd-MMM-yyyy"
         Catch ex As Exception
-            MessageBox.Show("Please add holiday group first.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If drpHolidayGroup.SelectedValue Is Nothing Then
+                MessageBox.Show("Please add holiday group first.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Else
+                MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         End Try
     End Sub
 
@@ -92,6 +96,7 @@ Public Class FrmHolidays
         If dlgResut = Windows.Forms.DialogResult.OK Or dlgResut = Windows.Forms.DialogResult.Yes Then
             LoadDataGrid(objFrm.HolidayId)
         End If
+        objFrm.Dispose()
 
     End Sub
 
@@ -112,6 +117,7 @@ Public Class FrmHolidays
             If dlgResut = Windows.Forms.DialogResult.OK Or dlgResut = Windows.Forms.DialogResult.Yes Then
                 LoadDataGrid(objFrm.HolidayId)
             End If
+            objFrm.Dispose()
         End If
     End Sub
 
