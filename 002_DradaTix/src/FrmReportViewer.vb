@@ -21,8 +21,8 @@ Public Class FrmReportViewer
     ''' zoom.
     ''' </summary>
     Private Sub ReportViewer1_RenderingComplete(ByVal sender As Object, ByVal e As Microsoft.Reporting.WinForms.RenderingCompleteEventArgs) Handles ReportViewer1.RenderingComplete
-        Me.ReportViewer1.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
-        Me.ReportViewer1.ZoomMode = Microsoft.Reporting.WinForms.ZoomMode.Percent
-        Me.ReportViewer1.ZoomPercent = 100
+        If Me.ReportViewer1.DisplayMode <> Microsoft.Reporting.WinForms.DisplayMode.PrintLayout Then Me.ReportViewer1.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
+        If Me.ReportViewer1.ZoomMode <> Microsoft.Reporting.WinForms.ZoomMode.Percent Then Me.ReportViewer1.ZoomMode = Microsoft.Reporting.WinForms.ZoomMode.Percent
+        If Me.ReportViewer1.ZoomPercent <> 100 Then Me.ReportViewer1.ZoomPercent = 100
     End Sub
 End Class

@@ -47,8 +47,11 @@ Namespace Microsoft.Reporting.WinForms
             End Set
         End Property
 
-        ' The grid view has one layout, so the display mode changes nothing.
+        ' The grid view has one layout, so the display mode is only kept.
+        Public ReadOnly Property DisplayMode() As DisplayMode
+
         Public Sub SetDisplayMode(ByVal mode As DisplayMode)
+            _DisplayMode = mode
         End Sub
 
         ' Drops the report, its data sources and parameters, and clears the view.
@@ -128,6 +131,7 @@ Namespace Microsoft.Reporting.WinForms
     End Class
 
     Public Enum DisplayMode
+        Normal
         PrintLayout
     End Enum
 
