@@ -132,10 +132,12 @@ Public Class MDIParent
             Me.AdminToolStripMenuItem.Enabled = False
         End If
 
-        ' Only the Manage menu item is disabled here. The toolbar Device Manager button and the
-        ' panel attendance button call the same handler without going through this check.
+        ' The Manage menu item, the toolbar Device Manager button and the panel attendance button
+        ' all open the same handler, so all three are disabled here.
         If LoggedInUserPermissions.Contains("chkDeviceManager") = False Then
             Me.tsDeviceManager.Enabled = False
+            Me.ToolStripDeviceManager.Enabled = False
+            Me.btnAttendance.Enabled = False
         End If
 
         If LoggedInUserPermissions.Contains("chkImportEmployeeRecords") = False Then

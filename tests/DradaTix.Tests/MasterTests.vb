@@ -333,6 +333,10 @@ Public Class MasterTests
                     Dim Menu = Function(Name As String) CType(GetType(MDIParent).GetProperty(Name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(mdi), ToolStripItem)
                     Assert.True(Menu("MastersMenu").Enabled)
                     Assert.False(Menu("AdminToolStripMenuItem").Enabled)
+                    ' Without Device Manager, neither its toolbar button nor the panel's attendance
+                    ' button opens it.
+                    Assert.False(Menu("ToolStripDeviceManager").Enabled)
+                    Assert.False(Find(Of Button)(mdi, "btnAttendance").Enabled)
                 End Using
             Finally
                 Permissions.SetValue(Nothing, Before)
