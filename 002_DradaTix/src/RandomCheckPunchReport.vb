@@ -17,8 +17,10 @@ Public Class RandomCheckPunchReport
         ' SelectedIndexChanged, and the department load then needs SelectedValue to be the
         ' CompanyId.
         cmbCompanies.DataSource = ds.Tables(0)
-        ' Throws if the user has no companies, since index 0 then does not exist.
-        cmbCompanies.SelectedIndex = 0
+        ' Skipped if the user has no companies, since index 0 then does not exist.
+        If cmbCompanies.Items.Count > 0 Then
+            cmbCompanies.SelectedIndex = 0
+        End If
     End Sub
 
     Private Sub cmbCompanies_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCompanies.SelectedIndexChanged
