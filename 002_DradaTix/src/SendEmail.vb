@@ -14,6 +14,8 @@ Public Class SendEmail
     End Sub
 
     Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend.Click
+        Dim message As MailMessage = Nothing
+        Dim smtp As SmtpClient = Nothing
         Try
             Dim System As New SystemUsersManagement
             Dim changepassUser As New DataSet
@@ -22,7 +24,7 @@ Public Class SendEmail
 
             ' The sender address comes from the first row of the user details; no row or a missing
             ' file raises an error shown below.
-            Dim message As New MailMessage(changepassUser.Tables(0).Rows(0)("Email").ToString, txtToEmail.Text, txtSubject.Text, txtContent.Text)
+            message = New MailMessage(changepassUser.Tables(0).Rows(0)("Email").ToString, txtToEmail.Text, txtSubject.Text, txtContent.Text)
             If txtCCMail.Text.Trim <> "" Then
                 message.CC.Add(txtCCMail.Text)
             End If
@@ -33,7 +35,7 @@ Public Class SendEmail
             ' the report file before the dialog is shown.
             message.Attachments.Add(New Attachment(LinkLabel1.Text))
 
-            Dim smtp As New SmtpClient
+            smtp = New SmtpClient
 
            
             If changepassUser.Tables(0).Rows(0)("EnableSSL") = 1 Then
@@ -64,6 +66,9 @@ Public Class SendEmail
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' Leaves the dialog open after a failure so the user can retry.
             Exit Sub
+        Finally
+            If message IsNot Nothing Then message.Dispose()
+            If smtp IsNot Nothing Then smtp.Dispose()
         End Try
 
         DialogResult = Windows.Forms.DialogResult.OK
