@@ -66,6 +66,11 @@ Public Class WebCamera
         Me.Close()
     End Sub
 
+    Private Sub WebCamera_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        ' A preview that is still running holds the driver; release it when the dialog closes.
+        If Not btnStart.Enabled Then ClosePreviewWindow()
+    End Sub
+
     Private Sub WebCamera_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PictureBoxPic.Image = Nothing
         ' Capture stays off until a preview has connected.
@@ -181,6 +186,7 @@ Public Class WebCamera
 
         Dim graphicsObject As Graphics = Graphics.FromImage(outputBitmap)
         graphicsObject.DrawImage(inputBitmap, 0, 0, outputBitmap.Width, outputBitmap.Height)
+        graphicsObject.Dispose()
 
         Return outputBitmap
     End Function
