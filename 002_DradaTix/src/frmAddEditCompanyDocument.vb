@@ -50,15 +50,25 @@ Public Class frmAddEditCompanyDocument
         ' Only a new document reads bytes from disk. When editing, File already holds the stored
         ' bytes from LoadDocumentDetails, and txtFileName holds just the stored name.
         If CompanyDocumentId = 0 Then
-            File = System.IO.File.ReadAllBytes(txtFileName.Text)
+            Try
+                File = System.IO.File.ReadAllBytes(txtFileName.Text)
+            Catch ex As Exception
+                MessageBox.Show("The file could not be read.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End Try
         End If
 
         Dim DocumentDate As Date = "1900-01-01"
 
         Try
-            ' Empty or unparseable text leaves DocumentDate at 1900-01-01. The text is converted
-            ' using the current culture.
-            DocumentDate = DTDocumentDate.Text
+            ' Empty or unparseable text leaves DocumentDate at 1900-01-01. Text in the dd/MMM/yyyy
+            ' form is read with invariant month names; other text uses the current culture.
+            Dim PickedDate As Date
+            If Date.TryParseExact(DTDocumentDate.Text, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, PickedDate) Then
+                DocumentDate = PickedDate
+            Else
+                DocumentDate = DTDocumentDate.Text
+            End If
         Catch ex As Exception
 
         End Try

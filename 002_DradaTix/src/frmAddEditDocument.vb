@@ -71,7 +71,12 @@ Public Class frmAddEditDocument
         If EmployeeDocumentId = 0 Then
             ' Only a new document reads the chosen file. When editing, File keeps the bytes loaded
             ' from the store.
-            File = IO.File.ReadAllBytes(txtFileName.Text)
+            Try
+                File = IO.File.ReadAllBytes(txtFileName.Text)
+            Catch ex As Exception
+                MessageBox.Show("The file could not be read.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End Try
         End If
         Dim documentDate As Date
         ' 1 Jan 1900 stands for no date. Blank or unparseable text keeps it, and

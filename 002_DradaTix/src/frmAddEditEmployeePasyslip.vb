@@ -50,7 +50,12 @@ Public Class frmAddEditEmployeePasyslip
         Dim FileName = IO.Path.GetFileName(txtFileName.Text).Replace("'", "").Replace("#", "@123456")
         If EmployeePayslipId = 0 Then
             ' Only new payslips are read from disk. Edits resend the bytes loaded earlier.
-            File = IO.File.ReadAllBytes(txtFileName.Text)
+            Try
+                File = IO.File.ReadAllBytes(txtFileName.Text)
+            Catch ex As Exception
+                MessageBox.Show("The file could not be read.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End Try
         End If
         Dim Status As Integer
         Dim DocumentDate = CDate("1900-01-01")

@@ -102,7 +102,12 @@ Public Class frmUploadEmployeePayslip
         If EmployeeDocumentId = 0 Then
             ' Bytes are read from disk only for a new document. Otherwise File keeps whatever it
             ' already held.
-            File = System.IO.File.ReadAllBytes(txtFileName.Text)
+            Try
+                File = System.IO.File.ReadAllBytes(txtFileName.Text)
+            Catch ex As Exception
+                MessageBox.Show("The file could not be read.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End Try
         End If
         FileDate = CDate("1900-01-01")
         ' The payslip is keyed to the first day of the chosen month, such as 2024-03-01.
