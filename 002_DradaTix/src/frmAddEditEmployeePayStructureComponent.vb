@@ -10,13 +10,14 @@ Public Class frmAddEditEmployeePayStructureComponent
         Dim objEmployeePayStructureComponent As New FentaTec.EmployeeManagement
         Dim Amount As Double = Val(0)
 
-        ' If the text does not convert to a number, the error is ignored and Amount stays 0, which
-        ' is still saved.
+        ' If the text does not convert to a number, the user is told and nothing is saved.
         Try
             Amount = CDbl(txtAmount.Text.Replace("'", "").Replace("#", "@123456"))
 
         Catch ex As Exception
-
+            MsgBox("Please enter a valid amount.", MsgBoxStyle.Exclamation)
+            txtAmount.Focus()
+            Exit Sub
         End Try
 
         objEmployeePayStructureComponent.EditEmployeePayStructureComponent(Amount, EmployeePayStructureId, PayRollComponentId, EmployeePayStructureComponentId, SystemUserId)
