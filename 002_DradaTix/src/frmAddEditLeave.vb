@@ -29,7 +29,7 @@ Public Class frmAddEditLeave
 
             ' Approval date 1900-01-01 marks a record with no approval date, so it is shown as a
             ' blank box.
-            If CType(txtApprovedDate.Text, Date) = CType("1900-01-01", Date) Then
+            If CType(ds.Tables(0).Rows(0).Item("Approveddate"), Date).Date = CType("1900-01-01", Date) Then
                 txtApprovedDate.Text = ""
             End If
         End If
@@ -97,7 +97,7 @@ Public Class frmAddEditLeave
             objMasters.CheckIsFreezed(d.ToString("yyyy-MM-dd"), AttendanceFreezeYear)
             If AttendanceFreezeYear = 1 Then
                 MessageBox.Show("Can't add/edit Leave record for the day " & d.ToString("dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " as attendance is already freezed.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                Return 0
+                Return 1
             End If
             d = d.AddDays(1)
         Loop
@@ -105,9 +105,12 @@ Public Class frmAddEditLeave
         'Setting Approved Date to blank
         Dim ApprovedDate As Date = CType("1900-01-01", Date)
         Try
-            ApprovedDate = CType(txtApprovedDate.Text.Replace("'", "").Replace("#", "@123456"), String)
+            If txtApprovedDate.Text.Trim() <> "" AndAlso Not Date.TryParseExact(txtApprovedDate.Text.Trim(), "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, ApprovedDate) Then
+                ApprovedDate = CType(txtApprovedDate.Text.Replace("'", "").Replace("#", "@123456"), String)
+            End If
         Catch ex As Exception
-
+            MessageBox.Show("Approved date is not a valid date.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return 1
         End Try
 
 
