@@ -28,7 +28,7 @@ Public Class frmAddEditOnDuty
             txtReason.Text = dsEmployeeOnDutyDetails.Tables(0).Rows(0)("Reason")
             txtRemark.Text = dsEmployeeOnDutyDetails.Tables(0).Rows(0)("Remark")
             ' 1900-01-01 is the stored value for "no approved date" and is shown as blank.
-            If CDate(txtApprovedDate.Text) = CDate("1900-01-01") Then
+            If Date.ParseExact(txtApprovedDate.Text, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture) = CDate("1900-01-01") Then
                 txtApprovedDate.Text = ""
             End If
         End If
@@ -71,15 +71,20 @@ Public Class frmAddEditOnDuty
             objMaster.CheckIsFreezed(loopFDate.ToString("yyyy-MM-dd"), IsFreezed)
             If IsFreezed = 1 Then
                 MessageBox.Show("Can't add/edit OD record for the day " & loopFDate.ToString("dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " as attendance is already freezed.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                Return 0
+                Return 1
             End If
             loopFDate = loopFDate.AddDays(1)
         End While
 
         ' Stays 1900-01-01 when the text is blank or cannot be parsed.
         Dim ApprovedDate As Date = "1900-01-01"
+        Dim PickedDate As Date
         Try
-            ApprovedDate = CDate(txtApprovedDate.Text.Replace("'", "").Replace("#", "@123456"))
+            If Date.TryParseExact(txtApprovedDate.Text, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, PickedDate) Then
+                ApprovedDate = PickedDate
+            Else
+                ApprovedDate = CDate(txtApprovedDate.Text.Replace("'", "").Replace("#", "@123456"))
+            End If
         Catch ex As Exception
         End Try
         Dim ErrorCode As Integer = 0
