@@ -54,7 +54,7 @@ Public Class frmAddEditPaySlip
                 ' The cell value is compared to an Integer without conversion.
                 If DGVPayableComponents.Rows(i).Cells("EmployeePayslipComponentId").Value = selectedId Then
                     DGVPayableComponents.Rows(i).Selected = True
-                    Exit Sub
+                    Exit While
                 Else
                     DGVPayableComponents.Rows(i).Selected = False
                 End If
@@ -90,7 +90,7 @@ Public Class frmAddEditPaySlip
             While i < DGVDeductionComponents.Rows.Count
                 If DGVDeductionComponents.Rows(i).Cells("EmployeePayslipComponentId").Value = selectedId Then
                     DGVDeductionComponents.Rows(i).Selected = True
-                    Exit Sub
+                    Exit While
                 Else
                     DGVDeductionComponents.Rows(i).Selected = False
                 End If

@@ -143,7 +143,7 @@ Partial Public Class frmEditEmployee
             Do While _i < DGVLeaveSummary.Rows.Count
                 If DGVLeaveSummary.Rows(_i).Cells("EmployeeLeaveTypeId").Value = selectedId Then
                     DGVLeaveSummary.Rows(_i).Selected = True
-                    Exit Sub
+                    Exit Do
                 Else
                     DGVLeaveSummary.Rows(_i).Selected = False
                 End If
