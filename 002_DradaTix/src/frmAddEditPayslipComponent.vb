@@ -14,6 +14,7 @@ Public Class frmAddEditPayslipComponent
             amount = (txtAmount.Text.Replace("'", "").Replace("#", "@123456"))
             EmployeeMgt.EditEmployeePayslipComponent(amount, EmployeePaySlipId, PayrollComponentId, EmployeePaySlipComponentId, SystemUserId)
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message, Me.Text, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
             Exit Sub
         End Try
         ' OK is reached only after the save succeeds.
