@@ -33,7 +33,7 @@ Public Class frmAddEditPunchLog
         objMaster.CheckIsFreezed(DTPickerLogDate.Value.ToString("yyyy-MM-dd"), IsFreezed)
         If IsFreezed = 1 Then
             MessageBox.Show("Can't add/edit punch record for the day " & DTPickerLogDate.Value.ToString("dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " as attendance is already freezed.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Return 0
+            Return -1
         End If
         Dim ErrorCode As Integer = 0
 
