@@ -3,7 +3,9 @@ Imports FentaTec
 Public Class frmCalculateAttendance
 
     Public SystemUserId As Integer
+    Private _IsCalculating As Boolean
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        If _IsCalculating Then Exit Sub
         Dim _Ds As New DataSet
         Dim _CompanyId As Integer = cmbCompanies.SelectedValue
         Dim _FromDate, _ToDate, _TempDate As Date
@@ -70,6 +72,8 @@ Public Class frmCalculateAttendance
         _StartTime = Now
         _CurrentTime = Now
 
+        _IsCalculating = True
+        Try
         While LoopVariable < _TotalRows
             Dim _Fdate, _Tdate As Date
             _Fdate = _FromDate
@@ -90,6 +94,9 @@ Public Class frmCalculateAttendance
             Label3.Text = DateDiff(DateInterval.Second, _StartTime, _CurrentTime) & " Seconds"
             Application.DoEvents()
         End While
+        Finally
+            _IsCalculating = False
+        End Try
 
         _Seconds = DateDiff(DateInterval.Second, _StartTime, _CurrentTime) + 1
         If _Seconds <> "1" Then

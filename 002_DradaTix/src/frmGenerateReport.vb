@@ -774,11 +774,13 @@ Partial Public Class frmGenerateReport
             If IsFreezed = 0 Then objMasters.CheckIsFreezed(EndDate.ToString("yyyy-MM-dd"), IsFreezed)
             If IsFreezed = 0 Then
                 Dim EmployeeCount As Integer = AttendanceDataSet.Tables("Employees").Rows.Count
+                OK_Button.Enabled = False
                 For Row As Integer = 0 To EmployeeCount - 1
                     lblStatus.Text = "Calculating attendance: " & (Row + 1) & " of " & EmployeeCount
                     Application.DoEvents()
                     objAttendanceManagement.CalculateEmployeeAttendance(CInt(AttendanceDataSet.Tables("Employees").Rows(Row)("Id")), AttendanceDataSet, StartDate, EndDate, False, True)
                 Next
+                OK_Button.Enabled = True
             End If
             lblStatus.Text = ""
         End If
