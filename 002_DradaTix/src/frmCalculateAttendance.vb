@@ -125,7 +125,7 @@ Public Class frmCalculateAttendance
         cmbCompanies.DisplayMember = "CompanyName"
         cmbCompanies.ValueMember = "CompanyId"
         cmbCompanies.DataSource = _Ds.Tables(0)
-        cmbCompanies.SelectedIndex = 0
+        If cmbCompanies.Items.Count > 0 Then cmbCompanies.SelectedIndex = 0
         DTFromDate.Value = Now.ToString("yyyy-MM-01")
         DTToDate.Value = Now
     End Sub

@@ -41,8 +41,8 @@ Public Class frmCalculatePayroll
         cmbCompanies.DisplayMember = "CompanyName"
         cmbCompanies.ValueMember = "CompanyId"
         cmbCompanies.DataSource = CompaniesDataset.Tables(0)
-        ' Throws if the user has no companies.
-        cmbCompanies.SelectedIndex = 0
+        ' Left unselected if the user has no companies.
+        If cmbCompanies.Items.Count > 0 Then cmbCompanies.SelectedIndex = 0
 
         Dim Utilities As New Utilities
         Dim dtMonthList As New DataTable

@@ -21,8 +21,8 @@ Public Class frmExportEmployeeListCSV
         cmbCompany.DisplayMember = "CompanyName"
         cmbCompany.ValueMember = "CompanyId"
         cmbCompany.DataSource = dsCompany.Tables(0)
-        ' Requires at least one company row; an empty table makes this assignment throw.
-        cmbCompany.SelectedIndex = 0
+        ' Left unselected if the user has no companies.
+        If cmbCompany.Items.Count > 0 Then cmbCompany.SelectedIndex = 0
 
         loadListBox()
         updateButtons()

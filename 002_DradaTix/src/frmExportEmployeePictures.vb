@@ -86,7 +86,7 @@ Public Class frmExportEmployeePictures
         Me.cmbCompany.ValueMember = "CompanyId"
         Me.cmbCompany.DataSource = ds.Tables(0)
         ' Selecting a company raises SelectedIndexChanged, which loads that company's departments.
-        Me.cmbCompany.SelectedIndex = 0
+        If Me.cmbCompany.Items.Count > 0 Then Me.cmbCompany.SelectedIndex = 0
     End Sub
 
     Private Sub cmbCompany_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCompany.SelectedIndexChanged

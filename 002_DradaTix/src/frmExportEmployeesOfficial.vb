@@ -13,7 +13,7 @@ Public Class frmExportEmployeesOfficial
         cmbCompany.DisplayMember = "CompanyName"
         cmbCompany.ValueMember = "CompanyId"
         cmbCompany.DataSource = ds.Tables(0)
-        cmbCompany.SelectedIndex = 0
+        If cmbCompany.Items.Count > 0 Then cmbCompany.SelectedIndex = 0
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click

@@ -15,9 +15,8 @@ Public Class frmExportEmployeesPersonal
         cmbCompany.ValueMember = "CompanyId"
         cmbCompany.DataSource = objDS.Tables(0)
 
-        ' Assumes GetCompanies returns at least one company; setting SelectedIndex to 0 on an
-        ' empty list throws.
-        cmbCompany.SelectedIndex = 0
+        ' Left unselected if the user has no companies.
+        If cmbCompany.Items.Count > 0 Then cmbCompany.SelectedIndex = 0
 
     End Sub
 

@@ -191,8 +191,8 @@ Public Class frmGenerateEmployeeDetails
         cmbCompanies.DisplayMember = "CompanyName"
         cmbCompanies.ValueMember = "CompanyId"
         cmbCompanies.DataSource = ds.Tables(0)
-        ' An empty company list makes this line throw.
-        cmbCompanies.SelectedIndex = 0
+        ' Left unselected if the user has no companies.
+        If cmbCompanies.Items.Count > 0 Then cmbCompanies.SelectedIndex = 0
     End Sub
 
     Private Sub cmbCompanies_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCompanies.SelectedIndexChanged

@@ -831,8 +831,8 @@ Partial Public Class frmGenerateReport
         cmbCompanies.DisplayMember = "CompanyName"
         cmbCompanies.ValueMember = "CompanyId"
         cmbCompanies.DataSource = dsCompanies.Tables(0)
-        ' If GetCompanies returns no rows, setting index 0 throws ArgumentOutOfRangeException.
-        cmbCompanies.SelectedIndex = 0
+        ' Left unselected if the user has no companies.
+        If cmbCompanies.Items.Count > 0 Then cmbCompanies.SelectedIndex = 0
         ' This runs after the company is bound so the report list matches the ReportType the
         ' caller set.
         LoadDailyReportSelect()

@@ -18,7 +18,7 @@ Public Class frmImportEmployeesCSV
         cmbCompany.DataSource = ds.Tables(0)
         ' This selection triggers cmbCompany_SelectedIndexChanged, which loads that company's
         ' departments.
-        cmbCompany.SelectedIndex = 0
+        If cmbCompany.Items.Count > 0 Then cmbCompany.SelectedIndex = 0
     End Sub
 
     ''' <summary>

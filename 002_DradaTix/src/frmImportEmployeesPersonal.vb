@@ -16,9 +16,8 @@ Public Class frmImportEmployeesPersonal
         cmbCompany.DisplayMember = "CompanyName"
         cmbCompany.ValueMember = "CompanyId"
         cmbCompany.DataSource = dscompany.Tables(0)
-        ' Setting index 0 needs at least one company in the returned table; an empty table makes
-        ' this line throw.
-        cmbCompany.SelectedIndex = 0
+        ' Left unselected if the user has no companies.
+        If cmbCompany.Items.Count > 0 Then cmbCompany.SelectedIndex = 0
 
         ' The columns match what the error dialog expects: id, name, SL number and a status or
         ' exception text.

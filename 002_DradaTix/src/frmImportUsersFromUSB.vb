@@ -27,7 +27,7 @@ Public Class frmImportUsersFromUSB
         ' SelectedIndexChanged raised by binding finds CompanyId in SelectedValue rather than a
         ' row object.
         cmbCompany.DataSource = dsCompanys.Tables(0)
-        cmbCompany.SelectedIndex = 0
+        If cmbCompany.Items.Count > 0 Then cmbCompany.SelectedIndex = 0
 
         LblStatus.Text = ""
 

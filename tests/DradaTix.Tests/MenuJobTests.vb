@@ -249,6 +249,28 @@ Public Class MenuJobTests
         Assert.Equal(#1/1/3000#, JobScreens.Sql("select DOR from Employees where EmployeeId = ?", code))
     End Sub
 
+    ' A user whose company access names no company still opens the screens that list companies.
+    <Fact>
+    Public Sub CompanyScreensOpenForAUserWithoutCompanies()
+        Dim main As Type = GetType(DradaTix.MDIParent).Assembly.GetType("DradaTix.MainModule")
+        Dim userId As Integer = JobScreens.Sql("insert into SystemUsers (UserName, Password, RoleId, CompanyAccess) values (?, '', 1, '0;')", "NoCo" & TestData.NewCode())
+        main.GetField("LoggedInUserId").SetValue(Nothing, userId)
+        Try
+            For Each frm As Form In New Form() {New DradaTix.frmCalculatePayroll With {.SystemUserId = userId}, New DradaTix.frmCalculateAttendance With {.SystemUserId = userId},
+                                                New DradaTix.frmGenerateReport, New DradaTix.frmExportEmployeesOfficial, New DradaTix.frmExportEmployeesPersonal,
+                                                New DradaTix.frmExportEmployeeListCSV, New DradaTix.frmExportEmployeePictures, New DradaTix.frmImportUsersFromUSB,
+                                                New DradaTix.frmImportEmployeesCSV, New DradaTix.frmImportEmployeesPersonal, New DradaTix.frmImportEmployeesOfficial}
+                Using frm
+                    JobScreens.WithDialogs(Sub() frm.Show())
+                    Assert.Equal(-1, JobScreens.Find(Of ComboBox)(frm, If(frm.Controls.Find("cmbCompanies", True).Length > 0, "cmbCompanies", "cmbCompany")).SelectedIndex)
+                End Using
+            Next
+        Finally
+            main.GetField("LoggedInUserId").SetValue(Nothing, 1)
+            JobScreens.Sql("delete from SystemUsers where SystemUserId = ?", userId)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CsvExportWritesTheChosenFields()
         Dim code As String = TestData.NewCode()
