@@ -46,7 +46,7 @@ Public Class frmDeviceSelection
         strDevIp = txtDevIp.Text.Replace("'", "").Replace("#", "@123456")
         strDevLoc = txtDevLocation.Text.Replace("'", "").Replace("#", "@123456")
         strDevSlNo = txtDevSlNo.Text.Replace("'", "").Replace("#", "@123456")
-        objDeviceManagement.GetDeviceList(objDs, CInt(strDevName), strDevIp, strDevSlNo, strDevLoc, "", "", "")
+        objDeviceManagement.GetDeviceList(objDs, 0, "", "", strDevName, strDevIp, strDevSlNo, strDevLoc)
         ' Every column name used below must be in the returned table, or the lookup fails when
         ' setting its properties.
         DataGridView1.DataSource = objDs.Tables(0)
