@@ -72,5 +72,6 @@ Public Class frmEditAttendanceLog
         If (DialogResult = System.Windows.Forms.DialogResult.OK) Or (DialogResult = System.Windows.Forms.DialogResult.Yes) Then
             DTPickerDate.Text = frm.currentDate.ToString("dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
         End If
+        frm.Dispose()
     End Sub
 End Class
