@@ -249,7 +249,7 @@ Partial Public Class frmEditEmployee
         End Try
         Try
             txtDOR.Text = CDate(_ds.Tables(0).Rows(0).Item("DOR")).ToString("dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
-            If txtDOR.Text = "01/Jan/3000" Or txtDOR.Text = "1900-01-01" Then txtDOR.Text = ""
+            If txtDOR.Text = "01/Jan/3000" Or txtDOR.Text = "01/Jan/1900" Then txtDOR.Text = ""
         Catch ex As Exception
             txtDOR.Text = ""
         End Try
