@@ -37,12 +37,12 @@ Public Class frmAddEmployee
         Try
             DOJ = CDate(txtDOJ.Text)
         Catch ex As Exception
-
+            If Not DateTime.TryParseExact(txtDOJ.Text.Trim, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, DOJ) Then DOJ = CDate("1900-01-01")
         End Try
         Try
             DOC = CDate(txtDOC.Text)
         Catch ex As Exception
-
+            If Not DateTime.TryParseExact(txtDOC.Text.Trim, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, DOC) Then DOC = CDate("1900-01-01")
         End Try
 
         ' rdlMale starts checked, so EmployeeSex is always M or F.
@@ -62,10 +62,10 @@ Public Class frmAddEmployee
         objEmployee.ShiftId = 0
         objEmployee.AttendanceRuleId = 0
         ' Dates are sent as text with the time zeroed, for example 1900-01-01 00:00:00.
-        objEmployee.DOJ = DOJ.ToString("yyyy-MM-dd 00:00:00")
-        objEmployee.DOC = DOC.ToString("yyyy-MM-dd 00:00:00")
-        objEmployee.DOR = DOR.ToString("yyyy-MM-dd 00:00:00")
-        objEmployee.DOB = DOB.ToString("yyyy-MM-dd 00:00:00")
+        objEmployee.DOJ = DOJ.ToString("yyyy-MM-dd 00:00:00", System.Globalization.CultureInfo.InvariantCulture)
+        objEmployee.DOC = DOC.ToString("yyyy-MM-dd 00:00:00", System.Globalization.CultureInfo.InvariantCulture)
+        objEmployee.DOR = DOR.ToString("yyyy-MM-dd 00:00:00", System.Globalization.CultureInfo.InvariantCulture)
+        objEmployee.DOB = DOB.ToString("yyyy-MM-dd 00:00:00", System.Globalization.CultureInfo.InvariantCulture)
         objEmployee.AuthenticationMode = "Card/Finger/Face"
         objEmployee.RecordStatus = 1
         objEmployeeManagement.AddEmployee(objEmployee, Id, ErrFlag, SystemUserId)

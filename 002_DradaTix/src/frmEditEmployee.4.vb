@@ -323,7 +323,9 @@ Partial Public Class frmEditEmployee
             Try
                 ' Every upload is resized to 120 by 140 before display. An unreadable file shows
                 ' the error and keeps the previous picture.
-                PictureBoxPic.Image = wc.ResizeImage(Bitmap.FromFile(fDialog.FileName), 120, 140)
+                Using srcImage As Image = Bitmap.FromFile(fDialog.FileName)
+                    PictureBoxPic.Image = wc.ResizeImage(srcImage, 120, 140)
+                End Using
             Catch ex As Exception
                 MessageBox.Show("Unbale to load image.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
@@ -438,20 +440,23 @@ Partial Public Class frmEditEmployee
         Try
             dojDate = CDate(txtDOJ.Text)
         Catch ex As Exception
+            If Not DateTime.TryParseExact(txtDOJ.Text.Trim, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, dojDate) Then dojDate = CDate("1900-01-01")
         End Try
         Try
             docDate = CDate(txtDOC.Text)
         Catch ex As Exception
+            If Not DateTime.TryParseExact(txtDOC.Text.Trim, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, docDate) Then docDate = CDate("1900-01-01")
         End Try
         Try
             dorDate = CDate(txtDOR.Text)
         Catch ex As Exception
+            If Not DateTime.TryParseExact(txtDOR.Text.Trim, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, dorDate) Then dorDate = CDate("3000-01-01")
         End Try
         ' Only the date part is kept. The time is written as literal zeros in "yyyy-MM-dd
         ' 00:00:00" form.
-        objEmployee.DOJ = dojDate.ToString("yyyy-MM-dd 00:00:00")
-        objEmployee.DOC = docDate.ToString("yyyy-MM-dd 00:00:00")
-        objEmployee.DOR = dorDate.ToString("yyyy-MM-dd 00:00:00")
+        objEmployee.DOJ = dojDate.ToString("yyyy-MM-dd 00:00:00", System.Globalization.CultureInfo.InvariantCulture)
+        objEmployee.DOC = docDate.ToString("yyyy-MM-dd 00:00:00", System.Globalization.CultureInfo.InvariantCulture)
+        objEmployee.DOR = dorDate.ToString("yyyy-MM-dd 00:00:00", System.Globalization.CultureInfo.InvariantCulture)
 
         Dim arrImgBytes As Byte() = Nothing
         If PictureBoxPic.Image IsNot Nothing Then
@@ -551,8 +556,9 @@ Partial Public Class frmEditEmployee
         Try
             dobDate = CDate(txtDOB.Text)
         Catch ex As Exception
+            If Not DateTime.TryParseExact(txtDOB.Text.Trim, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, dobDate) Then dobDate = CDate("1900-01-01")
         End Try
-        objEmployee.DOB = dobDate.ToString("yyyy-MM-dd 00:00:00")
+        objEmployee.DOB = dobDate.ToString("yyyy-MM-dd 00:00:00", System.Globalization.CultureInfo.InvariantCulture)
 
         objEmployeeManagement.EditEmployeePersonalDetails(objEmployee, intRes, LoggedInUserId)
         MessageBox.Show("Saved.", "Employee Personal Details ", MessageBoxButtons.OK, MessageBoxIcon.Information)
