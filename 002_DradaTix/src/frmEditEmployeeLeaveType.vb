@@ -18,11 +18,12 @@ Public Class frmEditEmployeeLeaveType
         Dim NoOfAllocatedLeaves As Double = 0.0
 
         Try
-            ' If the text does not convert to a Double (empty or non-numeric), the error is
-            ' swallowed and 0 is saved.
+            ' If the text does not convert to a Double (empty or non-numeric), the user is
+            ' told and nothing is saved.
             NoOfAllocatedLeaves = CType(txtLeavesAllocated.Text.Replace("'", "").Replace("#", "@123456"), Double)
         Catch ex As Exception
-
+            MessageBox.Show("Please enter a valid number of allocated leaves.")
+            Exit Sub
         End Try
 
         emp.EditEmployeeLeaveType(NoOfAllocatedLeaves, EmployeeId, Year, LeaveTypeId, EmployeeLeaveTypeId, SystemUserId)
