@@ -87,6 +87,10 @@ Public Class frmEmployeeDailyAttendance
             ' Non-numeric or out-of-range text throws, and the page size falls back to 10000. Text
             ' such as "12.6" is rounded rather than rejected.
             PageSize = CInt(txtPageSize.Text)
+            If PageSize = 0 Then
+                PageSize = 10000
+                txtPageSize.Text = 10000
+            End If
 
         Catch ex As Exception
             txtPageSize.Text = 10000
@@ -114,13 +118,13 @@ Public Class frmEmployeeDailyAttendance
             intI = intI + 1
         End While
         ' DoPaging always passes 0, so only the post-edit reload tries to reselect a row. It
-        ' returns at the first row matching both the ID and the date.
+        ' stops at the first row matching both the ID and the date.
         If selectedId <> 0 Then
             intI = 0
             While intI < DataGridView1.Rows.Count
                 If DataGridView1.Rows(intI).Cells("ID").Value = selectedId And DataGridView1.Rows(intI).Cells("AttendanceDate").Value = selectedDate Then
                     DataGridView1.Rows(intI).Selected = True
-                    Return
+                    Exit While
                 End If
                 intI = intI + 1
             End While
@@ -212,8 +216,8 @@ Public Class frmEmployeeDailyAttendance
         ' after the call.
         LoadGrid(0)
         ' CInt rounds halves to even, so 25000 / 10000 = 2.5 becomes 2, and the check below adds
-        ' the missing page to make 3. 35000 / 10000 = 3.5 becomes 4, and no page is added. A page
-        ' size of 0 makes the quotient non-finite, and CInt then throws.
+        ' the missing page to make 3. 35000 / 10000 = 3.5 becomes 4, and no page is added. LoadGrid
+        ' never leaves a page size of 0, which would make the quotient non-finite.
         TotalPages = CInt(TotalRecords / PageSize)
         If TotalRecords > TotalPages * PageSize Then
             TotalPages = TotalPages + 1
