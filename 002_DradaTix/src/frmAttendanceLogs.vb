@@ -99,6 +99,7 @@ Public Class frmAttendanceLogs
         PageSize = 100
         Try
             PageSize = txtPageSize.Text
+            If PageSize = 0 Then PageSize = 100 : txtPageSize.Text = 100
         Catch ex As Exception
             txtPageSize.Text = 100
         End Try
@@ -171,10 +172,10 @@ Public Class frmAttendanceLogs
         Dim lastRecord As Integer
         lastRecord = ((PageSize) * (PageNumber - 1)) + 1
         If lastRecord > TotalRecords Then
-            lastRecord = TotalPages
+            lastRecord = TotalRecords
         End If
 
-        lblPage.Text = "Displaying " & lastRecord & " to " & lastRecord - 1 + DataGridView1.RowCount & " of " & TotalRecords & " records"
+        lblPage.Text = "Displaying " & lastRecord & " to " & Math.Max(lastRecord, lastRecord - 1 + DataGridView1.RowCount) & " of " & TotalRecords & " records"
         btnFirst.Enabled = True
         btnPrev.Enabled = True
         btnNext.Enabled = True

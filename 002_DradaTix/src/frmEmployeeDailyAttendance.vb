@@ -223,8 +223,8 @@ Public Class frmEmployeeDailyAttendance
             TotalPages = TotalPages + 1
         End If
         Dim RecordStart As Integer = PageSize * (PageNumber - 1) + 1
-        If RecordStart > TotalRecords Then RecordStart = TotalPages
-        lblPage.Text = "Displaying " & RecordStart & " to " & RecordStart - 1 + DataGridView1.RowCount & " of " & TotalRecords & " records"
+        If RecordStart > TotalRecords Then RecordStart = TotalRecords
+        lblPage.Text = "Displaying " & RecordStart & " to " & Math.Max(RecordStart, RecordStart - 1 + DataGridView1.RowCount) & " of " & TotalRecords & " records"
         btnFirst.Enabled = True
         btnPrev.Enabled = True
         btnNext.Enabled = True

@@ -50,6 +50,7 @@ Public Class frmEmployeeLeaveSummary
         PageSize = 100
         Try
             PageSize = txtPageSize.Text
+            If PageSize = 0 Then PageSize = 100 : txtPageSize.Text = 100
         Catch ex As Exception
             txtPageSize.Text = 100
         End Try
@@ -174,10 +175,10 @@ Public Class frmEmployeeLeaveSummary
         Dim lastRecord As Integer
         lastRecord = ((PageSize) * (PageNumber - 1)) + 1
         If lastRecord > TotalRecords Then
-            lastRecord = TotalPages
+            lastRecord = TotalRecords
         End If
 
-        lblPage.Text = "Displaying " & lastRecord & " to " & lastRecord - 1 + EmployeeCount & " of " & TotalRecords & " employees"
+        lblPage.Text = "Displaying " & lastRecord & " to " & Math.Max(lastRecord, lastRecord - 1 + EmployeeCount) & " of " & TotalRecords & " employees"
         btnFirst.Enabled = True
         btnPrev.Enabled = True
         btnNext.Enabled = True

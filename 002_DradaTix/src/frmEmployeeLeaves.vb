@@ -112,6 +112,7 @@ Public Class frmEmployeeLeaves
             ' Non-numeric text makes this conversion throw, so PageSize keeps 100 and the box is
             ' reset.
             PageSize = txtPageSize.Text
+            If PageSize = 0 Then PageSize = 100 : txtPageSize.Text = 100
         Catch ex As Exception
             txtPageSize.Text = 100
         End Try
@@ -238,10 +239,10 @@ Public Class frmEmployeeLeaves
         ' starts at record 201.
         lastRecord = ((PageSize) * (PageNumber - 1)) + 1
         If lastRecord > TotalRecords Then
-            lastRecord = TotalPages
+            lastRecord = TotalRecords
         End If
 
-        lblPage.Text = "Displaying " & lastRecord & " to " & lastRecord - 1 + DataGridView1.RowCount & " of " & TotalRecords & " records"
+        lblPage.Text = "Displaying " & lastRecord & " to " & Math.Max(lastRecord - 1 + DataGridView1.RowCount, lastRecord) & " of " & TotalRecords & " records"
         btnFirst.Enabled = True
         btnPrev.Enabled = True
         btnNext.Enabled = True

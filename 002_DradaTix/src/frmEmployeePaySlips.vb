@@ -101,6 +101,7 @@ Public Partial Class frmEmployeePaySlips
         ' later loads.
         Try
             PageSize = CInt(txtPageSize.Text)
+            If PageSize = 0 Then PageSize = 10000 : txtPageSize.Text = 10000
         Catch ex As Exception
             txtPageSize.Text = 10000
         End Try
@@ -194,9 +195,9 @@ Public Partial Class frmEmployeePaySlips
         ' and the label then reads "21 to 25" if only 5 rows came back.
         Dim sr As Integer = (PageSize * (PageNumber - 1)) + 1
         If sr > TotalRecords Then
-            sr = TotalPages
+            sr = TotalRecords
         End If
-        lblPage.Text = "Displaying " & sr & " to " & sr - 1 + DataGridView1.RowCount & " of " & TotalRecords & " records"
+        lblPage.Text = "Displaying " & sr & " to " & Math.Max(sr, sr - 1 + DataGridView1.RowCount) & " of " & TotalRecords & " records"
 
         btnFirst.Enabled = True
         btnPrev.Enabled = True

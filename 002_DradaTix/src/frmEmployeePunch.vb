@@ -188,12 +188,12 @@ Public Class frmEmployeePunch
         ' First record shown on this page, 1-based. E.g. page 3 at 100 per page starts at 201.
         startRecord = PageSize * (PageNumber - 1) + 1
         If startRecord > TotalRecords Then
-            startRecord = TotalPages
+            startRecord = TotalRecords
         End If
 
         ' The last number shown is derived from the rows actually returned, so a short final page
         ' reads correctly.
-        lblPage.Text = "Displaying " & startRecord & " to " & startRecord - 1 + DataGridView1.RowCount & " of " & TotalRecords & " records"
+        lblPage.Text = "Displaying " & startRecord & " to " & Math.Max(startRecord, startRecord - 1 + DataGridView1.RowCount) & " of " & TotalRecords & " records"
 
         btnFirst.Enabled = True
         btnPrev.Enabled = True

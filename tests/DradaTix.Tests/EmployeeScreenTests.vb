@@ -208,4 +208,26 @@ Public Class EmployeeScreenTests
             frm.Close()
         End Try
     End Sub
+    ' Every paged list: a page size of 0 falls back to the screen's default instead of dividing by
+    ' zero, and a filter that matches nobody shows an empty range.
+    <Fact>
+    Public Sub ListScreensTakePageSizeZeroAndAnEmptyFilter()
+        Dim slips As New DradaTix.frmEmployeePaySlips With {.LoggedInUserId = 1, .LoggedInUserPermissions = "MainAdmin"}
+        For Each list As Form In New Form() {New DradaTix.frmEmployeeLeaves, New DradaTix.frmEmployeeOnDuty, New DradaTix.frmEmployeePunch,
+                                             New DradaTix.frmEmployeeDailyAttendance, New DradaTix.frmEmployeeMonthlyAttendance, New DradaTix.FrmEmployeeList,
+                                             New DradaTix.frmSelectEmployees, New DradaTix.frmAttendanceLogs, New DradaTix.frmEmployeeLeaveSummary,
+                                             New DradaTix.FrmEmployeeShifts, slips}
+            Using list
+                JobScreens.WithDialogs(Sub()
+                                           list.Show()
+                                           Find(Of TextBox)(list, "txtPageSize").Text = "0"
+                                           Find(Of Button)(list, "btnPageSize").PerformClick()
+                                           Assert.NotEqual("0", Find(Of TextBox)(list, "txtPageSize").Text)
+                                           Find(Of TextBox)(list, "txtEmployeeId").Text = "None" & Code
+                                           Find(Of Button)(list, "btnFilter").PerformClick()
+                                           Assert.StartsWith("Displaying 0 to 0 of 0 ", Find(Of Label)(list, "lblPage").Text)
+                                       End Sub)
+            End Using
+        Next
+    End Sub
 End Class
