@@ -99,12 +99,13 @@ Public Class frmEmployeeMonthlyAttendance
         Dim ColumnIndex As Integer
 
         PageSize = 10000
-        ' A non-numeric page size falls back to 10000 and the box is reset to match.
+        ' A non-numeric or zero page size falls back to 10000 and the box is reset to match.
         Try
             PageSize = txtPageSize.Text
         Catch ex As Exception
             txtPageSize.Text = 10000
         End Try
+        If PageSize = 0 Then PageSize = 10000 : txtPageSize.Text = 10000
         ' Both combos need a selected item; the date is always the 1st of the chosen month.
         Dim logDate As Date = CDate(cmbYear.SelectedItem & "-" & cmbMonth.SelectedItem & "-01 00:00:00")
         EmpManagement.GetEmployeeAttendanceStatus(DsEmployees, logDate, CompanyTree1.CompanyId, CompanyTree1.DepartmentId, cmbDesignation.SelectedValue, cmbEmployeeType.SelectedValue, txtEmployeeId.Text.Replace("'", "").Replace("#", "@123456"), txtEmployeename.Text.Replace("'", "").Replace("#", "@123456"), PageSize, PageNumber, TotalRecords, MainModule.LoggedInUserId)
@@ -193,9 +194,9 @@ Public Class frmEmployeeMonthlyAttendance
         TotalPages = CInt(TotalRecords / PageSize)
         If TotalRecords > TotalPages * PageSize Then TotalPages += 1
         Dim V1 As Integer = PageSize * (PageNumber - 1) + 1
-        If V1 > TotalRecords Then V1 = TotalPages
+        If V1 > TotalRecords Then V1 = 0
 
-        lblPage.Text = "Displaying " & V1 & " to " & V1 - 1 + DataGridView1.RowCount & " of " & TotalRecords & " records"
+        lblPage.Text = "Displaying " & V1 & " to " & Math.Max(V1 - 1 + DataGridView1.RowCount, 0) & " of " & TotalRecords & " records"
         btnFirst.Enabled = True : btnPrev.Enabled = True : btnNext.Enabled = True : btnlast.Enabled = True
         If PageNumber = 1 Then btnFirst.Enabled = False : btnPrev.Enabled = False
         ' With a single page, both this line and the one above run, so all four navigation buttons
