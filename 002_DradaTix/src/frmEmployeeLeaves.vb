@@ -260,7 +260,11 @@ Public Class frmEmployeeLeaves
             Dim LeaveId As Integer
             LeaveId = DataGridView1.SelectedRows(0).Cells("Id").Value.ToString
             objEmp.DeleteEmployeeLeaveRecord(LeaveId, Status, LoggedInUserId)
-            MessageBox.Show("Successfully deleted.", "Delete Employee Leave", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If Status <> 0 Then
+                MessageBox.Show("Record could not be deleted.", "Delete Employee Leave", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Else
+                MessageBox.Show("Successfully deleted.", "Delete Employee Leave", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
             LoadGrid(0)
         Else
             MessageBox.Show("No record selected.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -103,6 +103,10 @@ Public Class frmEmployeeOnDuty
         Catch ex As Exception
             txtPageSize.Text = 100
         End Try
+        If PageSize = 0 Then
+            PageSize = 100
+            txtPageSize.Text = 100
+        End If
         If cmbMonth.Text = "All" Then
             ' Month "All" spans the whole selected year. Otherwise the range runs from the first
             ' to the last day of the month. For example, "02" ends on the day before the next
@@ -217,10 +221,10 @@ Public Class frmEmployeeOnDuty
         Dim StartIndex As Integer
         StartIndex = ((PageSize * (PageNumber - 1)) + 1)
         If StartIndex > TotalRecords Then
-            StartIndex = TotalPages
+            StartIndex = 0
         End If
 
-        lblPage.Text = "Displaying " & StartIndex & " to " & (StartIndex - 1) + DataGridView1.RowCount & " of " & TotalRecords & " records"
+        lblPage.Text = "Displaying " & StartIndex & " to " & If(DataGridView1.RowCount = 0, 0, (StartIndex - 1) + DataGridView1.RowCount) & " of " & TotalRecords & " records"
 
         btnFirst.Enabled = True
         btnPrev.Enabled = True
@@ -246,7 +250,11 @@ Public Class frmEmployeeOnDuty
             Dim objEmployeeManagement As New EmployeeManagement
             EmployeeOnDutyRecordId = DataGridView1.SelectedRows(0).Cells("Id").Value.ToString
             objEmployeeManagement.DeleteEmployeeOnDutyRecord(EmployeeOnDutyRecordId, ErrorCode, LoggedInUserId)
-            MessageBox.Show("Successfully deleted.", "Delete Employee OD record", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If ErrorCode <> 0 Then
+                MessageBox.Show("Record could not be deleted.", "Delete Employee OD record", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Else
+                MessageBox.Show("Successfully deleted.", "Delete Employee OD record", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
             LoadGrid(0)
         Else
             MessageBox.Show("No record selected.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
