@@ -3,6 +3,7 @@ Public Class frmEmployeeMonthlyAttendance
 
     Dim objUtilities As New Utilities
     Dim PageNumber, TotalPages, TotalRecords, PageSize As Integer
+    Dim LoadedLogDate As Date
 
     Private Sub frmEmployeeMonthlyAttendance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -108,6 +109,7 @@ Public Class frmEmployeeMonthlyAttendance
         If PageSize = 0 Then PageSize = 10000 : txtPageSize.Text = 10000
         ' Both combos need a selected item; the date is always the 1st of the chosen month.
         Dim logDate As Date = CDate(cmbYear.SelectedItem & "-" & cmbMonth.SelectedItem & "-01 00:00:00")
+        LoadedLogDate = logDate
         EmpManagement.GetEmployeeAttendanceStatus(DsEmployees, logDate, CompanyTree1.CompanyId, CompanyTree1.DepartmentId, cmbDesignation.SelectedValue, cmbEmployeeType.SelectedValue, txtEmployeeId.Text.Replace("'", "").Replace("#", "@123456"), txtEmployeename.Text.Replace("'", "").Replace("#", "@123456"), PageSize, PageNumber, TotalRecords, MainModule.LoggedInUserId)
 
         DataGridView1.DataSource = DsEmployees.Tables(0)
@@ -211,7 +213,7 @@ Public Class frmEmployeeMonthlyAttendance
         ' (column 3 holds day 1 of the month chosen above the grid).
         If DataGridView1.CurrentCell Is Nothing OrElse DataGridView1.CurrentCell.ColumnIndex < 3 Then Exit Sub
         frm.EmployeeId = DataGridView1.CurrentRow.Cells("Id").Value
-        frm.AttendanceDate = New Date(CInt(cmbYear.SelectedItem), CInt(cmbMonth.SelectedItem), DataGridView1.CurrentCell.ColumnIndex - 2)
+        frm.AttendanceDate = New Date(LoadedLogDate.Year, LoadedLogDate.Month, DataGridView1.CurrentCell.ColumnIndex - 2)
         frm.SystemUserId = MainModule.LoggedInUserId
         frm.StartPosition = FormStartPosition.CenterParent
         frm.Text = "Edit Attendance"

@@ -7,6 +7,7 @@ Public Partial Class frmEmployeePaySlips
     Public LoggedInUserId As Integer
     Public LoggedInUserPermissions As String
     Dim objUtilities As New Utilities
+    Dim LoadedPayslipDate As Date
 
     Private Sub frmEmployeePaySlips_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = New System.Drawing.Icon(Me.Icon, Me.Icon.Size)
@@ -110,6 +111,7 @@ Public Partial Class frmEmployeePaySlips
         dt = CDate(cmbYear.SelectedItem & "-" & cmbMonth.SelectedItem & "-01 00:00:00")
         objEmp.GetEmployeePayslips(ds, dt, CompanyTree1.CompanyId, CompanyTree1.DepartmentId, cmbDesignation.SelectedValue, cmbEmployeeType.SelectedValue, txtEmployeeId.Text.Replace("'", "").Replace("#", "@123456"), txtEmployeename.Text.Replace("'", "").Replace("#", "@123456"), cmbEmployeeStatus.Text, PageSize, PageNumber, TotalRecords, LoggedInUserId)
         DataGridView1.DataSource = ds.Tables(0)
+        LoadedPayslipDate = dt
         DataGridView1.RowHeadersVisible = False
         DataGridView1.ReadOnly = True
         DataGridView1.AllowUserToAddRows = False
@@ -226,9 +228,9 @@ Public Partial Class frmEmployeePaySlips
             Dim empmonthlysalaryid As Integer
             Dim campdetailsid As Integer
             Dim rerimbursableid As Integer
-            ' Month and year are read from the combos as they are now, not as they were when the
-            ' grid was loaded.
-            objEMployee.GetEmployeePaySlipComponentDetails(CInt(cmbMonth.Text), CInt(cmbYear.Text), colName, DataGridView1.Rows(rowIndex).Cells("Id").Value, empmonthlysalaryid, campdetailsid, rerimbursableid)
+            ' Month and year are the ones the grid was last loaded with, not the current combo
+            ' values.
+            objEMployee.GetEmployeePaySlipComponentDetails(LoadedPayslipDate.Month, LoadedPayslipDate.Year, colName, DataGridView1.Rows(rowIndex).Cells("Id").Value, empmonthlysalaryid, campdetailsid, rerimbursableid)
             If empmonthlysalaryid = 0 Or campdetailsid = 0 Then
                 MessageBox.Show("Payslip not generated yet", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
@@ -262,8 +264,8 @@ Public Partial Class frmEmployeePaySlips
         If DataGridView1.SelectedCells.Count > 0 Then
             Dim objEMployee As New EmployeeManagement
             Dim ds As New DataSet
-            objEMployee.GetEmployeePayslipList(ds, CInt(cmbYear.Text), DataGridView1.Rows(DataGridView1.SelectedCells(0).RowIndex).Cells("Id").Value)
-            Dim payslips As DataRow() = ds.Tables(0).Select("PayMonth = " & CInt(cmbMonth.Text))
+            objEMployee.GetEmployeePayslipList(ds, LoadedPayslipDate.Year, DataGridView1.Rows(DataGridView1.SelectedCells(0).RowIndex).Cells("Id").Value)
+            Dim payslips As DataRow() = ds.Tables(0).Select("PayMonth = " & LoadedPayslipDate.Month)
             If payslips.Length = 0 Then
                 MessageBox.Show("Payslip not generated yet", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
