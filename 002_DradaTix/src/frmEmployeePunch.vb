@@ -65,6 +65,10 @@ Public Class frmEmployeePunch
         ' uses the same size.
         Try
             PageSize = CType(txtPageSize.Text, Integer)
+            If PageSize = 0 Then
+                PageSize = 100
+                txtPageSize.Text = 100
+            End If
         Catch ex As Exception
             txtPageSize.Text = 100
         End Try
@@ -230,6 +234,7 @@ Public Class frmEmployeePunch
             End If
 
         End If
+        frmAddEditPunchLog.Dispose()
     End Sub
 
     Private Sub DeleteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeleteToolStripMenuItem.Click
