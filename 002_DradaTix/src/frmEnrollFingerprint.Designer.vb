@@ -285,7 +285,6 @@ Partial Class frmEnrollFingerprint
         Me.txtESSRole.Location = New System.Drawing.Point(724, 23)
         Me.txtESSRole.Margin = New System.Windows.Forms.Padding(4)
         Me.txtESSRole.Name = "txtESSRole"
-        Me.txtESSRole.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtESSRole.ReadOnly = True
         Me.txtESSRole.Size = New System.Drawing.Size(171, 22)
         Me.txtESSRole.TabIndex = 122
