@@ -90,7 +90,7 @@ Public Class frmEnrollFingerprint
         Try
             Me.txtDOR.Text = CDate(objEmployee.Tables(0).Rows(0).Item("DOR")).ToString("dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
             ' 01/Jan/3000 is treated as a placeholder for no resign date and shown blank.
-            If Me.txtDOR.Text = "01/Jan/3000" Or Me.txtDOR.Text = "1900-01-01" Then Me.txtDOR.Text = ""
+            If Me.txtDOR.Text = "01/Jan/3000" Or Me.txtDOR.Text = "01/Jan/1900" Then Me.txtDOR.Text = ""
         Catch ex As Exception
             Me.txtDOR.Text = ""
         End Try
@@ -142,6 +142,8 @@ Public Class frmEnrollFingerprint
             If EmployeeFp.Length = 0 Then
                 EmployeeFp = Nothing
                 EmployeeFpCount = 0
+            Else
+                EmployeeFpCount = 1
             End If
         Else
             EmployeeFp = Nothing
