@@ -40,15 +40,17 @@ Public Class frmExportEmployeePictures
                         Try
                             strm = New MemoryStream(byteArrayPhoto, 0, byteArrayPhoto.Length)
                             strm.Write(byteArrayPhoto, 0, byteArrayPhoto.Length)
-                            Dim bmpPhoto As Image = Bitmap.FromStream(strm, False)
-                            ' Files are named by EmployeeId under <folder>\<company>\<department>,
-                            ' for example ...\<company>\<department>\1042.jpg. A rerun overwrites
-                            ' files of the same name.
-                            bmpPhoto.Save(Path.Combine(findDirPath, drEmployee("EmployeeId").ToString & ".jpg"), ImageFormat.Jpeg)
-                            strm.Close()
+                            Using bmpPhoto As Image = Bitmap.FromStream(strm, False)
+                                ' Files are named by EmployeeId under <folder>\<company>\<department>,
+                                ' for example ...\<company>\<department>\1042.jpg. A rerun overwrites
+                                ' files of the same name.
+                                bmpPhoto.Save(Path.Combine(findDirPath, drEmployee("EmployeeId").ToString & ".jpg"), ImageFormat.Jpeg)
+                            End Using
                             count = count + 1
                         Catch exp As Exception
 
+                        Finally
+                            If strm IsNot Nothing Then strm.Close()
                         End Try
                     End If
                 End If
