@@ -66,6 +66,7 @@ Public Class frmExportEmployeesOfficial
     Private Sub DatatableToExcel(ByVal dtTemp As System.Data.DataTable, ByVal FileURL As String)
         Dim app As New Microsoft.Office.Interop.Excel.Application
         Dim wb As Workbook = app.Workbooks.Add 'create a new workbook
+        Try
         Dim ws As Worksheet = wb.ActiveSheet ' get a reference to the current worksheet
 
         Dim dtMain As System.Data.DataTable = dtTemp
@@ -87,7 +88,7 @@ Public Class frmExportEmployeesOfficial
                 If dc.DataType.Name.ToLower = "datetime" Then
                     ' DateTime values are written as text in the fixed order "yyyy-MM-dd" (for
                     ' example 2015-03-07), so the cell does not depend on regional date formats.
-                    app.Cells(r + 1, c) = CDate(dr(dc.ColumnName)).ToString("yyyy-MM-dd")
+                    app.Cells(r + 1, c) = If(IsDBNull(dr(dc.ColumnName)), "", CDate(dr(dc.ColumnName)).ToString("yyyy-MM-dd"))
                 Else
                     app.Cells(r + 1, c) = dr(dc.ColumnName)
                 End If
@@ -101,9 +102,15 @@ Public Class frmExportEmployeesOfficial
         If System.IO.File.Exists(strFile) Then
             System.IO.File.Delete(strFile)
         End If
-        wb.SaveAs(strFile)
-        wb.Close()
-        app.Quit()
+        If strFile.EndsWith(".xls", StringComparison.OrdinalIgnoreCase) Then
+            wb.SaveAs(strFile, XlFileFormat.xlExcel8)
+        Else
+            wb.SaveAs(strFile)
+        End If
+        Finally
+            wb.Close(False)
+            app.Quit()
+        End Try
 
     End Sub
 

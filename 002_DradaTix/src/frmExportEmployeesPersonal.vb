@@ -108,7 +108,7 @@ Public Class frmExportEmployeesPersonal
         End If
 
         objWb.SaveAs(strFile, _
-        Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
+        If(strFile.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Excel.XlFileFormat.xlExcel8, Type.Missing), Type.Missing, Type.Missing, Type.Missing, _
         Type.Missing, Excel.XlSaveAsAccessMode.xlNoChange, Type.Missing, _
         Type.Missing, Type.Missing, Type.Missing, Type.Missing)
 

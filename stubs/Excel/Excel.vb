@@ -15,6 +15,10 @@ Namespace Microsoft.Office.Interop.Excel
         xlNoChange = 1
     End Enum
 
+    Public Enum XlFileFormat
+        xlExcel8 = 56
+    End Enum
+
     Public Class Application
         Public ReadOnly Property Workbooks As New Workbooks(Me)
         Friend ActiveWorkbook As Workbook
@@ -149,7 +153,7 @@ Namespace Microsoft.Office.Interop.Excel
         End Sub
 
         ''' <summary>Nothing stays open: Open read the file whole and SaveAs closed what it wrote.</summary>
-        Public Sub Close()
+        Public Sub Close(Optional ByVal SaveChanges As Object = Nothing)
         End Sub
     End Class
 
