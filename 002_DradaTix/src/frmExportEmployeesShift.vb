@@ -126,8 +126,11 @@ Public Class frmExportEmployeesShift
         If dtResult.Rows.Count > 0 Then
             booRes = True
             Dim excel_App As New Excel.ApplicationClass
-            Dim excelworkbook As Excel.Workbook = excel_App.Workbooks.Add
-            Dim excel_WorkSheet As Excel.Worksheet = excelworkbook.ActiveSheet
+            Dim excelworkbook As Excel.Workbook = Nothing
+            Dim excel_WorkSheet As Excel.Worksheet = Nothing
+            Try
+            excelworkbook = excel_App.Workbooks.Add
+            excel_WorkSheet = excelworkbook.ActiveSheet
             Dim Dt As DataTable = dtResult
             Dim dc As DataColumn
             Dim dr As DataRow
@@ -152,9 +155,11 @@ Public Class frmExportEmployeesShift
             If System.IO.File.Exists(sFileName) Then
                 System.IO.File.Delete(sFileName)
             End If
-            excelworkbook.SaveAs(sFileName)
-            excelworkbook.Close()
+            excelworkbook.SaveAs(sFileName, If(sFileName.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Excel.XlFileFormat.xlExcel8, Type.Missing))
+            Finally
+            If excelworkbook IsNot Nothing Then excelworkbook.Close(False)
             excel_App.Quit()
+            End Try
         Else
             booRes = False
             MessageBox.Show("No data found.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
