@@ -37,14 +37,13 @@ Public Class frmForgotPassword
 
         strmsg = FentaTec.Encryption64.Decrypt(CStr(ds.Tables(0).Rows(0)("Password")), "<PASSWORD_KEY>")
         Try
-            Dim objMsg As MailMessage = New MailMessage(txtSystemUserEmail.Text, txtSystemUserEmail.Text, _
+            Using objMsg As MailMessage = New MailMessage(If(sAdmEmail = "", txtSystemUserEmail.Text, sAdmEmail), txtSystemUserEmail.Text, _
                                                         "FenreNor - Forgot Password Request", _
                                                         "Your Password is : " & strmsg)
 
-            objMsg.IsBodyHtml = True
+            objMsg.IsBodyHtml = False
 
-            Dim objSMTPServer As SmtpClient
-            objSMTPServer = New SmtpClient
+            Using objSMTPServer As SmtpClient = New SmtpClient
             If strPrefix = 1 Then
                 objSMTPServer.EnableSsl = True
             Else
@@ -61,6 +60,8 @@ Public Class frmForgotPassword
             objSMTPServer.UseDefaultCredentials = False
             objSMTPServer.Credentials = New System.Net.NetworkCredential(sAdmEmail, sAdmPwd)
             objSMTPServer.Send(objMsg)
+            End Using
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
