@@ -25,8 +25,8 @@ Public Class frmGeneratePayslips
         cmbCompanies.DisplayMember = "CompanyName"
         cmbCompanies.ValueMember = "CompanyId"
         cmbCompanies.DataSource = ds.Tables(0)
-        ' This throws when the user has no companies, since index 0 does not exist.
-        cmbCompanies.SelectedIndex = 0
+        ' Index 0 exists only when the user has at least one company.
+        If ds.Tables(0).Rows.Count > 0 Then cmbCompanies.SelectedIndex = 0
 
         Dim objUtil As New Utilities
         Dim dtMonth As New DataTable
@@ -54,11 +54,12 @@ Public Class frmGeneratePayslips
 
 
     Private Sub btnBrowse_Click(sender As System.Object, e As System.EventArgs) Handles btnBrowse.Click
-        Dim fbd As New FolderBrowserDialog
+        Using fbd As New FolderBrowserDialog
         Dim result As DialogResult = fbd.ShowDialog()
         ' The path box is read-only, so a cancelled dialog keeps the previous folder.
         If result = Windows.Forms.DialogResult.OK Then
             txtDirPath.Text = fbd.SelectedPath
         End If
+        End Using
     End Sub
 End Class
