@@ -147,7 +147,16 @@ Public Class frmImportEmployeeExcel
                 End Try
 
 
-                sheet = book.Worksheets.Item("sheet1")
+                Try
+                    sheet = book.Worksheets.Item("sheet1")
+                Catch ex As Exception
+                    strMsg = strMsg & Environment.NewLine & Path.GetFileName(file) & " : " & "excel format is not correct."
+                    book.Close()
+                    app.Quit()
+                    releaseObject(book)
+                    releaseObject(app)
+                    Continue For
+                End Try
                 ' Cells below are addressed relative to the top-left cell of the used range, not
                 ' to A1, so the fixed columns and row 3 only line up when the used range starts at
                 ' A1.
@@ -166,7 +175,7 @@ Public Class frmImportEmployeeExcel
                             ' value. Text that is read has single quotes removed and each '#'
                             ' replaced with "@123456".
                             employee.EmployeeId = CType(rngdata.Cells(3, "A"), Excel.Range).Value.ToString().Replace("'", "").Replace("#", "@123456")
-                            employee.EmployeeId.Trim()
+                            employee.EmployeeId = employee.EmployeeId.Trim()
                         Catch ex As Exception
 
                         End Try
@@ -205,6 +214,7 @@ Public Class frmImportEmployeeExcel
                             ' "Asha Rao".
                             employee.EmployeeName = employee.EmployeeName & " " & Name
                         End If
+                        Name = ""
                         Try
                             Name = CType(rngdata.Cells(3, "D"), Excel.Range).Value.ToString().Replace("'", "").Replace("#", "@123456")
                             Name = Name.Trim()
@@ -558,6 +568,8 @@ Public Class frmImportEmployeeExcel
                                 masters.AddEditDepartment(CStr(cmbCompany.SelectedValue), department, CType(0, Integer), department, "", employee.DepartmentId, returnValue)
                                 masters.GetDepartments(CInt(cmbCompany.SelectedValue), "", deptDataSet)
                             End If
+                        ElseIf departmentId <> 0 Then
+                            employee.DepartmentId = departmentId
                         End If
 
                         ' Designation names are matched the same way, but against a list not

@@ -1022,6 +1022,8 @@ Public Class frmImportEmployeesCSV
                                 objMaster.AddEditDepartment(cmbCompany.SelectedValue, DepartmentName, 0, DepartmentName, "", objEmp.DepartmentId, iresult)
                                 isDepadded = True
                             End If
+                        ElseIf cmbDepartment.SelectedValue <> 0 Then
+                            objEmp.DepartmentId = cmbDepartment.SelectedValue
                         End If
 
                         If Designation <> "" Then
