@@ -202,9 +202,9 @@ Public Class Utilities
     End Sub
 
     ''' <summary>
-    ''' The first line gives the column names. Every line and every comma splits, and quoting is not
-    ''' undone. A row with more fields than headers makes the ItemArray assignment throw. Duplicate
-    ''' header names make Columns.Add throw.
+    ''' The first line gives the column names. Every line splits, and fields split on commas outside
+    ''' double quotes, with "" inside quotes read as one quote. A row with more fields than headers
+    ''' makes the ItemArray assignment throw. Duplicate header names make Columns.Add throw.
     ''' </summary>
     Public Function ReadCSVFile(ByVal fileName As String, ByRef varDataTable As DataTable, Optional ByVal errorMessage As String = "") As Integer
         varDataTable = New DataTable
@@ -242,13 +242,45 @@ Public Class Utilities
                     ' Removes the carriage return that CRLF line endings leave after splitting on
                     ' line feed.
                     _strArray = str.Replace(Convert.ToString(Chr(13)), "")
-                    _dr.ItemArray = _strArray.Split(CType(",", Char()))
+                    _dr.ItemArray = SplitCsvLine(_strArray)
                     varDataTable.Rows.Add(_dr)
                 End If
             End If
             _firstRow = True
         Next
         Return 0
+    End Function
+
+    Friend Shared Function SplitCsvLine(ByVal line As String) As String()
+        Dim values As New System.Collections.Generic.List(Of String)
+        Dim field As New System.Text.StringBuilder
+        Dim inQuotes As Boolean = False
+        Dim c As Integer = 0
+        While c < line.Length
+            Dim ch As Char = line(c)
+            If inQuotes Then
+                If ch = """"c Then
+                    If c + 1 < line.Length AndAlso line(c + 1) = """"c Then
+                        field.Append(""""c)
+                        c += 1
+                    Else
+                        inQuotes = False
+                    End If
+                Else
+                    field.Append(ch)
+                End If
+            ElseIf ch = """"c Then
+                inQuotes = True
+            ElseIf ch = ","c Then
+                values.Add(field.ToString)
+                field.Length = 0
+            Else
+                field.Append(ch)
+            End If
+            c += 1
+        End While
+        values.Add(field.ToString)
+        Return values.ToArray
     End Function
 
     ''' <summary>

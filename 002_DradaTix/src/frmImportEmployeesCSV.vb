@@ -94,7 +94,7 @@ Public Class frmImportEmployeesCSV
         ' EmployeeId can never be at index 0 because that is SL, so such a line fails the lookup.
         For i As Integer = 1 To Lines.Length - 1
             Dim strRow As String = Lines(i)
-            Dim arrValues() As String = strRow.Split(",")
+            Dim arrValues() As String = Utilities.SplitCsvLine(strRow)
             Dim objEmp As FentaTec.Employee = New FentaTec.Employee
             Try
                 ' Array.IndexOf gives -1 for a column missing from the header, and a row shorter
@@ -407,7 +407,7 @@ Public Class frmImportEmployeesCSV
 
             ' For the Jet text driver, the Data Source is the folder and the file name is used as
             ' the table name in the query below.
-            Dim provider As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & filepath & ";Extended Properties='text;HDR=No;FMT=Delimited;CharacterSet=65001;IMEX=1;ImportMixedTypes=Text;MAXSCANROWS=1;'"
+            Dim provider As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & filepath & ";Extended Properties='text;HDR=Yes;FMT=Delimited;CharacterSet=65001;IMEX=1;ImportMixedTypes=Text;MAXSCANROWS=1;'"
             If System.Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE").IndexOf("64") > 0 Then
             End If
 
@@ -421,10 +421,13 @@ Public Class frmImportEmployeesCSV
             mycommand.CommandType = CommandType.Text
             Dim adp As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter
             adp.SelectCommand = mycommand
-            adp.Fill(dtResults)
-            ' The connection is closed once Fill completes, and all rows are then processed from
-            ' the in-memory DataSet.
-            myconnection.Close()
+            Try
+                adp.Fill(dtResults)
+            Finally
+                ' The connection is closed once Fill completes, and all rows are then processed from
+                ' the in-memory DataSet.
+                myconnection.Close()
+            End Try
 
             For j As Integer = 0 To dtResults.Tables(0).Columns.Count - 1
             Next
@@ -741,8 +744,6 @@ Public Class frmImportEmployeesCSV
     ''' exception, and 2 when there is no EmployeeId column.
     ''' </summary>
     Private Function ImportEmployee_LumenWorks() As Integer
-        Dim filename As String = IO.Path.GetFileName(txtFile.Text)
-        Dim filepath As String = IO.Path.GetDirectoryName(txtFile.Text)
 
         Dim objEmployeeMgmt As FentaTec.EmployeeManagement = New FentaTec.EmployeeManagement
         Dim objMaster As FentaTec.Masters = New FentaTec.Masters
@@ -763,6 +764,8 @@ Public Class frmImportEmployeesCSV
 
 
         Try
+            Dim filename As String = IO.Path.GetFileName(txtFile.Text)
+            Dim filepath As String = IO.Path.GetDirectoryName(txtFile.Text)
             'lumen works csv read
             Dim csvUtil As Utilities = New Utilities
             Dim dtResults As DataTable = New DataTable
@@ -1075,7 +1078,7 @@ Public Class frmImportEmployeesCSV
                     i = i + 1
                     rowIndex += 1
                 End While
-                MessageBox.Show("Records Inserted: " & iImported & "  and Records Updated: " & iUpdated & ".", "Import File Status", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Records Inserted: " & iImported & "  and Records Updated: " & iUpdated & "." & If(EmployeesErrorList <> "", vbCrLf & "Rows skipped without EmployeeId:" & vbCrLf & EmployeesErrorList, ""), "Import File Status", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 'error in csv file reading
                 MessageBox.Show(strError, "Read Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

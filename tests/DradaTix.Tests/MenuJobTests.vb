@@ -236,14 +236,17 @@ Public Class MenuJobTests
     Public Sub CsvImportAddsTheEmployeeRow()
         Dim code As String = TestData.NewCode()
         Dim file As String = Path.Combine(Path.GetTempPath(), code & "-import.csv")
-        IO.File.WriteAllLines(file, {"SL,EmployeeId,EmployeeName,DepartmentName", "1," & code & ",Csv Person,Dept" & TestData.Tag})
+        ' A quoted field holds a comma, as the CSV export writes one.
+        IO.File.WriteAllLines(file, {"SL,EmployeeId,EmployeeName,DepartmentName", "1," & code & ",""Person, Csv"",Dept" & TestData.Tag})
         Dim frm As New DradaTix.frmImportEmployeesCSV
         frm.Show()
         JobScreens.Find(Of ComboBox)(frm, "cmbCompany").SelectedValue = TestData.CompanyId
+        ' OK before a file is chosen is answered, not thrown.
+        JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "OK_Button").PerformClick())
         JobScreens.Find(Of TextBox)(frm, "txtFile").Text = file
         JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "OK_Button").PerformClick())
         frm.Close()
-        Assert.Equal("Csv Person", JobScreens.Sql("select EmployeeName from Employees where EmployeeId = ?", code))
+        Assert.Equal("Person, Csv", JobScreens.Sql("select EmployeeName from Employees where EmployeeId = ?", code))
         Assert.Equal(CLng(TestData.DepartmentId), CLng(JobScreens.Sql("select DepartmentId from Employees where EmployeeId = ?", code)))
         ' A date column the file leaves out gets its default.
         Assert.Equal(#1/1/3000#, JobScreens.Sql("select DOR from Employees where EmployeeId = ?", code))
