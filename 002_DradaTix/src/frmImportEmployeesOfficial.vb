@@ -19,9 +19,10 @@ Public Class frmImportEmployeesOfficial
         cmbCompany.DisplayMember = "CompanyName"
         cmbCompany.ValueMember = "CompanyId"
         cmbCompany.DataSource = ds.Tables(0)
-        ' At least one company row is expected here, because index 0 is selected without checking
-        ' the table.
-        cmbCompany.SelectedIndex = 0
+        ' Index 0 is selected only when at least one company row was loaded.
+        If cmbCompany.Items.Count > 0 Then
+            cmbCompany.SelectedIndex = 0
+        End If
 
 
         'ShiftResult
@@ -119,6 +120,7 @@ Public Class frmImportEmployeesOfficial
     ''' </summary>
     Private Function ImportEmployee_LumenWorks() As Integer
         LinkError.Visible = False
+        dtResult.Rows.Clear()
 
         Dim flgDepartment As Boolean
         Dim flgDesignation As Boolean
@@ -249,9 +251,8 @@ Public Class frmImportEmployeesOfficial
                 Else
 
 
-                    ' RowNumber is the 1-based index of the last non-blank row, not a count of
-                    ' successes. If the last data row is index 9, the total shows 10 even when
-                    ' some rows failed.
+                    ' RowNumber is the 1-based index of the last non-blank row; the total shown
+                    ' counts the rows saved.
                     RowNumber = x + 1
                     ' flg is set on every non-blank row, so the "EmployeeId not found" branch is
                     ' always reached for such rows.
@@ -259,11 +260,10 @@ Public Class frmImportEmployeesOfficial
 
                     oEmployee = New Employee
 
-                    Dim SLNumber As Integer
+                    Dim SLNumber As Integer = 0
                     Try
-                        ' SLNumber has no initializer inside the loop, so VB keeps its value
-                        ' between iterations. If SL is empty, non-numeric or above 32767, the row
-                        ' reuses the previous row's number.
+                        ' SLNumber is reset to 0 for each row, so an SL that is empty,
+                        ' non-numeric or above 32767 is recorded as 0.
                         SLNumber = Convert.ChangeType(dt.Rows(x).Item("SL"), TypeCode.Int16)
                     Catch ex As Exception
 
@@ -597,8 +597,7 @@ Public Class frmImportEmployeesOfficial
 
                             End If
                             result = 0
-                            ' Result 1 is counted as already existing, and result 2 is counted
-                            ' separately.
+                            ' Result 1 is an insert and result 2 an update; both count as imported.
                             empmgmt.ImportEmployee(oEmployee, cmbCompany.SelectedValue, result, LoggedInUserId, "", "", "", False)
 
                             If result = 1 Then
@@ -660,11 +659,11 @@ Public Class frmImportEmployeesOfficial
 
             ' An empty mess means no row failed. Both branches return 1.
             If mess = "" Then
-                MessageBox.Show("Total " + RowNumber.ToString + " Employee official details imported.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Total " + (AlreadyExists + Other).ToString + " Employee official details imported.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Return 1
             Else
                 LinkError.Visible = True
-                MessageBox.Show("Total " + RowNumber.ToString + " Employee official details imported.Some error occured while importing.You can see the error by clicking Display Error link.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Total " + (AlreadyExists + Other).ToString + " Employee official details imported.Some error occured while importing.You can see the error by clicking Display Error link.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Return 1
             End If
 
@@ -681,7 +680,7 @@ Public Class frmImportEmployeesOfficial
 
 
     Private Sub LinkError_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkError.LinkClicked
-        ' dtResult is handed over as is, with rows from every import run in this dialog.
+        ' dtResult is handed over as is, with rows from the latest import run in this dialog.
         If dtResult.Rows.Count > 0 Then
             Dim frmResult As New frmDisplayImportError
             frmResult.dtError = dtResult
