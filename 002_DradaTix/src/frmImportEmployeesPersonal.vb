@@ -85,6 +85,7 @@ Public Class frmImportEmployeesPersonal
         ' The link is hidden at the start of each run and shown again only when this run listed at
         ' least one failed row.
         LinkError.Visible = False
+        dtResult.Rows.Clear()
         Dim objEmployee As New EmployeeManagement
         Dim objmaster As New Masters
         Dim dsEmployee As New DataSet
@@ -114,7 +115,7 @@ Public Class frmImportEmployeesPersonal
                 strProvider = "Microsoft.Jet.OLEDB.4.0"
             End If
             ' IMEX=1 makes the Jet Excel driver read mixed-type columns as text.
-            myOledbConnection = New OleDb.OleDbConnection("provider=" + strProvider + ";Data Source='" & txtFile.Text & "';" & "Extended Properties='Excel 8.0;Imex=1;';")
+            myOledbConnection = New OleDb.OleDbConnection("provider=" + strProvider + ";Data Source='" & txtFile.Text.Replace("'", "''") & "';" & "Extended Properties='Excel 8.0;Imex=1;';")
             ' The workbook must contain a sheet named EmployeePersonal. Otherwise Fill throws and
             ' the outer Catch reports a file-format error.
             myOleDbDataAdapter = New OleDb.OleDbDataAdapter("select * from [EmployeePersonal$]", myOledbConnection)
@@ -158,17 +159,16 @@ Public Class frmImportEmployeesPersonal
                     x = x + 1
                     Continue While
                 End If
-                ' This counts positions up to the last non-blank row, failed rows included, not
-                ' rows saved. For example, with ten data rows where only the last one is blank,
-                ' resRowsLen ends at 9.
+                ' This counts positions up to the last non-blank row, failed rows included. For
+                ' example, with ten data rows where only the last one is blank, resRowsLen ends at
+                ' 9. The total shown counts the rows saved.
                 resRowsLen = x + 1
                 ExceptionStatus = True
                 Dim empPersonal As New Employee
-                ' SLNo has no initializer, so when the conversion fails it keeps the value from
-                ' the previous row, because Visual Basic does not reset locals declared inside a
-                ' loop body on each pass. The conversion is to Int16, so an SL above 32767 also
+                ' SLNo starts at 0 on each row, so when the conversion fails the row is listed
+                ' with SL 0. The conversion is to Int16, so an SL above 32767 also
                 ' fails this way.
-                Dim SLNo As Integer
+                Dim SLNo As Integer = 0
                 Try
                     SLNo = Convert.ChangeType(dt.Rows(x)("SL"), TypeCode.Int16)
                 Catch ex As Exception
@@ -464,11 +464,11 @@ Public Class frmImportEmployeesPersonal
 
             ' strGrid gets a line for every failed row, so it is empty only when no row failed.
             If strGrid = "" Then
-                MessageBox.Show("Total " + resRowsLen.ToString + " Employee personal details imported.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Total " + (ImportedEmp + ExistingEmp).ToString + " Employee personal details imported.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Return 1
             Else
                 LinkError.Visible = True
-                MessageBox.Show("Total " + resRowsLen.ToString + " Employee personal details imported.Some error occured while importing.You can see the error by clicking Display Error link.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Total " + (ImportedEmp + ExistingEmp).ToString + " Employee personal details imported.Some error occured while importing.You can see the error by clicking Display Error link.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Return 1
             End If
         Catch ex As Exception
