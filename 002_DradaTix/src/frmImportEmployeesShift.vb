@@ -72,6 +72,7 @@ Public Class frmImportEmployeesShift
 
     Private Function ImportEmployee_LumenWorks() As Integer
         LinkError.Visible = False
+        dtResult.Rows.Clear()
         Dim EmpMgmt As EmployeeManagement = New EmployeeManagement()
         Dim Masters As Masters = New Masters()
         Dim blnIsMsg As Boolean = False
@@ -113,7 +114,7 @@ Public Class frmImportEmployeesShift
                 ConStr = "Microsoft.Jet.OLEDB.4.0"
             End If
             'Make connection
-            con = New OleDb.OleDbConnection("provider=" + ConStr + ";Data Source='" & txtFile.Text & "';Extended Properties='Excel 8.0;HDR=No;IMEX=1;';")
+            con = New OleDb.OleDbConnection("provider=" + ConStr + ";Data Source=""" & txtFile.Text & """;Extended Properties='Excel 8.0;HDR=No;IMEX=1;';")
             'Read the contents of an Excel file
             Adp = New OleDb.OleDbDataAdapter("select * from [EmployeeShift$]", con)
             'Fill the DataTable
@@ -162,21 +163,21 @@ Public Class frmImportEmployeesShift
                 dr.IsNull(24) And dr.IsNull(25) And dr.IsNull(26) And dr.IsNull(27) And dr.IsNull(28) _
                 And dr.IsNull(29) And dr.IsNull(30) And dr.IsNull(31)) Then
                 Else
-                    ' Success ends as the 1-based position of the last non-blank data row, so it
-                    ' also counts blank and failed rows before it.
-                    Success = cnt + 1
                     blnSuccess = True
                     Dim objEmployee As Employee = New Employee
                     Dim EmployeeId As Integer = 0
                     Try
                         objEmployee.EmployeeId = Convert.ChangeType(dt.Rows(cn1).Item(0), TypeCode.String)
-                        ' If the code lookup throws, EmployeeId stays 0 and the row is reported as
-                        ' not found in database.
+                        ' If the code lookup throws, the row is reported with the error message.
                         Masters.GetEmployeeIdByEmployeeCode(objEmployee.EmployeeId, EmployeeId)
                     Catch ex As Exception
-
+                        blnSuccess = False
+                        Msg = Msg & "Row Number: " & cn1.ToString & vbNewLine
+                        dtResult.Rows.Add(objEmployee.EmployeeId, cnt + 1, "", "", ex.Message)
                     End Try
-                    If objEmployee.EmployeeId <> "" Then
+                    If Not blnSuccess Then
+                        ' The lookup error has already been reported for this row.
+                    ElseIf objEmployee.EmployeeId <> "" Then
                         If EmployeeId <> 0 Then
                             objEmployee.Id = EmployeeId
                             Dim arrShiftdates As ArrayList
@@ -227,10 +228,13 @@ Public Class frmImportEmployeesShift
                                     k = k + 1
                                 End While
                                 ' All valid shifts of one employee are saved in a single call. A
-                                ' failure here is swallowed, so that employee gets no error row.
+                                ' failure here adds an error row and that employee is not counted.
                                 EmpMgmt.UpdateEmployeeShiftByEmployeeId(objEmployee.Id, arrShiftdates, LoggedInUserId)
+                                ' Success counts the employees whose shifts were saved.
+                                Success += 1
                             Catch ex As Exception
-
+                                Msg = Msg & "Row Number: " & cn1.ToString & vbNewLine
+                                dtResult.Rows.Add(objEmployee.EmployeeId, cnt + 1, "", "", ex.Message)
                             End Try
                         Else
                             Msg = Msg & "Row Number: " & cn1.ToString & vbNewLine
@@ -266,6 +270,7 @@ Public Class frmImportEmployeesShift
             Dim obj1 As frmDisplayImportError = New frmDisplayImportError
             obj1.dtError = dtResult
             Call obj1.ShowDialog()
+            obj1.Dispose()
         End If
     End Sub
 End Class
