@@ -45,6 +45,7 @@ Public Class frmImportLeaveBalance
             Col = System.IO.File.ReadAllLines(filePath2)
             Rowcount = Col.Length - 1
             Dim strError As String = ""
+            Dim lastRowError As String = ""
             Dim HeadStr As String() = Nothing
             For Each row In Col
                 objEmployee = New FentaTec.Employee()
@@ -67,8 +68,9 @@ Public Class frmImportLeaveBalance
                         If Str(0) <> "" Then
                             GetEmployeeLeaveBalancevalueFromCSVFile(Str, HeadStr, objEmployee, strError)
                             ' Row errors are shown but the loop goes on. strError is cleared for
-                            ' each row, so only the last data row decides the final message.
+                            ' each row, so a failed row is kept in lastRowError for the final message.
                             If strError <> "" Then
+                                lastRowError = strError
                                 MessageBox.Show(strError, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             End If
                         End If
@@ -76,11 +78,11 @@ Public Class frmImportLeaveBalance
                 End If
                 count = count + 1
             Next
-            If strError = "" Then
+            If lastRowError = "" Then
                 MessageBox.Show("Leave balance Imported Successfully", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.Close()
             Else
-                MessageBox.Show(strError, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(lastRowError, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
     End Sub
@@ -95,9 +97,13 @@ Public Class frmImportLeaveBalance
                     If objLeaveTypeListView.Count > j Then
                         If header.GetValue(i) = objLeaveTypeListView.Item(j).Item("LeaveTypeCode") Then
                             ' A zero value leaves the stored limit as it is.
-                            If Str.GetValue(i).ToString.Replace("""", "") <> 0 Then
+                            If Str.GetValue(i).ToString.Replace("""", "") <> "" AndAlso Str.GetValue(i).ToString.Replace("""", "") <> 0 Then
                                 Dim objemployeeDs As New DataSet()
                                 objEmployeeManagement.GetEmployee(objemployee.EmployeeId, objemployeeDs, ErrorCode)
+                                If ErrorCode <> 0 Then
+                                    strError = "Employee " & objemployee.EmployeeId & " was not found."
+                                    Return
+                                End If
                                 If objemployee.EmployeeId <> 0 Then
                                     objemployee.Id = objemployeeDs.Tables(0).Rows(0).Item("Id").ToString
                                     Dim YearlyLimit As Double = -1

@@ -115,4 +115,20 @@ Public Class ScreenJobTests
         Assert.Equal(0L, JobScreens.Sql("select count(*) from DeviceLogs where UserId = ?", code))
         Assert.Equal(day.AddHours(14), CDate(JobScreens.Sql("select LogDate from BackupLogs where UserId = ?", code)))
     End Sub
+    ' Employee Leave Summary > Import Leave Balance: an empty cell leaves that leave type alone and
+    ' the row's other values are still added to the yearly limit.
+    <Fact>
+    Public Sub LeaveBalanceImportSkipsAnEmptyCell()
+        Dim code As String = CStr(900000000 + New Random().Next(99999999))
+        Dim id As Integer = TestData.AddEmployee(code)
+        Dim otherTypeId, err As Integer
+        Call New FentaTec.Masters().AddEditLeaveType("Other" & code, "O" & code, "", 0, 12, 1, otherTypeId, err)
+        Dim frm As New DradaTix.frmImportLeaveBalance With {.ImportLeaveYear = 2026}
+        frm.Show()
+        JobScreens.Find(Of TextBox)(frm, "txt_Path").Text = TempFile("balance.csv", "EmployeeId,L" & TestData.Tag.Substring(6) & ",O" & code & vbLf & code & ",,3" & vbLf)
+        JobScreens.WithDialogs(Sub() JobScreens.Find(Of Button)(frm, "btn_Import").PerformClick())
+        frm.Dispose()
+        Assert.Equal(15, CDbl(JobScreens.Sql("select LeavesAllocated from EmployeeLeaveTypes where EmployeeId = ? and LeaveTypeId = ? and LeaveYear = 2026", id, otherTypeId)))
+        Assert.Null(JobScreens.Sql("select LeavesAllocated from EmployeeLeaveTypes where EmployeeId = ? and LeaveTypeId = ?", id, TestData.LeaveTypeId))
+    End Sub
 End Class
