@@ -56,17 +56,21 @@ Public Class frmImportUserPics
                     ' Any exception in this block, including from the lookup row or the save, is
                     ' reported as an image that could not be loaded.
                     Try
-                        Dim img As Image = webCam.ResizeImage(DirectCast(Image.FromFile(currentFile), Bitmap), 120, 140)
                         Dim PicBytes As Byte() = Nothing
+                        Using srcBmp As Bitmap = DirectCast(Image.FromFile(currentFile), Bitmap)
+                        Using img As Image = webCam.ResizeImage(srcBmp, 120, 140)
                         If img IsNot Nothing Then
-                            Dim stream = New MemoryStream()
+                            Using stream = New MemoryStream()
                             img.Save(stream, Imaging.ImageFormat.Jpeg)
                             PicBytes = New Byte(stream.Length - 1) {}
                             ' Save leaves the stream at its end, so rewind before copying into the
                             ' exactly sized buffer.
                             stream.Position = 0
                             stream.Read(PicBytes, 0, CInt(stream.Length))
+                            End Using
                         End If
+                        End Using
+                        End Using
                         empManagement.EditEmployeePic(empDataSet.Tables(0).Rows(0).Item("Id"), PicBytes)
                         resultableMsg = resultableMsg & "Employee Id '" & EmpId & "' updated." & Environment.NewLine
                         uploadedFilesCount += 1
