@@ -248,6 +248,8 @@ Public Class frmImportUsersFromUSB
 
         lblWaitMessage.Text = "Downloading to Database"
         pnlWaitMessage.Visible = True
+        btnDownload.Enabled = False
+        btnLoad.Enabled = False
 
         Dim i As Integer = 0
         Dim cardNumber As String
@@ -385,6 +387,8 @@ Public Class frmImportUsersFromUSB
             i = i + 1
         End While
 
+        btnDownload.Enabled = True
+        btnLoad.Enabled = True
         timeEnd = DateTime.Now
         Console.WriteLine("Download Start : " + timeStart.ToString("HH:mm:ss"))
         Console.WriteLine("Download End : " + timeEnd.ToString("HH:mm:ss"))
