@@ -107,26 +107,46 @@ Public Class frmMasterSettings
             DeductBreakHrs = 1
         End If
 
-        ' The text converts to Integer implicitly. Text that does not convert, including blank
-        ' text, raises an error that is swallowed, so the value stays 0 and is saved as 0.
+        ' The text converts to Integer implicitly. Blank text raises an error that is swallowed,
+        ' so the value stays 0 and is saved as 0; other text that does not convert stops the save.
         Try
             LateComingGraceTime = txtLateGraceTime.Text.Replace("'", "").Replace("#", "@123456")
         Catch ex As Exception
+            If txtLateGraceTime.Text.Trim <> "" Then
+                TabControl1.SelectedIndex = 1
+                MessageBox.Show("Late Coming Grace Time shall be a whole number.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
         End Try
 
         Try
             EarlyGoingGraceTime = txtEarlyGoingGraceTime.Text.Replace("'", "").Replace("#", "@123456")
         Catch ex As Exception
+            If txtEarlyGoingGraceTime.Text.Trim <> "" Then
+                TabControl1.SelectedIndex = 1
+                MessageBox.Show("Early Going Grace Time shall be a whole number.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
         End Try
 
         Try
             HalfDayDuration = txtHalfDayMins.Text.Replace("'", "").Replace("#", "@123456")
         Catch ex As Exception
+            If txtHalfDayMins.Text.Trim <> "" Then
+                TabControl1.SelectedIndex = 1
+                MessageBox.Show("Half day absent duration shall be a whole number.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
         End Try
 
         Try
             FullDayDuration = txtAbsentMinutes.Text.Replace("'", "").Replace("#", "@123456")
         Catch ex As Exception
+            If txtAbsentMinutes.Text.Trim <> "" Then
+                TabControl1.SelectedIndex = 1
+                MessageBox.Show("Fullday absent duration shall be a whole number.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
         End Try
 
         ' Saving is refused only when the absent threshold exceeds the half-day threshold.
@@ -328,6 +348,8 @@ Public Class frmMasterSettings
         txtLateGraceTime.Enabled = True
         txtEarlyGoingGraceTime.Enabled = True
         chkDeductBreakHrs.Enabled = True
+        txtHalfDayMins.Enabled = True
+        txtAbsentMinutes.Enabled = True
         If cmbAttendanceFormula.SelectedItem = "Single Punch" Then
             txtEarlyGoingGraceTime.Enabled = False
             txtHalfDayMins.Text = "0"
