@@ -65,6 +65,10 @@ Public Class frmSelectEmployees
         ' 100 set above.
         Try
             PageSize = txtPageSize.Text
+            If PageSize = 0 Then
+                PageSize = 100
+                txtPageSize.Text = 100
+            End If
         Catch ex As Exception
             txtPageSize.Text = 100
         End Try
@@ -273,12 +277,12 @@ Public Class frmSelectEmployees
         Dim startPage As Integer = (PageSize * (PageNumber - 1)) + 1
 
         If startPage > TotalRecords Then
-            startPage = TotalPages
+            startPage = TotalRecords
         End If
 
         ' Last row number is derived from the rows actually shown, e.g. 50 rows from 201 gives
         ' "201 to 250".
-        lblPage.Text = "Displaying " & startPage & " to " & startPage - 1 + DataGridView1.RowCount & " of " & TotalRecords & " records"
+        lblPage.Text = "Displaying " & startPage & " to " & Math.Max(startPage, startPage - 1 + DataGridView1.RowCount) & " of " & TotalRecords & " records"
 
         'format pagination
         btnFirst.Enabled = True
