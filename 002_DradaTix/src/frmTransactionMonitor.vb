@@ -170,6 +170,7 @@ Public Class frmTransactionMonitor
             ' Table row i and list item i are updated together. This relies on both still matching
             ' the order set by LoadDevices.
             objDevDataset.Tables(0).Rows(i).Item("TransactionTimestamp") = ds.Tables(0).Rows(0)("TransactionTimestamp")
+            objDevDataset.Tables(0).Rows(i).Item("UserTimestamp") = ds.Tables(0).Rows(0)("UserTimestamp")
             'update listview
 
             Dim transactionTimeStamp As Date = "1900-01-01 00:00:00"
@@ -551,7 +552,7 @@ Public Class frmTransactionMonitor
 
                             End If
                             If (result.errType <> GalneNia.GalneNiaErrorClass.ErrorType.ERR_SUCCESS) Then
-                                deviceOpObject.DisconnectFromDevice()
+                                If deviceOpObject IsNot Nothing Then deviceOpObject.DisconnectFromDevice()
                                 deviceOpObject = Nothing
                                 objDeviceManagement.SetDeviceStatusMessage(devId, "Not Connected.", True)
                                 Continue For
@@ -899,9 +900,9 @@ Public Class frmTransactionMonitor
         Dim selectedRow As Integer = ListViewDevList.FocusedItem.Index
         Dim dsdtBio As New DataSet
 
-        ' The dialog starts at the stamp stored in the dataset. On OK the new value is saved, and
-        ' UpdateDevices reloads every row's stamps.
-        objfrmDateTimeSelection.SelectDateTime = CDate(objDevDataset.Tables(0).Rows(selectedRow).Item("TransactionTimestamp"))
+        ' The dialog starts at the stamp stored in the dataset, when there is one. On OK the new
+        ' value is saved, and UpdateDevices reloads every row's stamps.
+        If Not IsDBNull(objDevDataset.Tables(0).Rows(selectedRow).Item("TransactionTimestamp")) Then objfrmDateTimeSelection.SelectDateTime = CDate(objDevDataset.Tables(0).Rows(selectedRow).Item("TransactionTimestamp"))
         If objfrmDateTimeSelection.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim objDeviceManagement As New FentaTec.DeviceManagement
             objDeviceManagement.SetTransactionTimeStamp(CInt(objDevDataset.Tables(0).Rows(Me.ListViewDevList.FocusedItem.Index).Item("DeviceId")), objfrmDateTimeSelection.SelectDateTime)
@@ -916,7 +917,7 @@ Public Class frmTransactionMonitor
         Dim objfrmDateTimeSelection As New FrmDateTimeSelection
         Dim selectedRow As Integer = ListViewDevList.FocusedItem.Index
 
-        objfrmDateTimeSelection.SelectDateTime = CDate(objDevDataset.Tables(0).Rows(selectedRow).Item("UserTimestamp"))
+        If Not IsDBNull(objDevDataset.Tables(0).Rows(selectedRow).Item("UserTimestamp")) Then objfrmDateTimeSelection.SelectDateTime = CDate(objDevDataset.Tables(0).Rows(selectedRow).Item("UserTimestamp"))
         If objfrmDateTimeSelection.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim objDeviceManagement As New FentaTec.DeviceManagement
             objDeviceManagement.SetUserTimeStamp(CInt(objDevDataset.Tables(0).Rows(Me.ListViewDevList.FocusedItem.Index).Item("DeviceId")), objfrmDateTimeSelection.SelectDateTime)
