@@ -215,7 +215,8 @@ Public Class frmUploadUsersToDevice
                     MessageBox.Show(objError.msg, "User Upload Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     ' A failed batch stops the loop, and the batches after it are not sent.
                     objDev.DisconnectFromDevice()
-                    Exit Do
+                    pnlWaitMessage.Visible = False
+                    Exit Sub
                 End If
 
                 statIndex += batchCount
