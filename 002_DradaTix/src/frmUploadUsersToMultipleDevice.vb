@@ -38,11 +38,18 @@ Public Class frmUploadUsersToMultipleDevice
         End If
 
         ' Exactly one radio is set from Load on. If neither were checked, Go would do nothing.
-        If rdBtnDelete.Checked Then
-            deleteUsers()
-        ElseIf rdBtnUpload.Checked Then
-            uploadUsers()
-        End If
+        OK_Button.Enabled = False
+        btnFilter.Enabled = False
+        Try
+            If rdBtnDelete.Checked Then
+                deleteUsers()
+            ElseIf rdBtnUpload.Checked Then
+                uploadUsers()
+            End If
+        Finally
+            OK_Button.Enabled = True
+            btnFilter.Enabled = True
+        End Try
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
@@ -217,9 +224,12 @@ Public Class frmUploadUsersToMultipleDevice
         authMode = cmbAuthMode.Text
 
         Try
-            ' The picker writes the date as dd/MMM/yyyy, for example 05/Mar/2030, but the parse
-            ' uses the current culture. Empty or unparsable text keeps the 3000-01-01 default.
-            expiryDate = DateTime.Parse(txtExpDt.Text)
+            ' The picker writes the date as dd/MMM/yyyy, for example 05/Mar/2030, in invariant
+            ' culture; other text is parsed with the current culture. Empty or unparsable text
+            ' keeps the 3000-01-01 default.
+            If Not DateTime.TryParseExact(txtExpDt.Text, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, expiryDate) Then
+                expiryDate = DateTime.Parse(txtExpDt.Text)
+            End If
         Catch ex As Exception
             expiryDate = CDate("3000-01-01")
         End Try
