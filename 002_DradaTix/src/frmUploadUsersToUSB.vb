@@ -25,8 +25,8 @@ Public Class frmUploadUsersToUSB
 
 
     ''' <summary>
-    ''' The table is kept by reference, not copied, so exporting strips the Pic column from the
-    ''' caller's table too.
+    ''' The table is kept by reference, not copied; exporting works on a copy, so the caller's
+    ''' table keeps its Pic column.
     ''' </summary>
     Public Property SelectedUserTable() As DataTable
         Get
@@ -42,8 +42,8 @@ Public Class frmUploadUsersToUSB
             Directory.CreateDirectory(folderPath)
         End If
 
-        Dim dtUsers As DataTable = m_UserDatatable
-        ' This removes the column from the shared table itself, so SavePics must already have run.
+        Dim dtUsers As DataTable = m_UserDatatable.Copy()
+        ' This removes the column from a copy only, so the shared table keeps its Pic column.
         dtUsers.Columns.Remove("Pic")
         Dim objXmlParser As New XmlParser
         Dim str As Object = objXmlParser.CreateXml(dtUsers, 0)
@@ -76,7 +76,7 @@ Public Class frmUploadUsersToUSB
 
             Dim strFolderPath As String = My.Computer.FileSystem.CombinePath(txtPath.Text, USBFolderName)
 
-            ' Pictures must be saved before users, because SaveUsers drops the Pic column.
+            ' Pictures are saved first, then users; SaveUsers drops the Pic column from its own copy.
             If chkbxPic.Checked Then SavePics(My.Computer.FileSystem.CombinePath(strFolderPath, PicFolderName))
             SaveUsers(My.Computer.FileSystem.CombinePath(strFolderPath, UserFolderName))
 
