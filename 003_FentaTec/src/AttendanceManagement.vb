@@ -176,6 +176,7 @@ Public Class AttendanceManagement
 
         Dim objDatabaseOp As New DatabaseOp
         objDatabaseOp.OpenConnection(SDKLockPassword)
+        Try
         objDatabaseOp.BeginTransaction()
         objDatabaseOp.ExecuteQuery("delete from ATTENDANCE WHERE EMPLOYEEID=" & EmployeeId & " and ATTENDANCEDATE BETWEEN #" & StartDate.ToString("yyyy-MM-dd 00:00:00") & "# and #" & EndDate.ToString("yyyy-MM-dd 23:59:59") & "# ", Nothing, True)
 
@@ -217,7 +218,9 @@ Public Class AttendanceManagement
 
         Next
         objDatabaseOp.EndTransaction()
-        objDatabaseOp.CloseConnection()
+        Finally
+            objDatabaseOp.CloseConnection()
+        End Try
 
     End Sub
 
@@ -777,7 +780,7 @@ Public Class AttendanceManagement
         Else
             If ObjEmployee.AttendanceFormula = "Single Punch" Then
                 If ObjEmployee.objWorkStatus.InTime.ToString("yyyy-MM-dd") <> "1900-01-01" Then
-                    If (ObjEmployee.objDayStatus.IsHoliday <> 1 Or ObjEmployee.objDayStatus.IsWeeklyOff <> 1) Then
+                    If (ObjEmployee.objDayStatus.IsHoliday <> 1 And ObjEmployee.objDayStatus.IsWeeklyOff <> 1) Then
                         If ObjEmployee.objWorkStatus.OutTime < ObjEmployee.objDayShift.ShiftEndTime Then
                             ObjEmployee.objWorkStatus.OutTime = ObjEmployee.objDayShift.ShiftEndTime
                         End If

@@ -64,6 +64,22 @@ Public Class AttendanceRuleTests
         Assert.Equal(0, CDbl(r("Absent")))
     End Sub
 
+    ' Under a Single Punch rule the out punch is moved to the shift's end only on a working day:
+    ' on the weekly off the two punches give the hours between them.
+    <Fact>
+    Public Sub SinglePunchOnWeeklyOffKeepsItsOutPunch()
+        Dim Code As String = NewCode()
+        Dim Id As Integer = AddEmployee(Code)
+        Dim SingleRuleId, err As Integer
+        Call New Masters().AddEditAttendanceRule("Single" & Tag & Code, 10, 10, "Single Punch", "Sunday;True;True;True;True;True;", ";False;False;False;False;False;", ";False;False;False;False;False;", 480, 240, SingleRuleId, 0, err)
+        Call New EmployeeManagement().EditEmployee(Id, 0, 0, 0, ShiftId, SingleRuleId, 0, 0, err, 1)
+        Punch(Code, #3/17/2024 9:00:00 AM#)
+        Punch(Code, #3/17/2024 11:00:00 AM#)
+        Dim r As DataRow = Calculate(Code, Id, #3/17/2024#)
+        Assert.Equal(1, CInt(r("WeeklyOff")))
+        Assert.Equal(120, CInt(r("WorkDuration")))
+    End Sub
+
     <Fact>
     Public Sub HolidayOfEmployeesGroupIsHoliday()
         Dim Code As String = NewCode()
