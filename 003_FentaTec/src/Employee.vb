@@ -89,8 +89,10 @@ Public Class Employee
         Set(value As String)
             m_EmployeeId = value
             ' The raw id is stored before splitting. A Nothing value therefore is kept, but then
-            ' throws from Trim. A failing split leaves the new EmployeeId paired with the previous
-            ' prefix and number.
+            ' throws from Trim. The prefix and number are cleared first, so a part the new id lacks
+            ' reads as empty or zero, and a failing split leaves them cleared or partly filled.
+            m_EmployeeIdstr = ""
+            m_EmployeeIdint = 0
             SplitEmployeeId(m_EmployeeId, m_EmployeeIdstr, m_EmployeeIdint)
         End Set
     End Property
