@@ -58,7 +58,8 @@ Partial Public Class EmployeeManagement
                     objDatabase.ExecuteQuery(strQuery, Nothing, True)
 
                 Catch objException As Exception
-
+                    objDatabase.CloseConnection()
+                    Throw
                 End Try
 
             End If
