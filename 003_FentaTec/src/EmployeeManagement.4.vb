@@ -6,6 +6,7 @@ Partial Public Class EmployeeManagement
 
         Dim objDbOpInner As New DatabaseOp 'Not in Transaction
         objDbOpInner.OpenConnection(SDKLockPassword)
+        Try
 
         ' Negative child counts are stored as 0.
         If employeeInfo.NumberOfMaleChildren < 0 Then employeeInfo.NumberOfMaleChildren = 0
@@ -33,7 +34,9 @@ Partial Public Class EmployeeManagement
         AddEmployeeAuditLog(employeeInfo.Id, "Employee personal details edited", LoggedInUserId)
         ErrorCode = 0
 
+        Finally
         objDbOpInner.CloseConnection()
+        End Try
 
     End Sub
 
@@ -79,6 +82,7 @@ Partial Public Class EmployeeManagement
         If str <> "" Then
             Dim objDbOpInner As New DatabaseOp 'Not in Transaction
             objDbOpInner.OpenConnection(SDKLockPassword)
+            Try
             objDbOpInner.ExecuteQuery(" select 1 from Employees where Id =" + Id.ToString, Nothing, True)
 
             If objDbOpInner.objDataSet.Tables(0).Rows.Count > 0 Then
@@ -92,7 +96,9 @@ Partial Public Class EmployeeManagement
             Else
                 ErrorCode = 1
             End If
+            Finally
             objDbOpInner.CloseConnection()
+            End Try
         Else
             ErrorCode = 2
         End If
