@@ -153,10 +153,11 @@ Partial Public Class EmployeeManagement
         objDatabaseOp.OpenConnection(SDKLockPassword)
 
         objDatabaseOp.ExecuteQuery("Insert into EmployeeLeaves (EmployeeId,FromDate, ToDate,TotalDays,LeaveTypeId,LeaveValue,Reason,Status,ApprovedBy,ApprovedDate,Remark, Duration) values(" & EmployeeId & ",'" & FromDate.ToString("yyyy-MM-dd") & "','" & ToDate.ToString("yyyy-MM-dd") & "'," & Totaldays & "," & LeaveTypeId.ToString & ",'" & SqlText(LeaveValue) & "','" & SqlText(Reason) & "','" & SqlText(Status) & "','" & SqlText(ApprovedBy) & "','" & SqlText(ApprovedDate) & "','" & SqlText(Remark) & "', " & Duration & ")", Nothing, True)
-        objDatabaseOp.ExecuteQuery("Select Top 1 EmployeeLeaveId from EmployeeLeaves order by EmployeeLeaveId desc", Nothing, True)
+        objDatabaseOp.ExecuteQuery("Select @@IDENTITY as EmployeeLeaveId", Nothing, True)
         RecordId = objDatabaseOp.objDataSet.Tables(0).Rows(0).Item("EmployeeLeaveId")
 
         AddEmployeeAuditLog(EmployeeId, "Employee Leave record added", LoggedInUserId)
+        ErrorCode = 0
 
         objDatabaseOp.CloseConnection()
 
@@ -171,6 +172,7 @@ Partial Public Class EmployeeManagement
         Dim EmployeeId As Integer = objDatabaseOp.objDataSet.Tables(0).Rows(0).Item(0)
 
         AddEmployeeAuditLog(EmployeeId, "Employee Leave record edited", LoggedInUserId)
+        ErrorCode = 0
         objDatabaseOp.CloseConnection()
 
     End Sub
@@ -216,6 +218,7 @@ Partial Public Class EmployeeManagement
         RecordId = objDatabaseOp.objDataSet.Tables(0).Rows(0).Item("EmployeeOnDutyRecordId")
 
         AddEmployeeAuditLog(EmployeeId, "Employee OD record added", LoggedInUserId)
+        ErrorCode = 0
 
         objDatabaseOp.CloseConnection()
 
@@ -227,6 +230,7 @@ Partial Public Class EmployeeManagement
 
         AddEmployeeAuditLog(EmployeeId, "Employee Od record edited", LoggedInUserId)
         objDatabaseOp.ExecuteQuery("Update EmployeeOnDutyRecords set FromDate = '" & FromDate.ToString("yyyy-MM-dd") & "',ToDate='" & ToDate.ToString("yyyy-MM-dd") & "',InTime = '" & InTime.ToString("yyyy-MM-dd HH:mm:ss") & "',OutTime = '" & OutTime.ToString("yyyy-MM-dd HH:mm:ss") & "',Duration = " & Duration & ",Reason = '" & SqlText(Reason) & "',Status = '" & SqlText(Status) & "',ApprovedBy = '" & SqlText(ApprovedBy) & "' ,ApprovedDate = '" & SqlText(ApprovedDate) & "',Remark = '" & SqlText(Remark) & "' where EmployeeOnDutyRecordId = " & EmployeeOnDutyRecordId.ToString, Nothing, True)
+        ErrorCode = 0
         objDatabaseOp.CloseConnection()
 
     End Sub
@@ -262,7 +266,7 @@ Partial Public Class EmployeeManagement
         objDatabaseOp.ExecuteQuery(" select 1 from DeviceLogs where LogDate = #" & LogDate.ToString("yyyy-MM-dd HH:mm:ss") & "# And UserId = '" & SqlText(UserId) & "'", Nothing, True)
         If objDatabaseOp.objDataSet.Tables(0).Rows.Count = 0 Then
             objDatabaseOp.ExecuteQuery("Insert into DeviceLogs (DeviceId,LogDate,UserId,FunctionCode,DownloadDate,IsManual, IsAttendance,Direction,AuthenticationMode) values(" & DeviceId & ",'" & LogDate.ToString("yyyy-MM-dd HH:mm:ss") & "','" & SqlText(UserId) & "','" & SqlText(FunctionCode) & "','" & DownloadDate.ToString("yyyy-MM-dd HH:mm:ss") & "', " & Convert.ToInt32(ManualEntry) & ", " & IsAttendance & ",'" & Direction & "','Manual')", Nothing, True)
-            objDatabaseOp.ExecuteQuery("Select Top 1 DeviceLogId from DeviceLogs order by DeviceLogId desc", Nothing, True)
+            objDatabaseOp.ExecuteQuery("Select @@IDENTITY as DeviceLogId", Nothing, True)
             Id = objDatabaseOp.objDataSet.Tables(0).Rows(0).Item("DeviceLogId")
 
             objDatabaseOp.ExecuteQuery("select Id from employees where EmployeeId = '" & SqlText(UserId) & "'", Nothing, True)
