@@ -152,7 +152,7 @@ Partial Public Class EmployeeManagement
         Dim objDatabaseOp As New DatabaseOp
         objDatabaseOp.OpenConnection(SDKLockPassword)
 
-        objDatabaseOp.ExecuteQuery("Insert into EmployeeLeaves (EmployeeId,FromDate, ToDate,TotalDays,LeaveTypeId,LeaveValue,Reason,Status,ApprovedBy,ApprovedDate,Remark, Duration) values(" & EmployeeId & ",'" & FromDate.ToString("yyyy-MM-dd") & "','" & ToDate.ToString("yyyy-MM-dd") & "'," & Totaldays & "," & LeaveTypeId.ToString & ",'" & SqlText(LeaveValue) & "','" & SqlText(Reason) & "','" & SqlText(Status) & "','" & SqlText(ApprovedBy) & "','" & SqlText(ApprovedDate) & "','" & SqlText(Remark) & "', " & Duration & ")", Nothing, True)
+        objDatabaseOp.ExecuteQuery("Insert into EmployeeLeaves (EmployeeId,FromDate, ToDate,TotalDays,LeaveTypeId,LeaveValue,Reason,Status,ApprovedBy,ApprovedDate,Remark, Duration) values(" & EmployeeId & ",'" & FromDate.ToString("yyyy-MM-dd") & "','" & ToDate.ToString("yyyy-MM-dd") & "'," & Totaldays & "," & LeaveTypeId.ToString & ",'" & SqlText(LeaveValue) & "','" & SqlText(Reason) & "','" & SqlText(Status) & "','" & SqlText(ApprovedBy) & "','" & SqlText(ApprovedDate) & "','" & SqlText(Remark) & "', " & Duration.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")", Nothing, True)
         objDatabaseOp.ExecuteQuery("Select @@IDENTITY as EmployeeLeaveId", Nothing, True)
         RecordId = objDatabaseOp.objDataSet.Tables(0).Rows(0).Item("EmployeeLeaveId")
 
@@ -167,7 +167,7 @@ Partial Public Class EmployeeManagement
         Dim objDatabaseOp As New DatabaseOp
         objDatabaseOp.OpenConnection(SDKLockPassword)
 
-        objDatabaseOp.ExecuteQuery("Update EmployeeLeaves set FromDate = '" & FromDate.ToString("yyyy-MM-dd") & "',ToDate = '" & ToDate.ToString("yyyy-MM-dd") & "', TotalDays = " & TotalDays & ",LeaveTypeId = " & LeaveTypeId & ",LeaveValue = '" & SqlText(LeaveValue) & "',Reason = '" & SqlText(Reason) & "',Status = '" & SqlText(Status) & "',ApprovedBy = '" & SqlText(ApprovedBy) & "' ,ApprovedDate = '" & SqlText(ApprovedDate) & "',Remark = '" & SqlText(Remark) & "', Duration = " & Duration & " where EmployeeLeaveId = " & EmployeeLeaveId.ToString, Nothing, True)
+        objDatabaseOp.ExecuteQuery("Update EmployeeLeaves set FromDate = '" & FromDate.ToString("yyyy-MM-dd") & "',ToDate = '" & ToDate.ToString("yyyy-MM-dd") & "', TotalDays = " & TotalDays & ",LeaveTypeId = " & LeaveTypeId & ",LeaveValue = '" & SqlText(LeaveValue) & "',Reason = '" & SqlText(Reason) & "',Status = '" & SqlText(Status) & "',ApprovedBy = '" & SqlText(ApprovedBy) & "' ,ApprovedDate = '" & SqlText(ApprovedDate) & "',Remark = '" & SqlText(Remark) & "', Duration = " & Duration.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where EmployeeLeaveId = " & EmployeeLeaveId.ToString, Nothing, True)
         objDatabaseOp.ExecuteQuery("select employeeId from employeeleaves where EmployeeLeaveId= " & EmployeeLeaveId, Nothing, True)
         Dim EmployeeId As Integer = objDatabaseOp.objDataSet.Tables(0).Rows(0).Item(0)
 

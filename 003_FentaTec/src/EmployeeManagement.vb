@@ -179,6 +179,7 @@ Partial Public Class EmployeeManagement
 
         vDo = New DatabaseOp
         vDo.OpenConnection(SDKLockPassword)
+        Try
         vDo.ExecuteQuery("select * from PayrollComponents where PayrollComponentType='Payable' order by SortOrder ", Nothing, True)
         Dim varDspayable = vDo.objDataSet
         v = 0
@@ -202,7 +203,9 @@ Partial Public Class EmployeeManagement
         varDataSet.Tables(0).Columns.Add("NetPay")
         ' Only the month and year of varDate are matched; the day is ignored.
         vDo.ExecuteQuery(vwEmployeePayslipComponents & "  where PayMonth =" & varDate.Month & " and PayYear=" & varDate.Year & " ", Nothing, True)
-        vDo.CloseConnection()
+        Finally
+            vDo.CloseConnection()
+        End Try
         vDs = vDo.objDataSet
         v = 0
         Dim D1 As Decimal
@@ -300,10 +303,10 @@ Partial Public Class EmployeeManagement
             If vDo.objDataSet.Tables(0).Rows.Count = 0 Then
                 ' A new row takes its allocation from the leave type's YearlyLimit. The update
                 ' branch changes only LeavesTaken, so an existing allocation is kept.
-                vDo.ExecuteQuery("Insert into EmployeeLeaveTypes (EmployeeId, LeaveTypeId, LeavesTaken, LeavesAllocated, LeaveYear) values (" & EmployeeId & ", " & vDs.Tables(0).Rows(v)("LeaveTypeId") & ", " & ValuetobeUpdatedOrInsert & ", " & vDs.Tables(0).Rows(v)("YearlyLimit") & ", " & LeaveYear & ")", Nothing, True)
+                vDo.ExecuteQuery("Insert into EmployeeLeaveTypes (EmployeeId, LeaveTypeId, LeavesTaken, LeavesAllocated, LeaveYear) values (" & EmployeeId & ", " & vDs.Tables(0).Rows(v)("LeaveTypeId") & ", " & ValuetobeUpdatedOrInsert.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & vDs.Tables(0).Rows(v)("YearlyLimit") & ", " & LeaveYear & ")", Nothing, True)
 
             Else 'update the LeavesTaken value of the employee's leave type record for the year in the table EmployeeLeaveTypes.
-                vDo.ExecuteQuery("Update EmployeeLeaveTypes set  LeavesTaken = " & ValuetobeUpdatedOrInsert & " where EmployeeId= " & EmployeeId & " and LeaveTypeId=" & vDs.Tables(0).Rows(v)("LeaveTypeId") & " and  LeaveYear=" & LeaveYear, Nothing, True)
+                vDo.ExecuteQuery("Update EmployeeLeaveTypes set  LeavesTaken = " & ValuetobeUpdatedOrInsert.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where EmployeeId= " & EmployeeId & " and LeaveTypeId=" & vDs.Tables(0).Rows(v)("LeaveTypeId") & " and  LeaveYear=" & LeaveYear, Nothing, True)
 
             End If
             v = v + 1
