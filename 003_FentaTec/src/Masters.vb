@@ -493,11 +493,11 @@ Public Class Masters
     ''' </summary>
     Public Function AddEditFreezeRecord(ByVal Day As Integer, ByVal Month As Integer, ByVal Year As Integer, ByRef FreezeMonthId As Integer) As Integer
         Dim objDatabaseOp As New DatabaseOp
-        objDatabaseOp.OpenConnection(SDKLockPassword)
         Dim objDtFromdate As New DateTime
         Dim myfromdate As String = Year & "-" & Month & "-" & Day
         objDtFromdate = CDate(myfromdate)
         Dim myTodate As String = objDtFromdate.AddMonths(1).AddDays(-1).ToString("yyyy-MM-dd")
+        objDatabaseOp.OpenConnection(SDKLockPassword)
 
         ' Any freeze already stored for this month and year is removed first, so each month-year
         ' keeps at most one freeze row.
@@ -1166,9 +1166,12 @@ Public Class Masters
         Dim objDatabaseOp As New DatabaseOp
         Dim CompanyId As Integer
         objDatabaseOp.OpenConnection(SDKLockPassword)
-        objDatabaseOp.ExecuteQuery("select CompanyId from CompanyDocuments where CompanyDocumentId= " & CompanyDocumentId)
-        CompanyId = objDatabaseOp.objDataSet.Tables(0).Rows(0).Item(0)
-        objDatabaseOp.ExecuteQuery("Delete from CompanyDocuments where CompanyDocumentId =" & CompanyDocumentId & "")
-        objDatabaseOp.CloseConnection()
+        Try
+            objDatabaseOp.ExecuteQuery("select CompanyId from CompanyDocuments where CompanyDocumentId= " & CompanyDocumentId)
+            CompanyId = objDatabaseOp.objDataSet.Tables(0).Rows(0).Item(0)
+            objDatabaseOp.ExecuteQuery("Delete from CompanyDocuments where CompanyDocumentId =" & CompanyDocumentId & "")
+        Finally
+            objDatabaseOp.CloseConnection()
+        End Try
     End Sub
 End Class
