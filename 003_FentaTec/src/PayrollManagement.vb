@@ -69,7 +69,7 @@ Public Class PayrollManagement
         objDM = New DatabaseOp
         objDM.OpenConnection(SDKLockPassword)
 
-        objDM.ExecuteQuery("select * from (Select Top 1 * from EmployeePayStructures where EmployeeId =" & EmployeeId & " and ApplicableDate <=#" & PayrollMonth.ToString("yyyy-MM-dd") & "# ) a Order By ApplicableDate Asc", Nothing, True)
+        objDM.ExecuteQuery("select * from (Select Top 1 * from EmployeePayStructures where EmployeeId =" & EmployeeId & " and ApplicableDate <=#" & PayrollMonth.ToString("yyyy-MM-dd") & "# Order By ApplicableDate Desc) a Order By ApplicableDate Asc", Nothing, True)
         PayrollDataSet.Tables.Add(objDM.objDataSet.Tables(0).DefaultView.ToTable("EmployeePayStructures"))
         ' -1 stands for no applicable structure; the component query then matches no rows, so
         ' every amount is 0.
