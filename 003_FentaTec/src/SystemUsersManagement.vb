@@ -324,7 +324,7 @@ Public Class SystemUsersManagement
             objDatabase.ExecuteQuery(" select 1 from SystemUsers where UserName ='" & SqlText(Username) & "'", Nothing, True)
             If objDatabase.objDataSet.Tables(0).Rows.Count = 0 Then
                 objDatabase.ExecuteQuery("Insert into SystemUsers (UserName, [Password],FullName, Email, Phone, RoleId, CompanyAccess,SMTPServer,SMTPPort,EnableSSL,SMTPEmail,SMTPPassword,RecordStatus) values('" & SqlText(Username) & "','" & SqlText(Password) & "','" & SqlText(FullName) & "','" & SqlText(Email) & "','" & SqlText(phone) & "'," & RoleId & ",'" & SqlText(CompanyAccess) & "','" & SqlText(SMTPServer) & "','" & SqlText(SMTPPort) & "'," & EnableSSL & ",'" & SqlText(SMTPEmail) & "','" & SqlText(SMTPPassword) & "', 1)", Nothing, True)
-                objDatabase.ExecuteQuery("Select Top 1 SystemUserId from SystemUsers order by SystemUserId desc", Nothing, True)
+                objDatabase.ExecuteQuery("Select Top 1 SystemUserId from SystemUsers where UserName ='" & SqlText(Username) & "' and RecordStatus = 1 order by SystemUserId desc", Nothing, True)
                 SystemUserId = objDatabase.objDataSet.Tables(0).Rows(0)("SystemUserId")
             Else
                 ErrorCode = 1
