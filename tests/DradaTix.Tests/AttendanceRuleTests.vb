@@ -1,7 +1,7 @@
 Imports Xunit
 Imports FentaTec
 
-' J45 and the rules it rests on: punches entered for one employee, attendance calculated the way
+' Calculate Attendance and the rules it rests on: punches entered for one employee, attendance calculated the way
 ' frmCalculateAttendance does it, and the stored Attendance row read back. The test rule: shift
 ' 09:00-18:00, 10 minutes grace, full day 480 and half day 240 minutes, Sunday weekly off.
 Public Class AttendanceRuleTests

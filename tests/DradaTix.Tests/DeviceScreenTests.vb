@@ -5,7 +5,7 @@ Imports GalneNia
 Imports GalneNiaTerminal
 Imports Xunit
 
-' The device screens of issue 6 (the Device* forms that frmEditDevice opens), each main path through
+' The device screens (the Device* forms that frmEditDevice opens), each main path through
 ' the same DeviceOp (or, for Wi-Fi and GPRS, GalneNiaTcpClient) calls the screen makes, against the
 ' stand-in terminal run in-process on a free port; and the import of transactions from a USB file.
 Public Class DeviceScreenTests

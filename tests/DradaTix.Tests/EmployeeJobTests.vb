@@ -93,7 +93,7 @@ End Module
 Public Class EmployeeJobTests
     Private em As New EmployeeManagement
 
-    ' J05: a name holding "top" used to break the MY SQL paging rewrite.
+    ' A name holding "top" used to break the MY SQL paging rewrite.
     <Fact>
     Public Sub BrowseFiltersByNameHoldingTop()
         Dim Id As Integer = AddEmployee(NewCode(), "Christopher " & Tag)
@@ -104,7 +104,6 @@ Public Class EmployeeJobTests
         Assert.Equal(Id, CInt(ds.Tables(0).Rows(0)("Id")))
     End Sub
 
-    ' J06
     <Fact>
     Public Sub AddedEmployeeIsStored()
         Dim Code As String = NewCode()
@@ -113,7 +112,7 @@ Public Class EmployeeJobTests
         Assert.Equal(CompanyId, CInt(r("CompanyId")))
     End Sub
 
-    ' J07: official details with a photo and an ESS login.
+    ' Official details with a photo and an ESS login.
     <Fact>
     Public Sub OfficialDetailsAndPhotoAreSaved()
         Dim e As Employee = LoadEmployee(AddEmployee(NewCode()))
@@ -128,7 +127,6 @@ Public Class EmployeeJobTests
         Assert.Equal(New Byte() {1, 2, 3}, CType(r("EmployeeImage"), Byte()))
     End Sub
 
-    ' J08
     <Fact>
     Public Sub PersonalDetailsAreSaved()
         Dim e As Employee = LoadEmployee(AddEmployee(NewCode()))
@@ -138,7 +136,6 @@ Public Class EmployeeJobTests
         Assert.Equal("O'Brien \ Sr.", EmployeeRow(e.Id)("FatherName"))
     End Sub
 
-    ' J09
     <Fact>
     Public Sub BulkEditSetsShift()
         Dim Id As Integer = AddEmployee(NewCode())
@@ -147,7 +144,7 @@ Public Class EmployeeJobTests
         Assert.Equal(NightShiftId, CInt(EmployeeRow(Id)("ShiftId")))
     End Sub
 
-    ' J10: the MY SQL soft delete renames the code and clears the status.
+    ' The MY SQL soft delete renames the code and clears the status.
     <Fact>
     Public Sub DeleteSoftDeletesAndRenames()
         Dim Code As String = NewCode()
@@ -159,7 +156,6 @@ Public Class EmployeeJobTests
         Assert.Equal(0, CInt(ds.Tables(0).Rows(0)("RecordStatus")))
     End Sub
 
-    ' J11
     <Fact>
     Public Sub DocumentIsAddedEditedAndListed()
         Dim Id As Integer = AddEmployee(NewCode())
@@ -172,7 +168,7 @@ Public Class EmployeeJobTests
         Assert.Equal(New Byte() {7}, CType(ds.Tables(0).Rows(0)("DocumentImage"), Byte()))
     End Sub
 
-    ' J12: a second payslip for the same date is refused, and the date finds the first.
+    ' A second payslip for the same date is refused, and the date finds the first.
     <Fact>
     Public Sub PayslipForSameDateIsRefused()
         Dim Id As Integer = AddEmployee(NewCode())
@@ -187,7 +183,6 @@ Public Class EmployeeJobTests
         Assert.Equal(SlipId, CInt(ds.Tables(0).Rows(0)("EmployeePayslipId")))
     End Sub
 
-    ' J13
     <Fact>
     Public Sub LeaveEntitlementIsShownInSummary()
         Dim Id As Integer = AddEmployee(NewCode())
@@ -199,7 +194,6 @@ Public Class EmployeeJobTests
         Assert.Equal(7.5, CDbl(row("LeavesAllocated")))
     End Sub
 
-    ' J14
     <Fact>
     Public Sub AuditTrailNamesTheSystemUser()
         Dim Id As Integer = AddEmployee(NewCode())
@@ -209,7 +203,7 @@ Public Class EmployeeJobTests
         Assert.Equal("Admin", ds.Tables(0).Rows(0)(2))
     End Sub
 
-    ' J28: what goes to the USB file.
+    ' What goes to the USB file.
     <Fact>
     Public Sub EmployeeForDeviceCarriesCard()
         Dim e As Employee = LoadEmployee(AddEmployee(NewCode()))
@@ -221,7 +215,7 @@ Public Class EmployeeJobTests
         Assert.Equal("99", ds.Tables(0).Rows(0)("CardNumber"))
     End Sub
 
-    ' J29: a user read from a device file becomes an employee in the chosen company.
+    ' A user read from a device file becomes an employee in the chosen company.
     <Fact>
     Public Sub ImportedDeviceUserBecomesEmployee()
         Ensure()
@@ -239,7 +233,6 @@ Public Class EmployeeJobTests
         Assert.Equal("123", ds.Tables(0).Rows(0)("CardNumber"))
     End Sub
 
-    ' J46
     <Fact>
     Public Sub FrozenMonthIsReportedUntilUnfrozen()
         Dim m As New Masters
@@ -253,7 +246,7 @@ Public Class EmployeeJobTests
         Assert.Equal(0, frozen)
     End Sub
 
-    ' J54: the SAP export reads the day's punches in time order, afternoon ones included.
+    ' The SAP export reads the day's punches in time order, afternoon ones included.
     <Fact>
     Public Sub SapExportReadsTheDaysPunches()
         Dim Code As String = NewCode()
@@ -266,7 +259,7 @@ Public Class EmployeeJobTests
         Assert.Equal(#3/5/2024 5:30:00 PM#, CDate(ds.Tables(0).Rows(1)("LogDate")))
     End Sub
 
-    ' J59: a picture file named after the employee code.
+    ' A picture file named after the employee code.
     <Fact>
     Public Sub ImportedPictureIsStored()
         Dim Code As String = NewCode()
@@ -278,7 +271,6 @@ Public Class EmployeeJobTests
         Assert.Equal(New Byte() {5, 6}, CType(EmployeeRow(Id)("EmployeeImage"), Byte()))
     End Sub
 
-    ' J60
     <Fact>
     Public Sub ExportedPicturesCarryDepartment()
         Dim Id As Integer = AddEmployee(NewCode())
@@ -290,7 +282,7 @@ Public Class EmployeeJobTests
         Assert.Equal(New Byte() {4}, CType(ds.Tables(0).Rows(0)("EmployeeImage"), Byte()))
     End Sub
 
-    ' J61: back up a day's punches (clearing them), then restore them.
+    ' Back up a day's punches (clearing them), then restore them.
     <Fact>
     Public Sub PunchLogsBackUpAndRestore()
         Dim Code As String = NewCode()

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports Xunit
 
-' The employee screens of issue 9 (J15-J20), run as forms under Xvfb against the database that
+' The employee list screens (leaves, on duty, punches, shifts, leave summary), run as forms under Xvfb against the database that
 ' .ci/db-setup creates. Each test makes its own employee; modal dialogs are answered by a timer.
 Public Class EmployeeScreenTests
     Implements IDisposable

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports NPOI.SS.UserModel
 Imports Xunit
 
-' The Excel export (issue 10, J56) through the form's own code and the Excel stand-in of
+' The Excel export through the form's own code and the Excel stand-in of
 ' stubs/Excel; the workbook it writes is read back with NPOI, the package the stand-in uses.
 Public Class ExcelTests
 

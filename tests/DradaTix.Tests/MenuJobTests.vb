@@ -104,7 +104,7 @@ Friend Module JobScreens
     End Function
 End Module
 
-' The screens issue 12 joins to the main window, each through its own data path.
+' The screens joined to the main window's menus, each through its own data path.
 Public Class MenuJobTests
 
     Public Sub New()
@@ -220,7 +220,7 @@ Public Class MenuJobTests
         Assert.Equal(2L, CLng(JobScreens.Sql("select NumberOfMaleChildren from Employees where EmployeeId = ?", code)))
     End Sub
 
-    ' D07: the attendance log CSV (frmGenerateReport "CSV") loads the day's attendance and writes it.
+    ' The attendance log CSV (frmGenerateReport "CSV") loads the day's attendance and writes it.
     <Fact>
     Public Sub AttendanceLogCsvHoldsTheCalculatedDay()
         Dim code As String = TestData.NewCode()
@@ -294,7 +294,7 @@ Public Class MenuJobTests
         Assert.Contains(lines, Function(l) l.Contains(code) AndAlso l.Contains("Listed Person"))
     End Sub
 
-    ' D01: Forgot Password mails the decrypted password through the SMTP settings, here to a
+    ' Forgot Password mails the decrypted password through the SMTP settings, here to a
     ' small SMTP sink on a free local port.
     <Fact>
     Public Sub ForgotPasswordMailsThePassword()
@@ -354,7 +354,7 @@ Public Class MenuJobTests
         Assert.Contains("Your Password is : Pw" & TestData.Tag, mail.ToString())
     End Sub
 
-    ' D15-D18: a payroll component; the employee's pay structure set from the employee list
+    ' A payroll component; the employee's pay structure set from the employee list
     ' (a new structure, then its amount); payroll calculated for this month; the payslips screen
     ' showing the amount, and the payslip approved from it.
     <Fact>
@@ -437,7 +437,7 @@ Public Class MenuJobTests
         Assert.Contains("Employee pay slip edited by Admin", JobScreens.AuditLogs(code))
     End Sub
 
-    ' D11: the employee is fetched by its code and its fingerprint record saved.
+    ' The employee is fetched by its code and its fingerprint record saved.
     <Fact>
     Public Sub EnrollFingerprintFetchesAndSavesTheEmployee()
         Dim code As String = TestData.NewCode()

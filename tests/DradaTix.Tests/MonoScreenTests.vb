@@ -5,7 +5,7 @@ Imports Xunit
 ' the picker's own display format.
 Public Class MonoScreenTests
 
-    ' J40: Masters > Master Settings opens showing the saved shift times.
+    ' Masters > Master Settings opens showing the saved shift times.
     <Fact>
     Public Sub MasterSettingsShowTheSavedShiftTimes()
         Using frm As New DradaTix.frmMasterSettings

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Microsoft.Reporting.WinForms
 Imports Xunit
 
-' The report jobs of issue 7 (J47-J53): frmGenerateReport run as a form under Xvfb, its Generate
+' The report jobs: frmGenerateReport run as a form under Xvfb, its Generate
 ' Report button clicked, and the tables it hands to the report viewer read back. Data is entered
 ' through FentaTec (TestData); each test has its own employee, found by exact employee id.
 Public Class ReportTests
@@ -49,7 +49,7 @@ Public Class ReportTests
         Return sources
     End Function
 
-    ' J47: the report recalculates the day from the punches (the box is checked by default).
+    ' The report recalculates the day from the punches (the box is checked by default).
     <Fact>
     Public Sub DailyReportShowsCalculatedDay()
         Punch(Code, Day.AddHours(9).AddMinutes(5))
@@ -64,7 +64,7 @@ Public Class ReportTests
         Assert.Equal("Present", r("Status"))
     End Sub
 
-    ' J47 CSV Export: the same rows go to the file named in the path panel.
+    ' CSV Export: the same rows go to the file named in the path panel.
     <Fact>
     Public Sub DailyCsvExportWritesTheDay()
         Punch(Code, Day.AddHours(9).AddMinutes(5))
@@ -78,7 +78,7 @@ Public Class ReportTests
         Assert.Contains("09:05", line)
     End Sub
 
-    ' J48: punches on Monday and Wednesday; Tuesday is absent.
+    ' Punches on Monday and Wednesday; Tuesday is absent.
     <Fact>
     Public Sub MonthlyReportCountsTheMonth()
         Punch(Code, Day.AddDays(-2).AddHours(9))
@@ -92,7 +92,7 @@ Public Class ReportTests
         Assert.Equal("1" & vbCrLf & "fri", sources("ReportDataSet_Days").Rows(0)("Day1"))
     End Sub
 
-    ' J49: the yearly sums come from the attendance stored by a calculation.
+    ' The yearly sums come from the attendance stored by a calculation.
     <Fact>
     Public Sub YearlySummarySumsStoredAttendance()
         Punch(Code, Day.AddHours(9))
@@ -107,7 +107,7 @@ Public Class ReportTests
         Assert.Equal(1.0, CDbl(r("AbsentCount")))
     End Sub
 
-    ' J49 without attendance in the year: the counts are zero, not missing.
+    ' Without attendance in the year: the counts are zero, not missing.
     <Fact>
     Public Sub YearlySummaryWithoutAttendanceIsZero()
         Dim r As DataRow = Run("Yearly", New Date(2087, 1, 1), New Date(2087, 1, 1))("ReportDataSet_YearlySummary").Rows.Cast(Of DataRow).Single()
@@ -115,7 +115,6 @@ Public Class ReportTests
         Assert.Equal("", r("LeaveDetails"))
     End Sub
 
-    ' J50
     <Fact>
     Public Sub LeaveReportListsTheLeave()
         Dim RecordId, err As Integer
@@ -126,7 +125,6 @@ Public Class ReportTests
         Assert.Equal(New Date(2086, 3, 1), CDate(r("ApprovedDate")))
     End Sub
 
-    ' J51
     <Fact>
     Public Sub OnDutyReportListsTheRecord()
         Dim RecordId, err As Integer
@@ -136,7 +134,6 @@ Public Class ReportTests
         Assert.Equal(Day.AddHours(10), CDate(r("InTime")))
     End Sub
 
-    ' J52
     <Fact>
     Public Sub PunchReportListsThePunch()
         Punch(Code, Day.AddHours(9).AddMinutes(5))
@@ -146,7 +143,7 @@ Public Class ReportTests
         Assert.Equal("Desktop" & Tag, r("DeviceName"))
     End Sub
 
-    ' J53: the snapshot at 09:20 looks back 30 minutes (the default interval).
+    ' The snapshot at 09:20 looks back 30 minutes (the default interval).
     <Fact>
     Public Sub DaySnapshotMarksThePunch()
         Punch(Code, Day.AddHours(9).AddMinutes(5))

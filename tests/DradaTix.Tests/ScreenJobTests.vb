@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports Xunit
 
-' Screens of issue 11 that failed when run from the menus under Mono: each test drives the form as
+' Screens that failed when run from the menus under Mono: each test drives the form as
 ' the user does, on the database that .ci/db-setup creates.
 Public Class ScreenJobTests
 
@@ -17,7 +17,7 @@ Public Class ScreenJobTests
         Return Path.Combine(dir, name)
     End Function
 
-    ' J45's holiday: Masters > Holidays > Add opens the dialog (the date once went in as text).
+    ' Masters > Holidays > Add opens the dialog (the date once went in as text).
     <Fact>
     Public Sub HolidayIsAddedFromTheList()
         Dim groupId, err As Integer
@@ -39,7 +39,7 @@ Public Class ScreenJobTests
         Assert.Equal(#12/8/2026#, CDate(JobScreens.Sql("select HolidayDate from Holidays where Holiday = ? and HolidayGroupId = ?", name, groupId)))
     End Sub
 
-    ' J11: the uploaded document keeps only its file name, so that it can be downloaded again.
+    ' The uploaded document keeps only its file name, so that it can be downloaded again.
     <Fact>
     Public Sub DocumentUploadStoresTheFileName()
         Dim code As String = TestData.NewCode()
@@ -64,7 +64,7 @@ Public Class ScreenJobTests
         Assert.Contains("Employee document updated by Admin", JobScreens.AuditLogs(code))
     End Sub
 
-    ' J12: likewise for a payslip file.
+    ' Likewise for a payslip file.
     <Fact>
     Public Sub PayslipUploadStoresTheFileName()
         Dim id As Integer = TestData.AddEmployee(TestData.NewCode())
@@ -76,7 +76,7 @@ Public Class ScreenJobTests
         Assert.Equal("payslip-nov.txt", JobScreens.Sql("select FileName from EmployeePayslipDocuments where EmployeeId = ?", id))
     End Sub
 
-    ' J29: empty fields such as <Password /> (as the USB export writes them) keep each user on its own row.
+    ' Empty fields such as <Password /> (as the USB export writes them) keep each user on its own row.
     <Fact>
     Public Sub UsbFileWithEmptyFieldsLoadsEachUser()
         Dim file As String = TempFile("Users.xml", "<ISS><Record><UserId>U1</UserId><UserName>Ann</UserName><Password /><Card>4711</Card></Record>" &
@@ -95,7 +95,7 @@ Public Class ScreenJobTests
         End Try
     End Sub
 
-    ' J61: the screen opens (its pickers were once set through text) and backs up and clears a day's punches.
+    ' The screen opens (its pickers were once set through text) and backs up and clears a day's punches.
     <Fact>
     Public Sub PunchLogsAreBackedUpFromTheScreen()
         Dim code As String = TestData.NewCode()
