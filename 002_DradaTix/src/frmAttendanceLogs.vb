@@ -169,13 +169,13 @@ Public Class frmAttendanceLogs
         LoadGrid()
         TotalPages = TotalRecords / PageSize
         If TotalRecords > (TotalPages) * PageSize Then TotalPages = TotalPages + 1
-        Dim lastRecord As Integer
-        lastRecord = ((PageSize) * (PageNumber - 1)) + 1
-        If lastRecord > TotalRecords Then
-            lastRecord = TotalRecords
+        Dim firstRecord As Integer
+        firstRecord = ((PageSize) * (PageNumber - 1)) + 1
+        If firstRecord > TotalRecords Then
+            firstRecord = TotalRecords
         End If
 
-        lblPage.Text = "Displaying " & lastRecord & " to " & Math.Max(lastRecord, lastRecord - 1 + DataGridView1.RowCount) & " of " & TotalRecords & " records"
+        lblPage.Text = "Displaying " & firstRecord & " to " & Math.Max(firstRecord, firstRecord - 1 + DataGridView1.RowCount) & " of " & TotalRecords & " records"
         btnFirst.Enabled = True
         btnPrev.Enabled = True
         btnNext.Enabled = True

@@ -172,13 +172,13 @@ Public Class frmEmployeeLeaveSummary
         LoadGrid()
         TotalPages = TotalRecords / PageSize
         If TotalRecords > (TotalPages) * PageSize Then TotalPages = TotalPages + 1
-        Dim lastRecord As Integer
-        lastRecord = ((PageSize) * (PageNumber - 1)) + 1
-        If lastRecord > TotalRecords Then
-            lastRecord = TotalRecords
+        Dim firstRecord As Integer
+        firstRecord = ((PageSize) * (PageNumber - 1)) + 1
+        If firstRecord > TotalRecords Then
+            firstRecord = TotalRecords
         End If
 
-        lblPage.Text = "Displaying " & lastRecord & " to " & Math.Max(lastRecord, lastRecord - 1 + EmployeeCount) & " of " & TotalRecords & " employees"
+        lblPage.Text = "Displaying " & firstRecord & " to " & Math.Max(firstRecord, firstRecord - 1 + EmployeeCount) & " of " & TotalRecords & " employees"
         btnFirst.Enabled = True
         btnPrev.Enabled = True
         btnNext.Enabled = True

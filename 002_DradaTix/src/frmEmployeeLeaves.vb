@@ -234,15 +234,15 @@ Public Class frmEmployeeLeaves
         ' rounds to 2, and since 250 > 200 the result becomes 3.
         TotalPages = TotalRecords / PageSize
         If TotalRecords > (TotalPages) * PageSize Then TotalPages = TotalPages + 1
-        Dim lastRecord As Integer
+        Dim firstRecord As Integer
         ' This is the number of the first record on the page. For example, page 3 at size 100
         ' starts at record 201.
-        lastRecord = ((PageSize) * (PageNumber - 1)) + 1
-        If lastRecord > TotalRecords Then
-            lastRecord = TotalRecords
+        firstRecord = ((PageSize) * (PageNumber - 1)) + 1
+        If firstRecord > TotalRecords Then
+            firstRecord = TotalRecords
         End If
 
-        lblPage.Text = "Displaying " & lastRecord & " to " & Math.Max(lastRecord - 1 + DataGridView1.RowCount, lastRecord) & " of " & TotalRecords & " records"
+        lblPage.Text = "Displaying " & firstRecord & " to " & Math.Max(firstRecord - 1 + DataGridView1.RowCount, firstRecord) & " of " & TotalRecords & " records"
         btnFirst.Enabled = True
         btnPrev.Enabled = True
         btnNext.Enabled = True

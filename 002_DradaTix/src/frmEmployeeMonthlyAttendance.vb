@@ -195,10 +195,10 @@ Public Class frmEmployeeMonthlyAttendance
         ' records at 10 per page: 2.5 rounds to 2, then 25 > 20 adds one, giving 3 pages.
         TotalPages = CInt(TotalRecords / PageSize)
         If TotalRecords > TotalPages * PageSize Then TotalPages += 1
-        Dim V1 As Integer = PageSize * (PageNumber - 1) + 1
-        If V1 > TotalRecords Then V1 = 0
+        Dim firstRecord As Integer = PageSize * (PageNumber - 1) + 1
+        If firstRecord > TotalRecords Then firstRecord = 0
 
-        lblPage.Text = "Displaying " & V1 & " to " & Math.Max(V1 - 1 + DataGridView1.RowCount, 0) & " of " & TotalRecords & " records"
+        lblPage.Text = "Displaying " & firstRecord & " to " & Math.Max(firstRecord - 1 + DataGridView1.RowCount, 0) & " of " & TotalRecords & " records"
         btnFirst.Enabled = True : btnPrev.Enabled = True : btnNext.Enabled = True : btnlast.Enabled = True
         If PageNumber = 1 Then btnFirst.Enabled = False : btnPrev.Enabled = False
         ' With a single page, both this line and the one above run, so all four navigation buttons

@@ -195,11 +195,11 @@ Public Partial Class frmEmployeePaySlips
         End If
         ' This is the first row number of the page. For example, page 3 at size 10 starts at 21,
         ' and the label then reads "21 to 25" if only 5 rows came back.
-        Dim sr As Integer = (PageSize * (PageNumber - 1)) + 1
-        If sr > TotalRecords Then
-            sr = TotalRecords
+        Dim firstRecord As Integer = (PageSize * (PageNumber - 1)) + 1
+        If firstRecord > TotalRecords Then
+            firstRecord = TotalRecords
         End If
-        lblPage.Text = "Displaying " & sr & " to " & Math.Max(sr, sr - 1 + DataGridView1.RowCount) & " of " & TotalRecords & " records"
+        lblPage.Text = "Displaying " & firstRecord & " to " & Math.Max(firstRecord, firstRecord - 1 + DataGridView1.RowCount) & " of " & TotalRecords & " records"
 
         btnFirst.Enabled = True
         btnPrev.Enabled = True
