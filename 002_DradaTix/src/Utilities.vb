@@ -251,6 +251,17 @@ Public Class Utilities
         Return 0
     End Function
 
+    ''' <summary>
+    ''' Reads a date box. The date buttons write dd/MMM/yyyy with English month names (05/Mar/2030),
+    ''' which is read under any culture; other text is read in the current culture, and text that
+    ''' neither reads throws.
+    ''' </summary>
+    Friend Shared Function PickedDate(ByVal text As String) As Date
+        Dim picked As Date
+        If Date.TryParseExact(text.Trim, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, picked) Then Return picked
+        Return CDate(text)
+    End Function
+
     Friend Shared Function SplitCsvLine(ByVal line As String) As String()
         Dim values As New System.Collections.Generic.List(Of String)
         Dim field As New System.Text.StringBuilder

@@ -63,12 +63,7 @@ Public Class frmAddEditCompanyDocument
         Try
             ' Empty or unparseable text leaves DocumentDate at 1900-01-01. Text in the dd/MMM/yyyy
             ' form is read with invariant month names; other text uses the current culture.
-            Dim PickedDate As Date
-            If Date.TryParseExact(DTDocumentDate.Text, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, PickedDate) Then
-                DocumentDate = PickedDate
-            Else
-                DocumentDate = DTDocumentDate.Text
-            End If
+            DocumentDate = Utilities.PickedDate(DTDocumentDate.Text)
         Catch ex As Exception
 
         End Try

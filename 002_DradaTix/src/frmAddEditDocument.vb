@@ -83,12 +83,7 @@ Public Class frmAddEditDocument
         ' LoadDocumentDetails shows it as empty again.
         documentDate = "1900-01-01"
         Try
-            Dim parsedDate As Date
-            If Date.TryParseExact(DTDocumentDate.Text, "dd/MMM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, parsedDate) Then
-                documentDate = parsedDate
-            Else
-                documentDate = DTDocumentDate.Text
-            End If
+            documentDate = Utilities.PickedDate(DTDocumentDate.Text)
         Catch ex As Exception
         End Try
         objEmployeeManagement.AddEditEmployeeDocument(txtDocumentName.Text.Replace("'", "").Replace("#", "@123456"), strFileName, documentDate, File, txtDescription.Text.Replace("'", "").Replace("#", "@123456"), EmployeeId, EmployeeDocumentId, SystemUserId)

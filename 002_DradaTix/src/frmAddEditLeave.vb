@@ -105,8 +105,8 @@ Public Class frmAddEditLeave
         'Setting Approved Date to blank
         Dim ApprovedDate As Date = CType("1900-01-01", Date)
         Try
-            If txtApprovedDate.Text.Trim() <> "" AndAlso Not Date.TryParseExact(txtApprovedDate.Text.Trim(), "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, ApprovedDate) Then
-                ApprovedDate = CType(txtApprovedDate.Text.Replace("'", "").Replace("#", "@123456"), String)
+            If txtApprovedDate.Text.Trim() <> "" Then
+                ApprovedDate = Utilities.PickedDate(txtApprovedDate.Text.Replace("'", "").Replace("#", "@123456"))
             End If
         Catch ex As Exception
             MessageBox.Show("Approved date is not a valid date.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)

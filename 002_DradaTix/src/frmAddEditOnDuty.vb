@@ -78,13 +78,8 @@ Public Class frmAddEditOnDuty
 
         ' Stays 1900-01-01 when the text is blank or cannot be parsed.
         Dim ApprovedDate As Date = "1900-01-01"
-        Dim PickedDate As Date
         Try
-            If Date.TryParseExact(txtApprovedDate.Text, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, PickedDate) Then
-                ApprovedDate = PickedDate
-            Else
-                ApprovedDate = CDate(txtApprovedDate.Text.Replace("'", "").Replace("#", "@123456"))
-            End If
+            ApprovedDate = Utilities.PickedDate(txtApprovedDate.Text.Replace("'", "").Replace("#", "@123456"))
         Catch ex As Exception
         End Try
         Dim ErrorCode As Integer = 0

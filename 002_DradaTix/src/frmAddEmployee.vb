@@ -35,14 +35,14 @@ Public Class frmAddEmployee
         Dim DOB As Date = "1900-01-01"
         ' A blank or unparsable date is ignored, and the 1900-01-01 default is saved instead.
         Try
-            DOJ = CDate(txtDOJ.Text)
+            DOJ = Utilities.PickedDate(txtDOJ.Text)
         Catch ex As Exception
-            If Not DateTime.TryParseExact(txtDOJ.Text.Trim, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, DOJ) Then DOJ = CDate("1900-01-01")
+
         End Try
         Try
-            DOC = CDate(txtDOC.Text)
+            DOC = Utilities.PickedDate(txtDOC.Text)
         Catch ex As Exception
-            If Not DateTime.TryParseExact(txtDOC.Text.Trim, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, DOC) Then DOC = CDate("1900-01-01")
+
         End Try
 
         ' rdlMale starts checked, so EmployeeSex is always M or F.

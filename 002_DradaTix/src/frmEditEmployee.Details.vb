@@ -438,19 +438,16 @@ Partial Public Class frmEditEmployee
         dorDate = CDate("3000-01-01")
         dobDate = CDate("1900-01-01")
         Try
-            dojDate = CDate(txtDOJ.Text)
+            dojDate = Utilities.PickedDate(txtDOJ.Text)
         Catch ex As Exception
-            If Not DateTime.TryParseExact(txtDOJ.Text.Trim, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, dojDate) Then dojDate = CDate("1900-01-01")
         End Try
         Try
-            docDate = CDate(txtDOC.Text)
+            docDate = Utilities.PickedDate(txtDOC.Text)
         Catch ex As Exception
-            If Not DateTime.TryParseExact(txtDOC.Text.Trim, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, docDate) Then docDate = CDate("1900-01-01")
         End Try
         Try
-            dorDate = CDate(txtDOR.Text)
+            dorDate = Utilities.PickedDate(txtDOR.Text)
         Catch ex As Exception
-            If Not DateTime.TryParseExact(txtDOR.Text.Trim, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, dorDate) Then dorDate = CDate("3000-01-01")
         End Try
         ' Only the date part is kept. The time is written as literal zeros in "yyyy-MM-dd
         ' 00:00:00" form.
@@ -554,9 +551,8 @@ Partial Public Class frmEditEmployee
         Dim dobDate As DateTime
         dobDate = CDate("1900-01-01")
         Try
-            dobDate = CDate(txtDOB.Text)
+            dobDate = Utilities.PickedDate(txtDOB.Text)
         Catch ex As Exception
-            If Not DateTime.TryParseExact(txtDOB.Text.Trim, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, dobDate) Then dobDate = CDate("1900-01-01")
         End Try
         objEmployee.DOB = dobDate.ToString("yyyy-MM-dd 00:00:00", System.Globalization.CultureInfo.InvariantCulture)
 

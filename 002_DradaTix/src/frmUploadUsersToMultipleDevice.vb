@@ -227,9 +227,7 @@ Public Class frmUploadUsersToMultipleDevice
             ' The picker writes the date as dd/MMM/yyyy, for example 05/Mar/2030, in invariant
             ' culture; other text is parsed with the current culture. Empty or unparsable text
             ' keeps the 3000-01-01 default.
-            If Not DateTime.TryParseExact(txtExpDt.Text, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, expiryDate) Then
-                expiryDate = DateTime.Parse(txtExpDt.Text)
-            End If
+            expiryDate = Utilities.PickedDate(txtExpDt.Text)
         Catch ex As Exception
             expiryDate = CDate("3000-01-01")
         End Try
