@@ -28,7 +28,7 @@ Public Class frmAddEditOnDuty
             txtReason.Text = dsEmployeeOnDutyDetails.Tables(0).Rows(0)("Reason")
             txtRemark.Text = dsEmployeeOnDutyDetails.Tables(0).Rows(0)("Remark")
             ' 1900-01-01 is the stored value for "no approved date" and is shown as blank.
-            If Date.ParseExact(txtApprovedDate.Text, "dd/MMM/yyyy", System.Globalization.CultureInfo.InvariantCulture) = CDate("1900-01-01") Then
+            If CDate(dsEmployeeOnDutyDetails.Tables(0).Rows(0)("Approveddate")).Date = CDate("1900-01-01") Then
                 txtApprovedDate.Text = ""
             End If
         End If
