@@ -79,7 +79,7 @@ Public Class frmGenerateEmployeeDetails
             End If
             drv = odt.Select(" GroupId = " & ds.Tables("Employees").Rows(EmployeeIndex).Item("HolidayGroupId").ToString)
             If drv.Length > 0 Then
-                row.Shift = drv(0).Item("GroupName").ToString
+                row.HolidayGroup = drv(0).Item("GroupName").ToString
             End If
             Try
                 ' The date goes through ToString and back, so a null becomes "" and the Catch

@@ -155,4 +155,26 @@ Public Class ReportTests
         Assert.Equal("Punched", r("Status"))
         Assert.Equal("09:05:00;", r("PunchRecords"))
     End Sub
+
+    ' Reports > Employee Details (frmGenerateEmployeeDetails) lists the employee with its shift.
+    <Fact>
+    Public Sub EmployeeDetailsReportListsTheEmployee()
+        Dim t As DataTable = Nothing
+        Dim frm As New DradaTix.frmGenerateEmployeeDetails
+        frm.Show()
+        Try
+            Find(Of ComboBox)(frm, "cmbCompanies").SelectedValue = CompanyId
+            Find(Of TextBox)(frm, "txtEmployeeId").Text = Code
+            Find(Of CheckBox)(frm, "chkEmployeeIdExact").Checked = True
+            JobScreens.WithDialogs(Sub() Find(Of Button)(frm, "OK_Button").PerformClick(), New Dictionary(Of Type, Action(Of Form)) From {{GetType(DradaTix.FrmReportViewer), Sub(f)
+                t = CType(f.Controls.OfType(Of ReportViewer)().Single().LocalReport.DataSources.Single().Value, DataTable)
+                f.Close()
+            End Sub}})
+        Finally
+            frm.Close()
+        End Try
+        Dim r As DataRow = t.Rows.Cast(Of DataRow).Single()
+        Assert.Equal("Report Person " & Tag, r("EmployeeName"))
+        Assert.Equal("Day" & Tag, r("Shift"))
+    End Sub
 End Class

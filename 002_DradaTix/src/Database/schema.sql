@@ -179,6 +179,7 @@ CREATE TABLE Employees (
     AttendanceRuleId INT,
     OptionalHolidayGroupId1 INT DEFAULT 0,
     OptionalHolidayGroupId2 INT DEFAULT 0,
+    HolidayGroupId INT DEFAULT 0,
     ShiftRosterId INT DEFAULT 0,
     DOJ DATETIME,
     DOC DATETIME,
