@@ -883,8 +883,9 @@ Public Class DeviceManagement
 
     ''' <summary>
     ''' Copies one log into BackupLogs and, when booDeleteLog is True, removes the matching
-    ''' DeviceLogs row. The match is on DeviceId, UserId and LogDate to the second. Every error,
-    ''' including a failed connection, is swallowed, and the caller gets no result.
+    ''' DeviceLogs row. The match is on DeviceId, UserId and LogDate to the second. A failed copy
+    ''' keeps the DeviceLogs row. Every error, including a failed connection, is swallowed, and
+    ''' the caller gets no result.
     ''' </summary>
     Sub AddDeviceLogsToBackupLogs(ByVal objLog As DeviceLog, ByVal booDeleteLog As Boolean)
         Try
@@ -894,6 +895,7 @@ Public Class DeviceManagement
             Try
                 varDatabaseOp.ExecuteQuery("Insert into BackupLogs (DeviceId,LogDate,UserId,FunctionCode,DownloadDate,IsManual,Direction,IsAttendance,AuthenticationMode) values(" + objLog.DeviceId.ToString + ",'" + objLog.LogDate.ToString("yyyy-MM-dd HH:mm:ss") + "','" + SqlText(objLog.UserId) + "','" + SqlText(objLog.FunctionCode) + "','" + objLog.DownloadDate.ToString("yyyy-MM-dd HH:mm:ss") + "', " + Convert.ToInt32(objLog.IsManual).ToString + ",'" + SqlText(objLog.Direction) + "'," & Convert.ToInt32(objLog.IsAttendance) & ",'" & SqlText(objLog.AuthMode) & "')", , True)
             Catch ex As Exception
+                booDeleteLog = False
             End Try
             If booDeleteLog = True Then
                 varDatabaseOp.ExecuteQuery("delete from DeviceLogs where DeviceId = " + objLog.DeviceId.ToString + " and UserId='" + SqlText(objLog.UserId) + "' and LogDate =#" + objLog.LogDate.ToString("yyyy-MM-dd HH:mm:ss") + "#", , True)
@@ -922,6 +924,7 @@ Public Class DeviceManagement
             Try
                 varDatabaseOp.ExecuteQuery("Insert into DeviceLogs (DeviceId,LogDate,UserId,FunctionCode,DownloadDate,IsManual,Direction,IsAttendance,AuthenticationMode) values(" + objLog.DeviceId.ToString + ",'" + objLog.LogDate.ToString("yyyy-MM-dd HH:mm:ss") + "','" + SqlText(objLog.UserId) + "','" + SqlText(objLog.FunctionCode) + "','" + objLog.DownloadDate.ToString("yyyy-MM-dd HH:mm:ss") + "', " + Convert.ToInt32(objLog.IsManual).ToString + ",'" + SqlText(objLog.Direction) + "'," & Convert.ToInt32(objLog.IsAttendance) & ",'" & SqlText(objLog.AuthMode) & "')", , True)
             Catch ex As Exception
+                booDeleteLog = False
             End Try
             If booDeleteLog = True Then
                 varDatabaseOp.ExecuteQuery("delete from BackupLogs where DeviceId = " + objLog.DeviceId.ToString + " and UserId='" + SqlText(objLog.UserId) + "' and LogDate =#" + objLog.LogDate.ToString("yyyy-MM-dd HH:mm:ss") + "#", , True)
