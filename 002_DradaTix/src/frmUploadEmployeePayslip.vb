@@ -40,6 +40,13 @@ Public Class frmUploadEmployeePayslip
         SplitContainer1.SplitterDistance = 200
         CompanyTree1.LoadTreeView("All_0")
         Me.CheckPermission()
+        ' A nonzero id holds a saved payslip: its file name and bytes are what Browse saves.
+        If EmployeeDocumentId <> 0 Then
+            Dim ds As New DataSet
+            objEmployeeManagement.GetEmployeePayslipDocumentDetails(ds, EmployeeDocumentId)
+            txtFileName.Text = ds.Tables(0).Rows(0)("FileName").ToString
+            File = ds.Tables(0).Rows(0)("DocumentImage")
+        End If
     End Sub
 
     Private Sub LoadCombobox()
@@ -100,8 +107,8 @@ Public Class frmUploadEmployeePayslip
         Dim arrFile As String() = txtFileName.Text.Split("\"c)
         sFile = arrFile(txtFileName.Text.Split("\"c).Length - 1).Replace("'", "").Replace("#", "@123456")
         If EmployeeDocumentId = 0 Then
-            ' Bytes are read from disk only for a new document. Otherwise File keeps whatever it
-            ' already held.
+            ' Bytes are read from disk only for a new document. Otherwise File keeps the bytes
+            ' loaded with the payslip.
             Try
                 File = System.IO.File.ReadAllBytes(txtFileName.Text)
             Catch ex As Exception

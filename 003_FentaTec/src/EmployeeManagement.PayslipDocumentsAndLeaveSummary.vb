@@ -44,7 +44,7 @@ Partial Public Class EmployeeManagement
             AddEmployeeAuditLog(EmployeeId, "Employee Payslip updated", LoggedInUserId)
         Else
             objDatabase.ExecuteQuery("Insert into EmployeePayslipDocuments (EmployeeId, DocumentName, Documentdate, Description, FileName) values('" & EmployeeId & "','" & Replace(DocumentName, "'", "''") & "','" & Documentdate.ToString("yyyy-MM-dd") & "','" & Replace(Description, "'", "''") & "','" & Replace(FileName, "'", "''") & "')", Nothing, True)
-            objDatabase.ExecuteQuery("Select Top 1 EmployeePayslipId from EmployeePayslipDocuments order by EmployeePayslipId desc", Nothing, True)
+            objDatabase.ExecuteQuery("Select Top 1 EmployeePayslipId from EmployeePayslipDocuments where EmployeeId=" & EmployeeId & " and DocumentDate=#" & Documentdate.ToString("yyyy-MM-dd") & "# order by EmployeePayslipId desc", Nothing, True)
             Id = objDatabase.objDataSet.Tables(0).Rows(0)("EmployeePayslipId")
             AddEmployeeAuditLog(EmployeeId, "Employee Payslip added", LoggedInUserId)
         End If
@@ -79,7 +79,7 @@ Partial Public Class EmployeeManagement
             objDatabase.ExecuteQuery("Select  EmployeePayslipId from EmployeePayslipDocuments where EmployeeId=" & EmployeeId & " and DocumentDate=#" & Documentdate.ToString("yyyy-MM-dd HH:mm:ss") & "#", Nothing, True)
             If objDatabase.objDataSet.Tables(0).Rows.Count <= 0 Then
                 objDatabase.ExecuteQuery("Insert into EmployeePayslipDocuments (EmployeeId, DocumentName, Documentdate, Description, FileName) values('" & EmployeeId & "','" & Replace(DocumentName, "'", "''") & "','" & Documentdate.ToString("yyyy-MM-dd") & "','" & Replace(Description, "'", "''") & "','" & Replace(FileName, "'", "''") & "')", Nothing, True)
-                objDatabase.ExecuteQuery("Select Top 1 EmployeePayslipId from EmployeePayslipDocuments order by EmployeePayslipId desc", Nothing, True)
+                objDatabase.ExecuteQuery("Select Top 1 EmployeePayslipId from EmployeePayslipDocuments where EmployeeId=" & EmployeeId & " and DocumentDate=#" & Documentdate.ToString("yyyy-MM-dd") & "# order by EmployeePayslipId desc", Nothing, True)
                 EmployeePayslipId = objDatabase.objDataSet.Tables(0).Rows(0)("EmployeePayslipId")
                 AddEmployeeAuditLog(EmployeeId, "Employee Payslip added", LoggedInUserId)
             Else
