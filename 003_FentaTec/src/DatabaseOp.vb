@@ -380,7 +380,6 @@ Public Class DatabaseOp
             Exit Sub
         End If
         Dim str1() = Instr.Split("(")
-        Dim str2() = Instr.Split(")")
         If str1.Length > 0 Then
             For i = 0 To str1.Length - 1
                 Outstr = Outstr + str1(i) & vbCrLf
@@ -403,11 +402,10 @@ Public Class DatabaseOp
                         End Try
                         j = j + 1
                     End While
-                    ' The i-th "(" segment is paired with the i-th ")" segment counted from the
-                    ' end, which matches only nested parentheses. Example: in "SELECT * FROM
-                    ' (SELECT TOP 2 a FROM t)", i = 1 picks "SELECT * FROM (SELECT TOP 2 a FROM
-                    ' t", so " Limit 2" lands just before the closing parenthesis.
-                    Instr = Instr.Replace(str2(str2.Length - i - 1), str2(str2.Length - i - 1) & " Limit " & NumbrStr)
+                    ' The i-th "(" segment's query part runs to its own closing parenthesis.
+                    ' Example: in "SELECT * FROM (SELECT TOP 2 a FROM t)", i = 1 picks "SELECT
+                    ' TOP 2 a FROM t", so " Limit 2" lands just before the closing parenthesis.
+                    Instr = Instr.Replace(TopPart(Instr, i), TopPart(Instr, i) & " Limit " & NumbrStr)
                 End If
             Next
         End If
@@ -457,21 +455,39 @@ Public Class DatabaseOp
     End Function
 
     ''' <summary>
+    ''' The query part that the i-th "(" opens: from just after it to its own closing ")", or to
+    ''' the end of the text. For i = 0 it starts at the beginning of the text.
+    ''' </summary>
+    Private Shared Function TopPart(ByVal Text As String, ByVal i As Integer) As String
+        Dim partStart As Integer = 0
+        For n As Integer = 1 To i
+            partStart = Text.IndexOf("("c, partStart) + 1
+        Next
+        Dim partEnd As Integer = partStart
+        Dim depth As Integer = 0
+        While partEnd < Text.Length AndAlso Not (Text(partEnd) = ")"c AndAlso depth = 0)
+            If Text(partEnd) = "("c Then depth += 1
+            If Text(partEnd) = ")"c Then depth -= 1
+            partEnd += 1
+        End While
+        Return Text.Substring(partStart, partEnd - partStart)
+    End Function
+
+    ''' <summary>
     ''' The Oracle form of the same rewrite puts "rownum &lt;= n" ahead of the ORDER BY in the
     ''' matching part instead of a LIMIT.
     ''' </summary>
     Public Sub OracleFormatPagingQuery(ByVal Instr As String, ByRef Outstr As String)
-        If Instr.ToUpper.IndexOf("TOP") = -1 Then
+        If IndexOfTop(Instr) = -1 Then
             Outstr = Instr
             Exit Sub
         End If
 
         Dim str1() = Instr.Split("(")
-        Dim str2() = Instr.Split(")")
         If str1.Length > 0 Then
             For i = 0 To str1.Length - 1
                 Outstr = Outstr + str1(i) & vbCrLf
-                Dim k As Integer = str1(i).ToUpper().IndexOf("TOP")
+                Dim k As Integer = IndexOfTop(str1(i))
                 If k <> -1 Then
                     Dim j = k + 4
                     While Mid(str1(i), j, 1) = " "
@@ -487,12 +503,12 @@ Public Class DatabaseOp
                         End Try
                         j = j + 1
                     End While
-                    Dim strPart As String = str2(str2.Length - i - 1)
+                    Dim strPart As String = TopPart(Instr, i)
                     ' The whole part is upper-cased, literals included, and only a part containing
                     ' ORDER BY gets the rownum condition. Example: "SELECT TOP 3 a FROM t ORDER BY
                     ' a" ends as "SELECT  A FROM T  Where  rownum <=  3 order by  A".
                     strPart = strPart.ToUpper.Replace("ORDER BY", " Where  rownum <=  " & NumbrStr & " order by ")
-                    Instr = Instr.Replace(str2(str2.Length - i - 1), strPart)
+                    Instr = Instr.Replace(TopPart(Instr, i), strPart)
 
 
                 End If
@@ -503,7 +519,7 @@ Public Class DatabaseOp
         Dim FPart As String = ""
         Dim C As String = Instr
         While l <> -1
-            l = C.ToUpper.IndexOf("TOP")
+            l = IndexOfTop(C)
             If l <> -1 Then
                 FPart = Mid(C, 1, l)
             Else

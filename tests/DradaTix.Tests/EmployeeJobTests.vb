@@ -104,6 +104,19 @@ Public Class EmployeeJobTests
         Assert.Equal(Id, CInt(ds.Tables(0).Rows(0)("Id")))
     End Sub
 
+    ' The TOP rewrite limits the query part that holds the TOP, and leaves words holding "top".
+    <Fact>
+    Public Sub PagingRewriteLimitsThePartHoldingTop()
+        Dim db As New DatabaseOp
+        Dim sql As String = ""
+        db.MYSQLFormatPagingQuery("select top 1 * from t where id in (1)", sql)
+        Assert.Equal("select  * from t where id in (1) Limit 1", sql)
+        db.MYSQLFormatPagingQuery("select * from (select top 2 a from t) x join (select b from u) y on 1=1", sql)
+        Assert.Equal("select * from (select  a from t Limit 2) x join (select b from u) y on 1=1", sql)
+        db.OracleFormatPagingQuery("select StopDate from t", sql)
+        Assert.Equal("select StopDate from t", sql)
+    End Sub
+
     <Fact>
     Public Sub AddedEmployeeIsStored()
         Dim Code As String = NewCode()
