@@ -69,9 +69,13 @@ Public Class frmAddEmployee
         objEmployee.AuthenticationMode = "Card/Finger/Face"
         objEmployee.RecordStatus = 1
         objEmployeeManagement.AddEmployee(objEmployee, Id, ErrFlag, SystemUserId)
-        ' ErrFlag 1 means a duplicate; the dialog stays open so the entry can be corrected.
+        ' ErrFlag 1 means a duplicate and 2 a failed save; the dialog stays open so the entry can
+        ' be corrected.
         If ErrFlag = 1 Then
             MessageBox.Show("Duplicate Record", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        ElseIf ErrFlag = 2 Then
+            MessageBox.Show("Error while saving.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
 

@@ -10,7 +10,7 @@ Partial Public Class EmployeeManagement
     End Function
 
     Public Sub AddEmployees(ByVal employeeInfoList As List(Of Employee), ByVal CompanyId As Integer, ByVal LoggedInUserId As Integer, Optional ByRef dbEmployeeNameList As List(Of String) = Nothing, Optional ByRef dbFacilityCodeList As List(Of String) = Nothing, Optional ByRef dbCardNumberList As List(Of String) = Nothing, Optional ByRef returnValueList As List(Of Integer) = Nothing)
-        Dim defaultCompanyId As Integer
+        Dim defaultCompanyId As Integer = CompanyId
         Dim defaultDepartmentId As Integer
         Dim defaultDesignationId As Integer
         Dim defaultEmploymentTypeId As Integer
@@ -71,10 +71,10 @@ Partial Public Class EmployeeManagement
                 objEmployee.NumberOfFemaleChildren = 0
                 Try
                     objDatabaseOp.ExecuteQuery("Insert into Employees (EmployeeId, EmployeeName, EmployeeStatus, EmployeeIdstr, EmployeeIdint, DepartmentId, DesignationId ,EmploymentTypeId, ShiftId, AttendanceRuleId,  DOJ, DOC, DOR, DOB, FacilityCode, CardNumber, [Password], AuthenticationMode, NumberOfFingerprint, RecordStatus, BloodGroup, SpouseName, HealthInsurance, DrivingLicense, FatherName, MotherName, NumberOfMaleChildren, NumberOfFemaleChildren, EmployeeSex, ContactNumber, AlternateContactNumber, EMail, PersonalEMail, PermanentAddress, PresentAddress, NationalID, EmergencyContact, BankAccount, IncomeTax, PassportDetails, ModeOfTransport, FoodPreference, Hobbies, ESSLogin, ESSPassword, ESSRole,FaceCount) values('" & EscapeSqlLiteral(objEmployee.EmployeeId) & "','" & EscapeSqlLiteral(objEmployee.EmployeeName) & "','" & EscapeSqlLiteral(objEmployee.EmployeeStatus) & "','" & EscapeSqlLiteral(objEmployee.EmployeeIdstr) & "'," & objEmployee.EmployeeIdint & "," & objEmployee.DepartmentId & ", " & objEmployee.DesignationId & ", " & objEmployee.EmploymentTypeId & ", " & objEmployee.ShiftId & ", " & objEmployee.AttendanceRuleId & ",  '" & EscapeSqlLiteral(objEmployee.DOJ) & "','" & EscapeSqlLiteral(objEmployee.DOC) & "','" & EscapeSqlLiteral(objEmployee.DOR) & "','" & EscapeSqlLiteral(objEmployee.DOB) & "','" & EscapeSqlLiteral(objEmployee.FacilityCode) & "','" & EscapeSqlLiteral(objEmployee.CardNumber) & "','" & EscapeSqlLiteral(objEmployee.Password) & "','" & EscapeSqlLiteral(objEmployee.AuthenticationMode) & "'," & objEmployee.NumberOfFingerprint & "," & objEmployee.RecordStatus & ",'" & EscapeSqlLiteral(objEmployee.BloodGroup) & "','" & EscapeSqlLiteral(objEmployee.SpouseName) & "','" & EscapeSqlLiteral(objEmployee.HealthInsurance) & "','" & EscapeSqlLiteral(objEmployee.DrivingLicense) & "','" & EscapeSqlLiteral(objEmployee.FatherName) & "','" & EscapeSqlLiteral(objEmployee.MotherName) & "', " & objEmployee.NumberOfMaleChildren & ", " & objEmployee.NumberOfFemaleChildren & " ,'" & EscapeSqlLiteral(objEmployee.EmployeeSex) & "','" & EscapeSqlLiteral(objEmployee.ContactNumber) & "', '" & EscapeSqlLiteral(objEmployee.AlternateContactNumber) & "','" & EscapeSqlLiteral(objEmployee.EMail) & "', '" & EscapeSqlLiteral(objEmployee.PersonalEMail) & "' ,'" & EscapeSqlLiteral(objEmployee.PermanentAddress) & "','" & EscapeSqlLiteral(objEmployee.PresentAddress) & "','" & EscapeSqlLiteral(objEmployee.NationalID) & "','" & EscapeSqlLiteral(objEmployee.EmergencyContact) & "','" & EscapeSqlLiteral(objEmployee.BankAccount) & "','" & EscapeSqlLiteral(objEmployee.IncomeTax) & "', '" & EscapeSqlLiteral(objEmployee.PassportDetails) & "','" & EscapeSqlLiteral(objEmployee.ModeOfTransport) & "','" & EscapeSqlLiteral(objEmployee.FoodPreference) & "','" & EscapeSqlLiteral(objEmployee.Hobbies) & "','" & EscapeSqlLiteral(objEmployee.ESSLogin) & "','" & EscapeSqlLiteral(objEmployee.ESSPassword) & "','" & EscapeSqlLiteral(objEmployee.ESSRole) & "',0 )")
+
+                    addedId = 1
                 Catch ex As Exception
                 End Try
-
-                addedId = 1
 
             End If
 

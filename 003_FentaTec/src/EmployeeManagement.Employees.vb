@@ -229,7 +229,7 @@ Partial Public Class EmployeeManagement
         objDatabaseop.OpenConnection(SDKLockPassword)
         ' The duplicate check only looks at records with RecordStatus = 1, so an EmployeeId held
         ' only by other records can be added again. A duplicate returns ErrorCode 1 and inserts
-        ' nothing.
+        ' nothing; a failed insert returns ErrorCode 2.
         objDatabaseop.ExecuteQuery(" select 1 from Employees where EmployeeId ='" & EscapeSql(employeeInfo.EmployeeId) & "' and recordstatus =1 ", Nothing, True)
 
         If objDatabaseop.objDataSet.Tables(0).Rows.Count = 0 Then
@@ -263,7 +263,7 @@ Partial Public Class EmployeeManagement
                 AddEmployeeAuditLog(Id, "Employee added", LoggedInUserId)
 
             Catch ex As Exception
-
+                ErrorCode = 2
             End Try
         Else
             ErrorCode = 1

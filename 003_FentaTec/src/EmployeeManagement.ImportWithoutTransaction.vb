@@ -15,7 +15,7 @@ Partial Public Class EmployeeManagement
             Dim Id As Integer = 0
             Dim employeeInfo As Employee = employeeInfoList.Item(i)
             Dim returnValue As Integer = 0
-            dbObj.ExecuteQuery(" select * from Employees where EmployeeId ='" & employeeInfo.EmployeeId & "'", Nothing, True)
+            dbObj.ExecuteQuery(" select * from Employees where EmployeeId =?", ImportParameters(employeeInfo.EmployeeId), True)
 
             If dbObj.objDataSet.Tables(0).Rows.Count > 0 AndAlso isUpdateRequired Then 'if employee already found then update
                 Int32.TryParse(dbObj.objDataSet.Tables(0).Rows(0).Item("Id").ToString, Id)
@@ -73,7 +73,7 @@ Partial Public Class EmployeeManagement
                 If employeeInfo.FoodPreference = "" Then employeeInfo.FoodPreference = dbObj.objDataSet.Tables(0).Rows(0).Item("FoodPreference").ToString.Replace("#", "@123456")
                 If employeeInfo.Hobbies = "" Then employeeInfo.Hobbies = dbObj.objDataSet.Tables(0).Rows(0).Item("Hobbies").ToString.Replace("#", "@123456")
 
-                dbObj.ExecuteQuery("Update Employees set EmployeeId = '" + employeeInfo.EmployeeId + "',EmployeeName = '" + employeeInfo.EmployeeName + "',EmployeeStatus = '" + employeeInfo.EmployeeStatus + "',EmployeeIdstr = '" + employeeInfo.EmployeeIdstr + "',EmployeeIdint = " + CStr(employeeInfo.EmployeeIdint) + ",DepartmentId = " + CStr(employeeInfo.DepartmentId) + ",DesignationId = " + CStr(employeeInfo.DesignationId) + ", EmploymentTypeId = " + CStr(employeeInfo.EmploymentTypeId) + ",ShiftId = " + CStr(employeeInfo.ShiftId) + ",AttendanceRuleId = " + CStr(employeeInfo.AttendanceRuleId) + ",DOJ = '" + employeeInfo.DOJ + "',DOC = '" + employeeInfo.DOC + "',DOR = '" + employeeInfo.DOR + "',DOB = '" + employeeInfo.DOB + "',FacilityCode = '" + employeeInfo.FacilityCode + "',CardNumber = '" + employeeInfo.CardNumber + "',[Password] = '" + employeeInfo.Password + "',AuthenticationMode = '" + employeeInfo.AuthenticationMode + "',BloodGroup = '" + employeeInfo.BloodGroup + "',SpouseName = '" + employeeInfo.SpouseName + "',HealthInsurance = '" + employeeInfo.HealthInsurance + "',DrivingLicense = '" + employeeInfo.DrivingLicense + "', FatherName = '" + employeeInfo.FatherName + "',MotherName = '" + employeeInfo.MotherName + "',NumberOfMaleChildren = " + employeeInfo.NumberOfMaleChildren.ToString + ",NumberOfFemaleChildren = " + employeeInfo.NumberOfFemaleChildren.ToString + ",EmployeeSex = '" + employeeInfo.EmployeeSex + "',ContactNumber = '" + employeeInfo.ContactNumber + "',AlternateContactNumber = '" + employeeInfo.AlternateContactNumber + "',EMail = '" + employeeInfo.EMail + "',PersonalEMail = '" + employeeInfo.PersonalEMail + "',PermanentAddress = '" + employeeInfo.PermanentAddress + "',PresentAddress = '" + employeeInfo.PresentAddress + "',NationalID = '" + employeeInfo.NationalID + "',EmergencyContact = '" + employeeInfo.EmergencyContact + "',BankAccount = '" + employeeInfo.BankAccount + "',IncomeTax = '" + employeeInfo.IncomeTax + "',PassportDetails = '" + employeeInfo.PassportDetails + "',ModeOfTransport = '" + employeeInfo.ModeOfTransport + "',FoodPreference = '" + employeeInfo.FoodPreference + "',Hobbies = '" + employeeInfo.Hobbies + "' where Id = " + Id.ToString, Nothing, True)
+                dbObj.ExecuteQuery("Update Employees set EmployeeId = ?,EmployeeName = ?,EmployeeStatus = ?,EmployeeIdstr = ?,EmployeeIdint = " + CStr(employeeInfo.EmployeeIdint) + ",DepartmentId = " + CStr(employeeInfo.DepartmentId) + ",DesignationId = " + CStr(employeeInfo.DesignationId) + ", EmploymentTypeId = " + CStr(employeeInfo.EmploymentTypeId) + ",ShiftId = " + CStr(employeeInfo.ShiftId) + ",AttendanceRuleId = " + CStr(employeeInfo.AttendanceRuleId) + ",DOJ = ?,DOC = ?,DOR = ?,DOB = ?,FacilityCode = ?,CardNumber = ?,[Password] = ?,AuthenticationMode = ?,BloodGroup = ?,SpouseName = ?,HealthInsurance = ?,DrivingLicense = ?, FatherName = ?,MotherName = ?,NumberOfMaleChildren = " + employeeInfo.NumberOfMaleChildren.ToString + ",NumberOfFemaleChildren = " + employeeInfo.NumberOfFemaleChildren.ToString + ",EmployeeSex = ?,ContactNumber = ?,AlternateContactNumber = ?,EMail = ?,PersonalEMail = ?,PermanentAddress = ?,PresentAddress = ?,NationalID = ?,EmergencyContact = ?,BankAccount = ?,IncomeTax = ?,PassportDetails = ?,ModeOfTransport = ?,FoodPreference = ?,Hobbies = ? where Id = " + Id.ToString, ImportParameters(employeeInfo.EmployeeId, employeeInfo.EmployeeName, employeeInfo.EmployeeStatus, employeeInfo.EmployeeIdstr, employeeInfo.DOJ, employeeInfo.DOC, employeeInfo.DOR, employeeInfo.DOB, employeeInfo.FacilityCode, employeeInfo.CardNumber, employeeInfo.Password, employeeInfo.AuthenticationMode, employeeInfo.BloodGroup, employeeInfo.SpouseName, employeeInfo.HealthInsurance, employeeInfo.DrivingLicense, employeeInfo.FatherName, employeeInfo.MotherName, employeeInfo.EmployeeSex, employeeInfo.ContactNumber, employeeInfo.AlternateContactNumber, employeeInfo.EMail, employeeInfo.PersonalEMail, employeeInfo.PermanentAddress, employeeInfo.PresentAddress, employeeInfo.NationalID, employeeInfo.EmergencyContact, employeeInfo.BankAccount, employeeInfo.IncomeTax, employeeInfo.PassportDetails, employeeInfo.ModeOfTransport, employeeInfo.FoodPreference, employeeInfo.Hobbies), True)
 
                 dbObj.ExecuteQuery("Insert into EmployeeAuditLogs (EmployeeId,AuditLogDate,AuditLog,LoggedInUserId ) values (" + Id.ToString + ",'" + Now.ToString("yyyy-MM-dd HH:mm") + "','Employee details imported'," + CStr(LoggedInUserId) + ") ", Nothing, True)
                 returnValue = 2 ' updated
@@ -130,16 +130,16 @@ Partial Public Class EmployeeManagement
                 If employeeInfo.NumberOfFemaleChildren < 0 Then employeeInfo.NumberOfFemaleChildren = 0
 
                 Try
-                    dbObj.ExecuteQuery("Insert into Employees (EmployeeId, EmployeeName, EmployeeStatus, EmployeeIdstr, EmployeeIdint, DepartmentId, DesignationId ,EmploymentTypeId, ShiftId, AttendanceRuleId,  DOJ, DOC, DOR, DOB, FacilityCode, CardNumber, [Password], AuthenticationMode, NumberOfFingerprint, RecordStatus, BloodGroup, SpouseName, HealthInsurance, DrivingLicense, FatherName, MotherName, NumberOfMaleChildren, NumberOfFemaleChildren, EmployeeSex, ContactNumber, AlternateContactNumber, EMail, PersonalEMail, PermanentAddress, PresentAddress, NationalID, EmergencyContact, BankAccount, IncomeTax, PassportDetails, ModeOfTransport, FoodPreference, Hobbies, ESSLogin, ESSPassword, ESSRole) values('" + employeeInfo.EmployeeId + "','" + employeeInfo.EmployeeName + "','" + employeeInfo.EmployeeStatus + "','" + employeeInfo.EmployeeIdstr + "'," + CStr(employeeInfo.EmployeeIdint) + "," + CStr(employeeInfo.DepartmentId) + ", " + CStr(employeeInfo.DesignationId) + ", " + CStr(employeeInfo.EmploymentTypeId) + ", " + CStr(employeeInfo.ShiftId) + ", " + CStr(employeeInfo.AttendanceRuleId) + ",  '" + employeeInfo.DOJ + "','" + employeeInfo.DOC + "','" + employeeInfo.DOR + "','" + employeeInfo.DOB + "','" + employeeInfo.FacilityCode + "','" + employeeInfo.CardNumber + "','" + employeeInfo.Password + "','" + employeeInfo.AuthenticationMode + "'," + CStr(employeeInfo.NumberOfFingerprint) + "," + CStr(employeeInfo.RecordStatus) + ",'" + employeeInfo.BloodGroup + "','" + employeeInfo.SpouseName + "','" + employeeInfo.HealthInsurance + "','" + employeeInfo.DrivingLicense + "','" + employeeInfo.FatherName + "','" + employeeInfo.MotherName + "', " + CStr(employeeInfo.NumberOfMaleChildren) + ", " + CStr(employeeInfo.NumberOfFemaleChildren) + " ,'" + employeeInfo.EmployeeSex + "','" + employeeInfo.ContactNumber + "', '" + employeeInfo.AlternateContactNumber + "','" + employeeInfo.EMail + "', '" + employeeInfo.PersonalEMail + "' ,'" + employeeInfo.PermanentAddress + "','" + employeeInfo.PresentAddress + "','" + employeeInfo.NationalID + "','" + employeeInfo.EmergencyContact + "','" + employeeInfo.BankAccount + "','" + employeeInfo.IncomeTax + "', '" + employeeInfo.PassportDetails + "','" + employeeInfo.ModeOfTransport + "','" + employeeInfo.FoodPreference + "','" + employeeInfo.Hobbies + "','" + employeeInfo.ESSLogin + "','" + employeeInfo.ESSPassword + "','" + employeeInfo.ESSRole + "' )", Nothing, True)
+                    dbObj.ExecuteQuery("Insert into Employees (EmployeeId, EmployeeName, EmployeeStatus, EmployeeIdstr, EmployeeIdint, DepartmentId, DesignationId ,EmploymentTypeId, ShiftId, AttendanceRuleId,  DOJ, DOC, DOR, DOB, FacilityCode, CardNumber, [Password], AuthenticationMode, NumberOfFingerprint, RecordStatus, BloodGroup, SpouseName, HealthInsurance, DrivingLicense, FatherName, MotherName, NumberOfMaleChildren, NumberOfFemaleChildren, EmployeeSex, ContactNumber, AlternateContactNumber, EMail, PersonalEMail, PermanentAddress, PresentAddress, NationalID, EmergencyContact, BankAccount, IncomeTax, PassportDetails, ModeOfTransport, FoodPreference, Hobbies, ESSLogin, ESSPassword, ESSRole) values(?,?,?,?," + CStr(employeeInfo.EmployeeIdint) + "," + CStr(employeeInfo.DepartmentId) + ", " + CStr(employeeInfo.DesignationId) + ", " + CStr(employeeInfo.EmploymentTypeId) + ", " + CStr(employeeInfo.ShiftId) + ", " + CStr(employeeInfo.AttendanceRuleId) + ",  ?,?,?,?,?,?,?,?," + CStr(employeeInfo.NumberOfFingerprint) + "," + CStr(employeeInfo.RecordStatus) + ",?,?,?,?,?,?, " + CStr(employeeInfo.NumberOfMaleChildren) + ", " + CStr(employeeInfo.NumberOfFemaleChildren) + " ,?,?, ?,?, ? ,?,?,?,?,?,?, ?,?,?,?,?,?,? )", ImportParameters(employeeInfo.EmployeeId, employeeInfo.EmployeeName, employeeInfo.EmployeeStatus, employeeInfo.EmployeeIdstr, employeeInfo.DOJ, employeeInfo.DOC, employeeInfo.DOR, employeeInfo.DOB, employeeInfo.FacilityCode, employeeInfo.CardNumber, employeeInfo.Password, employeeInfo.AuthenticationMode, employeeInfo.BloodGroup, employeeInfo.SpouseName, employeeInfo.HealthInsurance, employeeInfo.DrivingLicense, employeeInfo.FatherName, employeeInfo.MotherName, employeeInfo.EmployeeSex, employeeInfo.ContactNumber, employeeInfo.AlternateContactNumber, employeeInfo.EMail, employeeInfo.PersonalEMail, employeeInfo.PermanentAddress, employeeInfo.PresentAddress, employeeInfo.NationalID, employeeInfo.EmergencyContact, employeeInfo.BankAccount, employeeInfo.IncomeTax, employeeInfo.PassportDetails, employeeInfo.ModeOfTransport, employeeInfo.FoodPreference, employeeInfo.Hobbies, employeeInfo.ESSLogin, employeeInfo.ESSPassword, employeeInfo.ESSRole), True)
+
+                    '<---------- Get EmployeeId ------------>
+                    dbObj.ExecuteQuery(" select * from Employees where EmployeeId =?", ImportParameters(employeeInfo.EmployeeId), True)
+                    Int32.TryParse(dbObj.objDataSet.Tables(0).Rows(0).Item("Id").ToString, Id)
+
+                    dbObj.ExecuteQuery("Insert into EmployeeAuditLogs (EmployeeId,AuditLogDate,AuditLog,LoggedInUserId ) values (" + Id.ToString + ",'" + Now.ToString("yyyy-MM-dd HH:mm") + "','Employee details imported'," + CStr(LoggedInUserId) + ") ", Nothing, True)
+                    returnValue = 1 ' added
                 Catch ex As Exception
                 End Try
-
-                '<---------- Get EmployeeId ------------>
-                dbObj.ExecuteQuery(" select * from Employees where EmployeeId ='" & employeeInfo.EmployeeId & "'", Nothing, True)
-                Int32.TryParse(dbObj.objDataSet.Tables(0).Rows(0).Item("Id").ToString, Id)
-
-                dbObj.ExecuteQuery("Insert into EmployeeAuditLogs (EmployeeId,AuditLogDate,AuditLog,LoggedInUserId ) values (" + Id.ToString + ",'" + Now.ToString("yyyy-MM-dd HH:mm") + "','Employee details imported'," + CStr(LoggedInUserId) + ") ", Nothing, True)
-                returnValue = 1 ' added
             End If
 
             If returnValueList IsNot Nothing Then returnValueList.Add(returnValue)
@@ -189,5 +189,21 @@ Partial Public Class EmployeeManagement
 
         dbObj.CloseConnection()
     End Sub
+
+    ''' <summary>
+    ''' One String parameter per value, in order, for the ? markers. @123456 is turned back into #,
+    ''' as DatabaseOp does for text written into the query itself.
+    ''' </summary>
+    Private Shared Function ImportParameters(ByVal ParamArray Values() As String) As ArrayList
+        Dim parameterList As New ArrayList
+        For Each value As String In Values
+            Dim queryParameter As New QueryParameter
+            queryParameter.ParameterType = "String"
+            queryParameter.m_str = ("" & value).Replace("@123456", "#")
+            queryParameter.ParameterName = "p" & parameterList.Count
+            parameterList.Add(queryParameter)
+        Next
+        Return parameterList
+    End Function
 
 End Class

@@ -246,6 +246,46 @@ Public Class EmployeeJobTests
         Assert.Equal("123", ds.Tables(0).Rows(0)("CardNumber"))
     End Sub
 
+    ' Imported text with quotes is stored as given, on insert and on update; # comes back from
+    ' the @123456 the importers write for it.
+    <Fact>
+    Public Sub ImportWithoutTransactionKeepsQuotedText()
+        Ensure()
+        Dim e As New Employee()
+        e.EmployeeId = NewCode() & "'q"
+        e.EmployeeName = "O'Hara @1234561"
+        e.DepartmentId = DepartmentId
+        e.DesignationId = DesignationId
+        e.EmploymentTypeId = EmploymentTypeId
+        Dim rv As New List(Of Integer)
+        em.ImportEmployees_WithoutDBTransaction(New List(Of Employee) From {e}, CompanyId, 1, returnValueList:=rv)
+        Dim ds As New DataSet
+        Dim err As Integer
+        em.GetEmployee(e.EmployeeId, ds, err)
+        Assert.Equal("O'Hara #1", ds.Tables(0).Rows(0)("EmployeeName"))
+        e.EmployeeName = "O'Neil"
+        em.ImportEmployees_WithoutDBTransaction(New List(Of Employee) From {e}, CompanyId, 1, returnValueList:=rv)
+        Assert.Equal({1, 2}, rv.ToArray())
+        em.GetEmployee(e.EmployeeId, ds, err)
+        Assert.Equal("O'Neil", ds.Tables(0).Rows(0)("EmployeeName"))
+    End Sub
+
+    ' A list of new employees goes into the given company's Unknown department.
+    <Fact>
+    Public Sub AddEmployeesUsesTheGivenCompany()
+        Ensure()
+        Dim e As New Employee()
+        e.EmployeeId = NewCode()
+        e.EmployeeName = "Listed"
+        Dim rv As New List(Of Integer)
+        em.AddEmployees(New List(Of Employee) From {e}, CompanyId, 1, returnValueList:=rv)
+        Assert.Equal(1, rv.Single())
+        Dim ds As New DataSet
+        Dim err As Integer
+        em.GetEmployee(e.EmployeeId, ds, err)
+        Assert.Equal(CompanyId, CInt(ds.Tables(0).Rows(0)("CompanyId")))
+    End Sub
+
     <Fact>
     Public Sub FrozenMonthIsReportedUntilUnfrozen()
         Dim m As New Masters
