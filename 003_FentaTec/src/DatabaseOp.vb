@@ -405,7 +405,8 @@ Public Class DatabaseOp
                     ' The i-th "(" segment's query part runs to its own closing parenthesis.
                     ' Example: in "SELECT * FROM (SELECT TOP 2 a FROM t)", i = 1 picks "SELECT
                     ' TOP 2 a FROM t", so " Limit 2" lands just before the closing parenthesis.
-                    Instr = Instr.Replace(TopPart(Instr, i), TopPart(Instr, i) & " Limit " & NumbrStr)
+                    Dim part As String = TopPart(Instr, i)
+                    Instr = Instr.Replace(part, part & " Limit " & NumbrStr)
                 End If
             Next
         End If
@@ -503,12 +504,13 @@ Public Class DatabaseOp
                         End Try
                         j = j + 1
                     End While
-                    Dim strPart As String = TopPart(Instr, i)
+                    Dim part As String = TopPart(Instr, i)
+                    Dim strPart As String = part
                     ' The whole part is upper-cased, literals included, and only a part containing
                     ' ORDER BY gets the rownum condition. Example: "SELECT TOP 3 a FROM t ORDER BY
                     ' a" ends as "SELECT  A FROM T  Where  rownum <=  3 order by  A".
                     strPart = strPart.ToUpper.Replace("ORDER BY", " Where  rownum <=  " & NumbrStr & " order by ")
-                    Instr = Instr.Replace(TopPart(Instr, i), strPart)
+                    Instr = Instr.Replace(part, strPart)
 
 
                 End If
