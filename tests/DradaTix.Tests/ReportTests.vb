@@ -34,19 +34,22 @@ Public Class ReportTests
             Find(Of DateTimePicker)(frm, "DTToDate").Value = ToDate
             If setup IsNot Nothing Then setup(frm)
             Dim viewer As Dictionary(Of Type, Action(Of Form)) = Nothing
-            If Find(Of ComboBox)(frm, "cmbReportType").Text <> "CSV Export" Then
-                viewer = New Dictionary(Of Type, Action(Of Form)) From {{GetType(DradaTix.FrmReportViewer), Sub(f)
-                    For Each source As ReportDataSource In f.Controls.OfType(Of ReportViewer)().Single().LocalReport.DataSources
-                        sources(source.Name) = CType(source.Value, DataTable)
-                    Next
-                    f.Close()
-                End Sub}}
-            End If
+            If Find(Of ComboBox)(frm, "cmbReportType").Text <> "CSV Export" Then viewer = ReadViewer(sources)
             JobScreens.WithDialogs(Sub() Find(Of Button)(frm, "OK_Button").PerformClick(), viewer)
         Finally
             frm.Close()
         End Try
         Return sources
+    End Function
+
+    ' Handles the report viewer dialog: its data sources go into sources by name, then it closes.
+    Private Shared Function ReadViewer(ByVal sources As Dictionary(Of String, DataTable)) As Dictionary(Of Type, Action(Of Form))
+        Return New Dictionary(Of Type, Action(Of Form)) From {{GetType(DradaTix.FrmReportViewer), Sub(f)
+            For Each source As ReportDataSource In f.Controls.OfType(Of ReportViewer)().Single().LocalReport.DataSources
+                sources(source.Name) = CType(source.Value, DataTable)
+            Next
+            f.Close()
+        End Sub}}
     End Function
 
     ' The report recalculates the day from the punches (the box is checked by default).
@@ -159,21 +162,18 @@ Public Class ReportTests
     ' Reports > Employee Details (frmGenerateEmployeeDetails) lists the employee with its shift.
     <Fact>
     Public Sub EmployeeDetailsReportListsTheEmployee()
-        Dim t As DataTable = Nothing
+        Dim sources As New Dictionary(Of String, DataTable)
         Dim frm As New DradaTix.frmGenerateEmployeeDetails
         frm.Show()
         Try
             Find(Of ComboBox)(frm, "cmbCompanies").SelectedValue = CompanyId
             Find(Of TextBox)(frm, "txtEmployeeId").Text = Code
             Find(Of CheckBox)(frm, "chkEmployeeIdExact").Checked = True
-            JobScreens.WithDialogs(Sub() Find(Of Button)(frm, "OK_Button").PerformClick(), New Dictionary(Of Type, Action(Of Form)) From {{GetType(DradaTix.FrmReportViewer), Sub(f)
-                t = CType(f.Controls.OfType(Of ReportViewer)().Single().LocalReport.DataSources.Single().Value, DataTable)
-                f.Close()
-            End Sub}})
+            JobScreens.WithDialogs(Sub() Find(Of Button)(frm, "OK_Button").PerformClick(), ReadViewer(sources))
         Finally
             frm.Close()
         End Try
-        Dim r As DataRow = t.Rows.Cast(Of DataRow).Single()
+        Dim r As DataRow = sources("ReportDataSet_EmployeeDetails").Rows.Cast(Of DataRow).Single()
         Assert.Equal("Report Person " & Tag, r("EmployeeName"))
         Assert.Equal("Day" & Tag, r("Shift"))
     End Sub
