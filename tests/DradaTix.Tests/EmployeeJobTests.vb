@@ -244,6 +244,12 @@ Public Class EmployeeJobTests
         em.GetEmployee(e.EmployeeId, ds, err)
         Assert.Equal(CompanyId, CInt(ds.Tables(0).Rows(0)("CompanyId")))
         Assert.Equal("123", ds.Tables(0).Rows(0)("CardNumber"))
+        ' A changed status is stored when the employee is imported again.
+        e.RecordStatus = 2
+        em.ImportEmployee(e, CompanyId, rc, 1, "", "", "", True)
+        Assert.Equal(2, rc)
+        em.GetEmployee(e.EmployeeId, ds, err)
+        Assert.Equal(2, CInt(ds.Tables(0).Rows(0)("RecordStatus")))
     End Sub
 
     ' Imported text with quotes is stored as given, on insert and on update; # comes back from
