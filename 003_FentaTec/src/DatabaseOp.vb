@@ -475,8 +475,8 @@ Public Class DatabaseOp
     End Function
 
     ''' <summary>
-    ''' The Oracle form of the same rewrite puts "rownum &lt;= n" ahead of the ORDER BY in the
-    ''' matching part instead of a LIMIT.
+    ''' The Oracle form of the same rewrite wraps the matching part in a query that keeps its
+    ''' first n rows ("rownum &lt;= n") instead of a LIMIT.
     ''' </summary>
     Public Sub OracleFormatPagingQuery(ByVal Instr As String, ByRef Outstr As String)
         If IndexOfTop(Instr) = -1 Then
@@ -485,6 +485,8 @@ Public Class DatabaseOp
         End If
 
         Dim str1() = Instr.Split("(")
+        ' Each wrap below adds one "(" ahead of every later part.
+        Dim wrapped As Integer = 0
         If str1.Length > 0 Then
             For i = 0 To str1.Length - 1
                 Outstr = Outstr + str1(i) & vbCrLf
@@ -504,14 +506,14 @@ Public Class DatabaseOp
                         End Try
                         j = j + 1
                     End While
-                    Dim part As String = TopPart(Instr, i)
+                    Dim part As String = TopPart(Instr, i + wrapped)
                     Dim strPart As String = part
-                    ' The whole part is upper-cased, literals included, and only a part containing
-                    ' ORDER BY gets the rownum condition. Example: "SELECT TOP 3 a FROM t ORDER BY
-                    ' a" ends as "SELECT  A FROM T  Where  rownum <=  3 order by  A".
-                    strPart = strPart.ToUpper.Replace("ORDER BY", " Where  rownum <=  " & NumbrStr & " order by ")
+                    ' The part is wrapped, so rownum counts the rows after its own WHERE and ORDER
+                    ' BY, and its text stays as written. Example: "SELECT TOP 3 a FROM t ORDER BY
+                    ' a" ends as "select * from (SELECT  a FROM t ORDER BY a) where rownum <= 3".
+                    strPart = "select * from (" & strPart & ") where rownum <= " & NumbrStr
                     Instr = Instr.Replace(part, strPart)
-
+                    wrapped += 1
 
                 End If
             Next

@@ -115,6 +115,8 @@ Public Class EmployeeJobTests
         Assert.Equal("select * from (select  a from t Limit 2) x join (select b from u) y on 1=1", sql)
         db.OracleFormatPagingQuery("select StopDate from t", sql)
         Assert.Equal("select StopDate from t", sql)
+        db.OracleFormatPagingQuery("select top 2 * from (select top 4 Id from t where Name = 'Ann' order by Id) x", sql)
+        Assert.Equal("select * from (select  * from (select * from (select  Id from t where Name = 'Ann' order by Id) where rownum <= 4) x) where rownum <= 2", sql)
     End Sub
 
     <Fact>
