@@ -133,11 +133,7 @@ Public Class DatabaseOp
                                     comIns.Parameters.AddWithValue(p.ParameterName, p.m_str)
                                 Case "ByteArray"
                                     If p.m_Bytes Is Nothing Then
-                                        If ConnectionType = "MS SQL Server" Then
-                                            comIns.Parameters.AddWithValue(p.ParameterName, Nothing)
-                                        Else
-                                            comIns.Parameters.AddWithValue(p.ParameterName, DBNull.Value)
-                                        End If
+                                        comIns.Parameters.AddWithValue(p.ParameterName, DBNull.Value)
                                     Else
                                         comIns.Parameters.AddWithValue(p.ParameterName, p.m_Bytes)
                                     End If
@@ -231,11 +227,7 @@ Public Class DatabaseOp
                                     comIns.Parameters.AddWithValue(p.ParameterName, p.m_str)
                                 Case "ByteArray"
                                     If p.m_Bytes Is Nothing Then
-                                        If ConnectionType = "MS SQL Server" Then
-                                            comIns.Parameters.AddWithValue(p.ParameterName, Nothing)
-                                        Else
-                                            comIns.Parameters.AddWithValue(p.ParameterName, DBNull.Value)
-                                        End If
+                                        comIns.Parameters.AddWithValue(p.ParameterName, DBNull.Value)
 
                                     Else
                                         comIns.Parameters.AddWithValue(p.ParameterName, p.m_Bytes)
