@@ -223,10 +223,12 @@ Public Class EssManagement
         Dim objDatabaseOperations As New DatabaseOp
 
         objDatabaseOperations.OpenConnection(SDKLockPassword)
+        objDatabaseOperations.ExecuteQuery("SELECT FromDate FROM EmployeeLeaves WHERE EmployeeLeaveId = " & objEmployee.EmployeeLeaveId, Nothing, True)
+        Dim LeaveYear As Integer = CDate(objDatabaseOperations.objDataSet.Tables(0).Rows(0)(0)).Year
         Dim strQuery As String = "DELETE FROM EmployeeLeaves WHERE EmployeeLeaveId = " & objEmployee.EmployeeLeaveId
         objDatabaseOperations.ExecuteQuery(strQuery, Nothing, True)
-        strQuery = "Update EmployeeLeaveTypes Set LeavesTaken = LeavesTaken - " & objEmployee.Duration & " Where EmployeeId=" & objEmployee.EmployeeId & " and LeaveTypeId =" & objEmployee.LeaveTypeId & " "
-        objDatabaseOperations.ExecuteQuery(strQuery, Nothing, True)
+        ' Leaves taken is counted again from the approved leaves, as adding a leave does.
+        Call New EmployeeManagement().RecalculateLeaves(LeaveYear, objEmployee.EmployeeId)
         ErrorCode = 0
         objDatabaseOperations.CloseConnection()
 
@@ -242,8 +244,10 @@ Public Class EssManagement
         objDatabaseOperations.ExecuteQuery(strQuery, Nothing, True)
 
         If (objEmployee.Status = "Rejected") Then
-            strQuery = " Update EmployeeLeaveTypes Set LeavesTaken = LeavesTaken + " & objEmployee.Duration & " Where EmployeeId=" & objEmployee.EmployeeId & " and LeaveTypeId =" & objEmployee.LeaveTypeId & " "
-            objDatabaseOperations.ExecuteQuery(strQuery, Nothing, True)
+            ' Leaves taken is counted again from the approved leaves, so a rejected leave that had
+            ' been approved is given back, and one that had not changes nothing.
+            objDatabaseOperations.ExecuteQuery("SELECT FromDate FROM EmployeeLeaves WHERE EmployeeLeaveId = " & objEmployee.EmployeeLeaveId, Nothing, True)
+            Call New EmployeeManagement().RecalculateLeaves(CDate(objDatabaseOperations.objDataSet.Tables(0).Rows(0)(0)).Year, objEmployee.EmployeeId)
         End If
         ErrorCode = 0
         objDatabaseOperations.CloseConnection()

@@ -51,4 +51,29 @@ Public Class EssTests
         Assert.Equal(#5/7/2024#, CDate(ds.Tables(0).Rows(0)("ToDate")))
         Assert.Equal("Pending", ds.Tables(0).Rows(0)("Status"))
     End Sub
+
+    ' Two approved two-day leaves count 4 days; rejecting one and deleting the other give them back.
+    <Fact>
+    Public Sub RejectedAndDeletedLeavesAreGivenBack()
+        Dim Id As Integer = EmployeeWithEssLogin("rj" & Tag, "pw")
+        Dim err As Integer
+        For Each day As Date In {New Date(Date.Today.Year, 3, 2), New Date(Date.Today.Year, 3, 9)}
+            ess.AddEmpLeaveEntry(New EssEmployee With {.EmployeeId = Id, .FromDate = day.ToString("yyyy-MM-dd"), .ToDate = day.AddDays(1).ToString("yyyy-MM-dd"), .Totaldays = "2", .LeaveTypeId = LeaveTypeId,
+                                 .Leavevalue = "Full Day", .Duration = "1", .Reason = "", .Remarks = "", .Status = "Approved"}, err)
+        Next
+        Dim ds As New DataSet
+        ess.GetLeaveList(ds, " and Employees.Id = " & Id)
+        Dim leaves() As DataRow = ds.Tables(0).Select()
+        Dim taken As Func(Of Double) = Function()
+                                           Dim balance As New DataSet
+                                           ess.GetLeaveBalance(balance, Id, LeaveTypeId)
+                                           Return CDbl(balance.Tables(0).Rows(0)("LeavesTaken"))
+                                       End Function
+        Assert.Equal(4.0, taken())
+        ess.UpdateEmployeeLeaves(New EssEmployee With {.EmployeeLeaveId = leaves(0)("EmployeeLeaveId"), .EmployeeId = Id, .LeaveTypeId = LeaveTypeId,
+                                 .Duration = "1", .Status = "Rejected", .EmployeeName = "Manager"}, err)
+        Assert.Equal(2.0, taken())
+        ess.DeleteEmployeeLeaves(New EssEmployee With {.EmployeeLeaveId = leaves(1)("EmployeeLeaveId"), .EmployeeId = Id, .LeaveTypeId = LeaveTypeId, .Duration = "1"}, err)
+        Assert.Equal(0.0, taken())
+    End Sub
 End Class
