@@ -268,7 +268,7 @@ Public Class XmlParser
                                     If reader.NodeType = System.Xml.XmlNodeType.Element Then
 
                                         fieldName.Add(reader.Name)
-                                        reader.Read()
+                                        If Not reader.IsEmptyElement Then reader.Read()
                                         fieldVal.Add(reader.Value)
 
                                     End If

@@ -93,6 +93,15 @@ Public Class ScreenJobTests
         Finally
             frm.Close()
         End Try
+        ' The encrypted form of the file reads the same fields.
+        Dim parser As New DradaTix.XmlParser
+        Dim xml As String = ""
+        Dim names As New List(Of String)
+        Dim values As New List(Of String)
+        parser.CreateXmlEnc(New List(Of String) From {"UserId", "Password", "Card"}, New List(Of String) From {"U1", "", "4711"}, xml)
+        Assert.Equal(0, parser.ParseXmlEnc(names, values, xml))
+        Assert.Equal({"UserId", "Password", "Card"}, names.ToArray())
+        Assert.Equal({"U1", "", "4711"}, values.ToArray())
     End Sub
 
     ' The screen opens (its pickers were once set through text) and backs up and clears a day's punches.
