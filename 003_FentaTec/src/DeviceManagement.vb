@@ -507,8 +507,8 @@ Public Class DeviceManagement
         Dim DeviceDirection As String = varDatabaseOp.objDataSet.Tables(0).Rows(0).Item(0)
 
         Dim lastIndex As Integer = logList.Count - 1
-        ' Any error ends the whole loop silently. Logs before the failing one stay written, the
-        ' rest are not, and the connection is still closed below.
+        ' Any error ends the whole loop and, once the connection is closed, reaches the caller.
+        ' Logs before the failing one stay written, the rest are not.
         Try
             For i As Integer = 0 To lastIndex
                 ' A device Direction that contains "in" or "out" in any case, such as "In" or
@@ -601,7 +601,8 @@ Public Class DeviceManagement
             Next
 
         Catch ex As Exception
-
+            varDatabaseOp.CloseConnection()
+            Throw
         End Try
 
         varDatabaseOp.CloseConnection()
