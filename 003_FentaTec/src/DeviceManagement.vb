@@ -600,12 +600,9 @@ Public Class DeviceManagement
                 'End of adding employee
             Next
 
-        Catch ex As Exception
+        Finally
             varDatabaseOp.CloseConnection()
-            Throw
         End Try
-
-        varDatabaseOp.CloseConnection()
 
     End Sub
 
